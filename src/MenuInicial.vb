@@ -436,7 +436,7 @@ Friend Class MenuInicial
         Dim reg As New clsElefirNetRegistration
 
         Select Case reg.UpdateAvailable
-            Case clsElefirNetRegistration.update_result.upd_NotAvailable
+            Case clsElefirNetRegistration.update_result.VersionOk
                 If My.Settings.UserLanguagePreference = "pt" Then
                     _Geral.mensagem = "Não existem actualizações. Esta é a versão mais recente."
                 End If
@@ -447,7 +447,7 @@ Friend Class MenuInicial
                 MsgBox(_Geral.mensagem, MsgBoxStyle.Information)
 
 
-            Case clsElefirNetRegistration.update_result.upd_Available
+            Case clsElefirNetRegistration.update_result.UpdateAvailable
                 If My.Settings.UserLanguagePreference = "pt" Then
                     _Geral.mensagem = "Existe uma nova versão disponível. Deseja obter a versão mais actual (neste caso o programa irá terminar)?"
                 End If

@@ -138,13 +138,13 @@ Partial Module _Relatório
 
             If ActualTipoAco <> enumTiposAco.Carbono Then
                 Select Case ActualTipoAco
-                    Case enumTiposAco.Inox_ColdRolledStripSteels
+                    Case enumTiposAco.InoxidavelCold
                         strAlu = "Cold rolled strip"
-                    Case enumTiposAco.Inox_HotRolledStripPlatesSheets
+                    Case enumTiposAco.InoxidavelHot1
                         strAlu = "Hot rolled strip"
-                    Case enumTiposAco.Inox_HotRolledPlatesSheets
+                    Case enumTiposAco.InoxidavelHot2
                         strAlu = "Hot rolled plate"
-                    Case enumTiposAco.Inox_BarsRods
+                    Case enumTiposAco.BarsRodsSections
                         strAlu = "Bars, rods and sections"
                 End Select
                 ' tipo_aço indexes a single list, with the stainless grades placed after the

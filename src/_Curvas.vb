@@ -2202,4 +2202,49 @@ Module _Curvas
 
     End Function
 
+    Public Enum enumMechanicResponseType
+        Localized
+    End Enum
+
+    ''' <summary>
+    ''' Compartment (or flame) temperature against time, in the table shape of graph_Q: row 0
+    ''' the series name, then one row per 12 s of x_tempo with minutes and degrees.
+    ''' </summary>
+    Function graph_Compartimento()
+        Return graph_Temperaturas(False)
+    End Function
+
+    ''' <summary>
+    ''' As graph_Compartimento, plus the steel temperature in columns 2 and 3.
+    ''' </summary>
+    Function graph_CompartimentoAço()
+        Return graph_Temperaturas(True)
+    End Function
+
+    Private Function graph_Temperaturas(ByVal comAço As Boolean) As Object(,)
+        Dim n As Integer = UBound(x_tempo) \ 12
+        Dim Info(n + 1, If(comAço, 3, 1)) As Object
+        Dim nome As String
+        If My.Settings.UserLanguagePreference = "pt" Then
+            nome = If(Navigation.HasLocalizedFire, "Chama", "Compartimento")
+        Else
+            nome = If(Navigation.HasLocalizedFire, "Flame", "Compartment")
+        End If
+        Info(0, 0) = nome
+        Info(0, 1) = nome
+        If comAço Then
+            Info(0, 2) = If(My.Settings.UserLanguagePreference = "pt", "Aço", "Steel")
+            Info(0, 3) = Info(0, 2)
+        End If
+        For i As Integer = 0 To n
+            Info(i + 1, 0) = x_tempo(i * 12)
+            Info(i + 1, 1) = y_curva(i * 12)
+            If comAço Then
+                Info(i + 1, 2) = x_tempo(i * 12)
+                Info(i + 1, 3) = y_aço(i * 12)
+            End If
+        Next
+        Return Info
+    End Function
+
 End Module

@@ -654,17 +654,15 @@ Partial Module _Geral
     '******************************************      Eurocódigo 3 - Parte 1.2
 
     Public Function tempcrit(ByVal kyth As Double) As Double
-        ' A stainless type not listed in this Select falls through to the carbon steel formulas
-        ' below.
         If ActualTipoAco <> enumTiposAco.Carbono Then
             Select Case ActualTipoAco
-                Case enumTiposAco.InoxidavelAusteniticoNormaCota
+                Case enumTiposAco.InoxidavelCold
                     Return tempcritSSCold(kyth)
-                Case enumTiposAco.InoxidavelDuplex
+                Case enumTiposAco.InoxidavelHot1
                     Return tempcritSSHot1(kyth)
-                Case enumTiposAco.InoxidavelFerriticoNormaCota
+                Case enumTiposAco.InoxidavelHot2
                     Return tempcritSSHot2(kyth)
-                Case enumTiposAco.InoxidavelPerfisLaminados
+                Case enumTiposAco.BarsRodsSections
                     Return tempcritSSSections(kyth)
             End Select
 
@@ -805,17 +803,15 @@ Partial Module _Geral
     '------------------------------------------
 
     Public Function kfy(ByVal temperatura As Double) As Double
-        ' A stainless type not listed in this Select falls through to the carbon steel curve
-        ' below.
         If ActualTipoAco <> enumTiposAco.Carbono Then
             Select Case ActualTipoAco
-                Case enumTiposAco.InoxidavelAusteniticoNormaCota
+                Case enumTiposAco.InoxidavelCold
                     Return kfySSCold(temperatura)
-                Case enumTiposAco.InoxidavelDuplex
+                Case enumTiposAco.InoxidavelHot1
                     Return kfySSHot1(temperatura)
-                Case enumTiposAco.InoxidavelFerriticoNormaCota
+                Case enumTiposAco.InoxidavelHot2
                     Return kfySSHot2(temperatura)
-                Case enumTiposAco.InoxidavelPerfisLaminados
+                Case enumTiposAco.BarsRodsSections
                     Return kfySSSections(temperatura)
             End Select
         End If

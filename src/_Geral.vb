@@ -141,6 +141,37 @@ Partial Module _Geral
 	Public ActualTipoAco As enumTiposAco
 
 	''' <summary>
+	''' Rounds to casas decimals, with "." as the decimal mark and no group separators, so that
+	''' the text reads back with Val.
+	''' </summary>
+	Public Function FormatarNum(ByVal valor As Double, ByVal casas As Integer) As String
+		Return Math.Round(valor, casas, MidpointRounding.AwayFromZero).ToString("F" & casas, Globalization.CultureInfo.InvariantCulture)
+	End Function
+
+	''' <summary>
+	''' Checks that the data folder can be written; otherwise shows dlgPermissions and returns False.
+	''' </summary>
+	Public Function HasWritePermissions() As Boolean
+		Dim p As New clsPermissions
+		If p.CanWrite(dir_Renamed & "\data") Then Return True
+		If My.Settings.UserLanguagePreference = "pt" Then mensagem = "Não possui permissões de escrita na pasta " & dir_Renamed & "." & vbNewLine & vbNewLine & "Para executar o Elefir-EN necessita de ter permissão de escrita nesta pasta." & vbNewLine & vbNewLine & "Contacte o administrador do computador."
+		If My.Settings.UserLanguagePreference = "en" Then mensagem = "You don't have write permission on the folder " & dir_Renamed & "." & vbNewLine & vbNewLine & "To run Elefir-EN you need to have write permission on this folder." & vbNewLine & vbNewLine & "Contact your system administrator."
+		dlgPermissions.Label1.Text = mensagem
+		mensagem = ""
+		dlgPermissions.BringToFront()
+		dlgPermissions.ShowDialog()
+		Return False
+	End Function
+
+	Public Enum enumTiposAco
+		Carbono
+		InoxidavelCold
+		InoxidavelHot1
+		InoxidavelHot2
+		BarsRodsSections
+	End Enum
+
+	''' <summary>
 	''' This returns 1 explicitly because CShort(True) gives -1 in VB.
 	''' </summary>
 	Public Function Bool2Num(ByVal b As Boolean) As Short

@@ -1,5 +1,10 @@
 Module _Paramétricas
 
+    ''' <summary>
+    ''' Time step [min] of p_desprotegido; shortened on the last step.
+    ''' </summary>
+    Public hr12 As Double
+
     Public p_area As Double
     Public p_areat As Double
     Public p_areav As Double

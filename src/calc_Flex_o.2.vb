@@ -1,5 +1,5 @@
 Partial Public Class calc_Flexão
-    Inherits System.Windows.Forms.Form
+    Inherits frmSecçãoAço
 
     '------------------------------------------
     'FUNÇÃO: Calcular

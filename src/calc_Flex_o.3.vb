@@ -1,5 +1,5 @@
 Partial Public Class calc_Flexão
-    Inherits System.Windows.Forms.Form
+    Inherits frmSecçãoAço
 
     Public WithEvents Frame2 As System.Windows.Forms.GroupBox
     Friend WithEvents optNO_LTB As System.Windows.Forms.RadioButton

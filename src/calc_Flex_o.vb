@@ -1,14 +1,11 @@
 Imports System.Math
 
 Partial Public Class calc_Flexão
-    Inherits System.Windows.Forms.Form
+    Inherits frmSecçãoAço
 
     Public M As Double 'Para a comboMaterial
 
     Public WithEvents Frame1 As System.Windows.Forms.GroupBox
-    Public WithEvents Combo3 As System.Windows.Forms.ComboBox
-    Public WithEvents Combo2 As System.Windows.Forms.ComboBox
-    Public WithEvents Combo1 As System.Windows.Forms.ComboBox
     Public WithEvents Text4 As System.Windows.Forms.TextBox
     Friend WithEvents lblK1 As System.Windows.Forms.Label
     Public WithEvents GroupBox1 As System.Windows.Forms.GroupBox
@@ -61,7 +58,7 @@ Partial Public Class calc_Flexão
         End If
     End Sub
 
-    Private Sub Combo2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Protected Overrides Sub Combo2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         secção = Combo2.Text 'Define a secção
         If (secção <> "Outra" And secção <> "Other") Then

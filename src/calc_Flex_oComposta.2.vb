@@ -493,7 +493,7 @@ Partial Public Class calc_FlexãoComposta
                 result.cclblCriticalTemperatureResult1.Top = result.lblElement.Top + result.lblCrossSection.Height
                 result.cclblCriticalTemperatureResult2.Top = result.cclblCriticalTemperatureResult1.Top + result.cclblCriticalTemperatureResult1.Height + 12
 
-                If result.cclblCriticalTemperatureResult2.Top + result.cclblCriticalTemperatureResult2.Height + 24 < GroupBox2.Top + GroupBox2.Height Then
+                If result.cclblCriticalTemperatureResult2.Top + result.cclblCriticalTemperatureResult2.Height + 24 < result.GroupBox2.Top + result.GroupBox2.Height Then
                     result.lblCriticalTemperature.Top = result.cclblCriticalTemperatureResult2.Top + result.cclblCriticalTemperatureResult2.Height + 12
                 Else
                     result.lblCriticalTemperature.Top = result.cclblCriticalTemperatureResult2.Top + result.cclblCriticalTemperatureResult2.Height + 2

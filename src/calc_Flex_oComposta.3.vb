@@ -271,7 +271,7 @@ Partial Public Class calc_FlexãoComposta
                 End If
             ElseIf Val(txtBuckZ.Text) >= 0.5 And Val(txtBuckZ.Text) < 1 And RadioButton1.Checked = True Then
                 Select Case DiagramaMomentosY
-                    Case DiagramaMomentosY_tipo.linearCxCompressão, DiagramaMomentosY_tipo.linearCxTracção, DiagramaMomentosY_tipo.somenteCargaPontual
+                    Case DiagramaMomentosY_tipo.Pontual, DiagramaMomentosY_tipo.Distribuida, DiagramaMomentosY_tipo.MomExt
                         refreshC1C2Mcr()
                     Case Else
                         EncLat = True
@@ -404,7 +404,7 @@ Partial Public Class calc_FlexãoComposta
             Dim lat As encLateral
             lat = encLateral
             Select Case DiagramaMomentosY
-                Case DiagramaMomentosY_tipo.linearCxCompressão
+                Case DiagramaMomentosY_tipo.Pontual
                     lat.ComboBox1.Enabled = False
                     lat.ComboExperiencia.Enabled = False
                     ' Both combos are locked to fixed standard cases, leaving the user nothing to
@@ -412,17 +412,17 @@ Partial Public Class calc_FlexãoComposta
                     lat.ComboExperiencia.SelectedIndex = 2
                     lat.ComboBox1.SelectedIndex = 1
                     lat.RefreshCombo1()
-                Case DiagramaMomentosY_tipo.linearCxTracção
+                Case DiagramaMomentosY_tipo.Distribuida
                     lat.ComboBox1.Enabled = False
                     lat.ComboExperiencia.Enabled = False
                     lat.RefreshCombo1()
                     lat.ComboExperiencia.SelectedIndex = 0
-                Case DiagramaMomentosY_tipo.somenteCargaPontual
+                Case DiagramaMomentosY_tipo.MomExt
                     lat.TextBox1.Text = DiagramaMomentosFi
                     lat.TextBox1.Enabled = False
                     lat.ComboBox1.SelectedIndex = 0
                     lat.RefreshCombo1()
-                Case DiagramaMomentosY_tipo.rectangular, DiagramaMomentosY_tipo.triangularLargo
+                Case DiagramaMomentosY_tipo.Pontual_CLat_Ext, DiagramaMomentosY_tipo.Distribuida_CLat_Ext
                     lat.TextBox1.Text = DiagramaMomentosFi
                     lat.TextBox1.Enabled = False
                     lat.TextBox4.Enabled = False
@@ -439,7 +439,7 @@ Partial Public Class calc_FlexãoComposta
             Dim lat As encLateral
             lat = encLateral
             Select Case DiagramaMomentosY
-                Case DiagramaMomentosY_tipo.linearCxCompressão
+                Case DiagramaMomentosY_tipo.Pontual
                     ' Restraint spacing above half the member length fixes the standard case. For
                     ' example, Ly = 6 and spacing 4 gives 4 > 3.
                     If Val(txtEncLatL.Text) > Val(TextBox4.Text) / 2 Then
@@ -466,7 +466,7 @@ Partial Public Class calc_FlexãoComposta
                         lat.TextBox1.Enabled = True
                     End If
                     lat.RefreshCargaPontual()
-                Case DiagramaMomentosY_tipo.linearCxTracção
+                Case DiagramaMomentosY_tipo.Distribuida
                     lat.ComboBox1.Enabled = False
                     lat.ComboExperiencia.Enabled = False
                     lat.ComboBox1.SelectedIndex = 1
@@ -476,12 +476,12 @@ Partial Public Class calc_FlexãoComposta
                     lat.TextBox1.Enabled = True
                     lat.TextBox4.Text = ""
                     lat.TextBox4.Enabled = True
-                Case DiagramaMomentosY_tipo.somenteCargaPontual
+                Case DiagramaMomentosY_tipo.MomExt
                     lat.TextBox1.Text = ""
                     lat.TextBox1.Enabled = True
                     lat.ComboBox1.SelectedIndex = 0
                     lat.RefreshCombo1()
-                Case DiagramaMomentosY_tipo.triangularLargo
+                Case DiagramaMomentosY_tipo.Distribuida_CLat_Ext
                     lat.TextBox1.Text = ""
                     lat.TextBox4.Text = ""
                     lat.TextBox1.Enabled = True
@@ -489,7 +489,7 @@ Partial Public Class calc_FlexãoComposta
                     lat.ComboBox1.Enabled = False
                     lat.ComboBox1.SelectedIndex = 1
                     lat.RefreshCombo1()
-                Case DiagramaMomentosY_tipo.rectangular
+                Case DiagramaMomentosY_tipo.Pontual_CLat_Ext
                     ' For a rectangular diagram with spacing above half the member length, the
                     ' diagram's own value and fi are copied and locked. Otherwise both are left
                     ' for the user to enter.

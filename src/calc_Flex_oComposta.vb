@@ -187,7 +187,7 @@ Partial Public Class calc_FlexãoComposta
                 End If
             ElseIf Val(txtBuckZ.Text) >= 0.5 And Val(txtBuckZ.Text) < 1 And RadioButton1.Checked Then
                 Select Case DiagramaMomentosY
-                    Case DiagramaMomentosY_tipo.Constante, DiagramaMomentosY_tipo.Linear, DiagramaMomentosY_tipo.Parabolico
+                    Case DiagramaMomentosY_tipo.Pontual, DiagramaMomentosY_tipo.Distribuida, DiagramaMomentosY_tipo.MomExt
                         refreshC1C2Mcr()
                     Case Else
                         EncLat = True
@@ -251,7 +251,7 @@ Partial Public Class calc_FlexãoComposta
                 End If
             ElseIf Val(txtBuckZ.Text) >= 0.5 And Val(txtBuckZ.Text) < 1 And RadioButton1.Checked Then
                 Select Case DiagramaMomentosY
-                    Case DiagramaMomentosY_tipo.Constante, DiagramaMomentosY_tipo.Linear, DiagramaMomentosY_tipo.Parabolico
+                    Case DiagramaMomentosY_tipo.Pontual, DiagramaMomentosY_tipo.Distribuida, DiagramaMomentosY_tipo.MomExt
                         refreshC1C2Mcr()
                     Case Else
                         EncLat = True
@@ -311,7 +311,7 @@ Partial Public Class calc_FlexãoComposta
                 End If
             ElseIf Val(txtBuckZ.Text) >= 0.5 And Val(txtBuckZ.Text) < 1 And RadioButton1.Checked Then
                 Select Case DiagramaMomentosY
-                    Case DiagramaMomentosY_tipo.Constante, DiagramaMomentosY_tipo.Linear, DiagramaMomentosY_tipo.Parabolico
+                    Case DiagramaMomentosY_tipo.Pontual, DiagramaMomentosY_tipo.Distribuida, DiagramaMomentosY_tipo.MomExt
                         refreshC1C2Mcr()
                     Case Else
                         EncLat = True
@@ -372,7 +372,7 @@ Partial Public Class calc_FlexãoComposta
                 End If
             ElseIf Val(txtBuckZ.Text) >= 0.5 And Val(txtBuckZ.Text) < 1 And RadioButton1.Checked Then
                 Select Case DiagramaMomentosY
-                    Case DiagramaMomentosY_tipo.Constante, DiagramaMomentosY_tipo.Linear, DiagramaMomentosY_tipo.Parabolico
+                    Case DiagramaMomentosY_tipo.Pontual, DiagramaMomentosY_tipo.Distribuida, DiagramaMomentosY_tipo.MomExt
                         refreshC1C2Mcr()
                     Case Else
                         EncLat = True
@@ -434,7 +434,7 @@ Partial Public Class calc_FlexãoComposta
                 End If
             ElseIf Val(txtBuckZ.Text) >= 0.5 And Val(txtBuckZ.Text) < 1 And RadioButton1.Checked Then
                 Select Case DiagramaMomentosY
-                    Case DiagramaMomentosY_tipo.Constante, DiagramaMomentosY_tipo.Linear, DiagramaMomentosY_tipo.Parabolico
+                    Case DiagramaMomentosY_tipo.Pontual, DiagramaMomentosY_tipo.Distribuida, DiagramaMomentosY_tipo.MomExt
                         refreshC1C2Mcr()
                     Case Else
                         EncLat = True
@@ -519,7 +519,7 @@ Partial Public Class calc_FlexãoComposta
                 End If
             ElseIf Val(txtBuckZ.Text) >= 0.5 And Val(txtBuckZ.Text) < 1 And RadioButton1.Checked Then
                 Select Case DiagramaMomentosY
-                    Case DiagramaMomentosY_tipo.Constante, DiagramaMomentosY_tipo.Linear, DiagramaMomentosY_tipo.Parabolico
+                    Case DiagramaMomentosY_tipo.Pontual, DiagramaMomentosY_tipo.Distribuida, DiagramaMomentosY_tipo.MomExt
                         refreshC1C2Mcr()
                     Case Else
                         EncLat = True
@@ -676,7 +676,7 @@ Partial Public Class calc_FlexãoComposta
                 End If
             ElseIf Val(txtBuckZ.Text) >= 0.5 And Val(txtBuckZ.Text) < 1 And RadioButton1.Checked Then
                 Select Case DiagramaMomentosY
-                    Case DiagramaMomentosY_tipo.Constante, DiagramaMomentosY_tipo.Linear, DiagramaMomentosY_tipo.Parabolico
+                    Case DiagramaMomentosY_tipo.Pontual, DiagramaMomentosY_tipo.Distribuida, DiagramaMomentosY_tipo.MomExt
                         refreshC1C2Mcr()
                     Case Else
                         EncLat = True

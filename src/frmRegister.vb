@@ -96,7 +96,7 @@ Public Class frmRegister
                 Case clsElefirNetRegistration.response_result.Ok ' already registered
                     ' code continues to next step
 
-                Case clsElefirNetRegistration.response_result.OkNewRegistration
+                Case clsElefirNetRegistration.response_result.Invalid
                     Select Case e_net.Register(email, bookcode)
                         Case clsElefirNetRegistration.response_result.Ok
                             ' successfully registered, code continues to next step

@@ -21,6 +21,26 @@ Partial Public Class pCompartimento
     ''' fails TextValueValid. Valid holds that "invalid found" result. Every invalid box is visited,
     ''' so focus ends on the last one found.
     ''' </summary>
+    Private Function CheckValues() As Boolean
+        ' mensagem is shared with other handlers, so it is cleared before use and again after the
+        ' box is shown.
+        mensagem = ""
+
+        If HasInvalidValue(Me) = True Then
+            If My.Settings.UserLanguagePreference = "pt" Then
+                mensagem = "Introduza um valor positivo!"
+            End If
+            If My.Settings.UserLanguagePreference = "en" Then
+                mensagem = "Please enter a valid number!"
+            End If
+            MsgBox(mensagem, MsgBoxStyle.Exclamation)
+            mensagem = ""
+            Return False
+        Else
+            Return True
+        End If
+    End Function
+
     Private Function HasInvalidValue(ByVal All) As Boolean
         Dim Valid As Boolean = False
 

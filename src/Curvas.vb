@@ -1,0 +1,5 @@
+Public Class Curvas
+
+    Friend Sub CalcMechanicResponse(ByVal tipo As enumMechanicResponseType)
+    End Sub
+End Class

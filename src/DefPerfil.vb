@@ -1,0 +1,3 @@
+Public Class DefPerfil
+
+End Class

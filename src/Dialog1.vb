@@ -1,0 +1,3 @@
+Public Class Dialog1
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Dialog4
+
+End Class

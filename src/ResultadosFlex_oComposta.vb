@@ -1,0 +1,3 @@
+Public Class ResultadosFlexãoComposta
+
+End Class

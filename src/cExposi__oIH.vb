@@ -1,0 +1,3 @@
+Public Class cExposiçãoIH
+
+End Class

@@ -1,0 +1,3 @@
+Public Class cExposiçãoL
+
+End Class

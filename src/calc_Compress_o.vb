@@ -1,0 +1,3 @@
+Public Class calc_Compressão
+
+End Class

@@ -1,0 +1,3 @@
+Public Class calc_EsforçoTransverso
+
+End Class

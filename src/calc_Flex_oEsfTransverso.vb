@@ -1,0 +1,3 @@
+Public Class calc_FlexãoEsfTransverso
+
+End Class

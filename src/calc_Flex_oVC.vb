@@ -1,0 +1,3 @@
+Public Class calc_FlexãoVC
+
+End Class

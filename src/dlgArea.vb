@@ -1,0 +1,3 @@
+Public Class dlgArea
+
+End Class

@@ -1,0 +1,3 @@
+Public Class dlgClasse4ok
+
+End Class

@@ -1,0 +1,3 @@
+Public Class dlgDiametro
+
+End Class

@@ -1,0 +1,3 @@
+Public Class dlgEspessura
+
+End Class

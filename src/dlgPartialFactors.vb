@@ -1,0 +1,3 @@
+Public Class dlgPartialFactors
+
+End Class

@@ -1,0 +1,3 @@
+Public Class dlgQ
+
+End Class

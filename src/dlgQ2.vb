@@ -1,0 +1,3 @@
+Public Class dlgQ2
+
+End Class

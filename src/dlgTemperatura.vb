@@ -1,0 +1,3 @@
+Public Class dlgTemperatura
+
+End Class

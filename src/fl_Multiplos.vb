@@ -1,0 +1,5 @@
+Public Class fl_Multiplos
+
+    Public Sub UpdateInfo()
+    End Sub
+End Class

@@ -1,0 +1,3 @@
+Public Class fl_nAtingeTecto
+
+End Class

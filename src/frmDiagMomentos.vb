@@ -1,0 +1,3 @@
+Public Class frmDiagMomentos
+
+End Class

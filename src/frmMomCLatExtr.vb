@@ -1,0 +1,3 @@
+Public Class frmMomCLatExtr
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmMomCargLat
+
+End Class

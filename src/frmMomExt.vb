@@ -1,0 +1,3 @@
+Public Class frmMomExt
+
+End Class

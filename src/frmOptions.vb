@@ -1,0 +1,3 @@
+Public Class frmOptions
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmSteelProperties
+
+End Class

@@ -1,0 +1,3 @@
+Public Class k1k2
+
+End Class

@@ -1,0 +1,3 @@
+Public Class pCamadas
+
+End Class

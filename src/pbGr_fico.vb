@@ -1,0 +1,3 @@
+Public Class pbGráfico
+
+End Class

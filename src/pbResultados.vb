@@ -1,0 +1,3 @@
+Public Class pbResultados
+
+End Class

@@ -1,0 +1,3 @@
+Public Class resFlexãoComposta
+
+End Class

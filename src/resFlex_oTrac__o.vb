@@ -1,0 +1,3 @@
+Public Class resFlexãoTracção
+
+End Class

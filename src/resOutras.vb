@@ -1,0 +1,5 @@
+Public Class resOutras
+
+    Public Sub Actualizar(Optional ByVal Relatorio As Boolean = False)
+    End Sub
+End Class

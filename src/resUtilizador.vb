@@ -1,0 +1,5 @@
+Public Class resUtilizador
+
+    Public Sub Actualizar(Optional ByVal Relatorio As Boolean = False)
+    End Sub
+End Class
