@@ -42,8 +42,6 @@ Partial Module _Geral
 
         gamaM0 = CDbl(My.Settings.UserGamaM0)
         gamaMfi = CDbl(My.Settings.UserGamaMfi)
-        ' _E_ is assigned only on the carbon path; the stainless path leaves it as it was.
-        _E_ = 210
 
         Dim Codigo As String = ""
         Dim fyarg As Boolean = False
@@ -615,6 +613,10 @@ Partial Module _Geral
             End If
 
         End If
+
+        ' Only for a listed grade: "Other..." has returned above, keeping the fy20 and E given in
+        ' frmOtherSteel.
+        _E_ = 210
 
         ' Checked before fyarg, so an out-of-range thickness never reaches the choice between the
         ' two strengths.

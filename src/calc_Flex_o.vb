@@ -95,7 +95,7 @@ Partial Public Class calc_Flexão
 
     End Sub
 
-    Private Sub Form9_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form9_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Combo1.Items.Add("HD")
         Combo1.Items.Add("HE")
