@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class calc_BIFlexão
-    Inherits frmSecçãoAço
+    Inherits frmFlexãoDesviada
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,115 +22,85 @@ Partial Class calc_BIFlexão
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.Combo1 = New System.Windows.Forms.ComboBox
-        Me.Combo2 = New System.Windows.Forms.ComboBox
-        Me.Combo3 = New System.Windows.Forms.ComboBox
-        Me.RadioButton1 = New System.Windows.Forms.RadioButton
-        Me.RadioButton2 = New System.Windows.Forms.RadioButton
-        Me.RadioButton3 = New System.Windows.Forms.RadioButton
-        Me.RadioButton4 = New System.Windows.Forms.RadioButton
-        Me.TextBox4 = New System.Windows.Forms.TextBox
-        Me.TextBox5 = New System.Windows.Forms.TextBox
+        Me.fraEsforços = New System.Windows.Forms.GroupBox
+        Me.lblMy = New System.Windows.Forms.Label
         Me.txtMyFiEd = New System.Windows.Forms.TextBox
+        Me.lblMyUnidade = New System.Windows.Forms.Label
+        Me.lblMz = New System.Windows.Forms.Label
         Me.txtMzFiEd = New System.Windows.Forms.TextBox
+        Me.lblMzUnidade = New System.Windows.Forms.Label
+        Me.fraEsforços.SuspendLayout()
         Me.SuspendLayout()
         '
-        'Combo1
+        'fraEsforços
         '
-        Me.Combo1.Location = New System.Drawing.Point(10, 10)
-        Me.Combo1.Name = "Combo1"
-        Me.Combo1.Size = New System.Drawing.Size(160, 22)
+        Me.fraEsforços.Controls.Add(Me.lblMy)
+        Me.fraEsforços.Controls.Add(Me.txtMyFiEd)
+        Me.fraEsforços.Controls.Add(Me.lblMyUnidade)
+        Me.fraEsforços.Controls.Add(Me.lblMz)
+        Me.fraEsforços.Controls.Add(Me.txtMzFiEd)
+        Me.fraEsforços.Controls.Add(Me.lblMzUnidade)
+        Me.fraEsforços.Location = New System.Drawing.Point(292, 32)
+        Me.fraEsforços.Name = "fraEsforços"
+        Me.fraEsforços.Size = New System.Drawing.Size(256, 112)
+        Me.fraEsforços.Text = "Design values in fire situation"
         '
-        'Combo2
+        'lblMy
         '
-        Me.Combo2.Location = New System.Drawing.Point(10, 36)
-        Me.Combo2.Name = "Combo2"
-        Me.Combo2.Size = New System.Drawing.Size(160, 22)
-        '
-        'Combo3
-        '
-        Me.Combo3.Location = New System.Drawing.Point(10, 62)
-        Me.Combo3.Name = "Combo3"
-        Me.Combo3.Size = New System.Drawing.Size(160, 22)
-        '
-        'RadioButton1
-        '
-        Me.RadioButton1.Location = New System.Drawing.Point(10, 88)
-        Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(160, 22)
-        Me.RadioButton1.Text = "RadioButton1"
-        '
-        'RadioButton2
-        '
-        Me.RadioButton2.Location = New System.Drawing.Point(10, 114)
-        Me.RadioButton2.Name = "RadioButton2"
-        Me.RadioButton2.Size = New System.Drawing.Size(160, 22)
-        Me.RadioButton2.Text = "RadioButton2"
-        '
-        'RadioButton3
-        '
-        Me.RadioButton3.Location = New System.Drawing.Point(10, 140)
-        Me.RadioButton3.Name = "RadioButton3"
-        Me.RadioButton3.Size = New System.Drawing.Size(160, 22)
-        Me.RadioButton3.Text = "RadioButton3"
-        '
-        'RadioButton4
-        '
-        Me.RadioButton4.Location = New System.Drawing.Point(10, 166)
-        Me.RadioButton4.Name = "RadioButton4"
-        Me.RadioButton4.Size = New System.Drawing.Size(160, 22)
-        Me.RadioButton4.Text = "RadioButton4"
-        '
-        'TextBox4
-        '
-        Me.TextBox4.Location = New System.Drawing.Point(10, 192)
-        Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(160, 22)
-        '
-        'TextBox5
-        '
-        Me.TextBox5.Location = New System.Drawing.Point(10, 218)
-        Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(160, 22)
+        Me.lblMy.Location = New System.Drawing.Point(10, 25)
+        Me.lblMy.Name = "lblMy"
+        Me.lblMy.Size = New System.Drawing.Size(110, 18)
+        Me.lblMy.Text = "My,fi,Ed"
         '
         'txtMyFiEd
         '
-        Me.txtMyFiEd.Location = New System.Drawing.Point(10, 244)
+        Me.txtMyFiEd.Location = New System.Drawing.Point(125, 22)
         Me.txtMyFiEd.Name = "txtMyFiEd"
-        Me.txtMyFiEd.Size = New System.Drawing.Size(160, 22)
+        Me.txtMyFiEd.Size = New System.Drawing.Size(80, 20)
+        '
+        'lblMyUnidade
+        '
+        Me.lblMyUnidade.Location = New System.Drawing.Point(210, 25)
+        Me.lblMyUnidade.Name = "lblMyUnidade"
+        Me.lblMyUnidade.Size = New System.Drawing.Size(36, 18)
+        Me.lblMyUnidade.Text = "kNm"
+        '
+        'lblMz
+        '
+        Me.lblMz.Location = New System.Drawing.Point(10, 53)
+        Me.lblMz.Name = "lblMz"
+        Me.lblMz.Size = New System.Drawing.Size(110, 18)
+        Me.lblMz.Text = "Mz,fi,Ed"
         '
         'txtMzFiEd
         '
-        Me.txtMzFiEd.Location = New System.Drawing.Point(10, 270)
+        Me.txtMzFiEd.Location = New System.Drawing.Point(125, 50)
         Me.txtMzFiEd.Name = "txtMzFiEd"
-        Me.txtMzFiEd.Size = New System.Drawing.Size(160, 22)
+        Me.txtMzFiEd.Size = New System.Drawing.Size(80, 20)
+        '
+        'lblMzUnidade
+        '
+        Me.lblMzUnidade.Location = New System.Drawing.Point(210, 53)
+        Me.lblMzUnidade.Name = "lblMzUnidade"
+        Me.lblMzUnidade.Size = New System.Drawing.Size(36, 18)
+        Me.lblMzUnidade.Text = "kNm"
         '
         'calc_BIFlexão
         '
-        Me.ClientSize = New System.Drawing.Size(360, 306)
-        Me.Controls.Add(Me.Combo1)
-        Me.Controls.Add(Me.Combo2)
-        Me.Controls.Add(Me.Combo3)
-        Me.Controls.Add(Me.RadioButton1)
-        Me.Controls.Add(Me.RadioButton2)
-        Me.Controls.Add(Me.RadioButton3)
-        Me.Controls.Add(Me.RadioButton4)
-        Me.Controls.Add(Me.TextBox4)
-        Me.Controls.Add(Me.TextBox5)
-        Me.Controls.Add(Me.txtMyFiEd)
-        Me.Controls.Add(Me.txtMzFiEd)
+        Me.Controls.Add(Me.fraEsforços)
         Me.Name = "calc_BIFlexão"
-        Me.Text = "calc_BIFlexão"
+        Me.Text = "Bi-axial bending"
+        Me.fraEsforços.ResumeLayout(False)
+        Me.fraEsforços.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
 
-    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
-    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents fraEsforços As System.Windows.Forms.GroupBox
+    Friend WithEvents lblMy As System.Windows.Forms.Label
     Friend WithEvents txtMyFiEd As System.Windows.Forms.TextBox
+    Friend WithEvents lblMyUnidade As System.Windows.Forms.Label
+    Friend WithEvents lblMz As System.Windows.Forms.Label
     Friend WithEvents txtMzFiEd As System.Windows.Forms.TextBox
+    Friend WithEvents lblMzUnidade As System.Windows.Forms.Label
 End Class

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class calc_FlexãoTracção
-    Inherits frmSecçãoAço
+    Inherits frmFlexãoDesviada
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,134 +22,114 @@ Partial Class calc_FlexãoTracção
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.Combo1 = New System.Windows.Forms.ComboBox
-        Me.Combo2 = New System.Windows.Forms.ComboBox
-        Me.Combo3 = New System.Windows.Forms.ComboBox
+        Me.fraEsforços = New System.Windows.Forms.GroupBox
         Me.Label3 = New System.Windows.Forms.Label
-        Me.RadioButton1 = New System.Windows.Forms.RadioButton
-        Me.RadioButton2 = New System.Windows.Forms.RadioButton
-        Me.RadioButton3 = New System.Windows.Forms.RadioButton
-        Me.RadioButton4 = New System.Windows.Forms.RadioButton
         Me.TextBox1 = New System.Windows.Forms.TextBox
+        Me.lblNUnidade = New System.Windows.Forms.Label
+        Me.lblMy = New System.Windows.Forms.Label
         Me.TextBox2 = New System.Windows.Forms.TextBox
+        Me.lblMyUnidade = New System.Windows.Forms.Label
+        Me.lblMz = New System.Windows.Forms.Label
         Me.TextBox3 = New System.Windows.Forms.TextBox
-        Me.TextBox4 = New System.Windows.Forms.TextBox
-        Me.TextBox5 = New System.Windows.Forms.TextBox
+        Me.lblMzUnidade = New System.Windows.Forms.Label
+        Me.fraEsforços.SuspendLayout()
         Me.SuspendLayout()
         '
-        'Combo1
+        'fraEsforços
         '
-        Me.Combo1.Location = New System.Drawing.Point(10, 10)
-        Me.Combo1.Name = "Combo1"
-        Me.Combo1.Size = New System.Drawing.Size(160, 22)
-        '
-        'Combo2
-        '
-        Me.Combo2.Location = New System.Drawing.Point(10, 36)
-        Me.Combo2.Name = "Combo2"
-        Me.Combo2.Size = New System.Drawing.Size(160, 22)
-        '
-        'Combo3
-        '
-        Me.Combo3.Location = New System.Drawing.Point(10, 62)
-        Me.Combo3.Name = "Combo3"
-        Me.Combo3.Size = New System.Drawing.Size(160, 22)
+        Me.fraEsforços.Controls.Add(Me.Label3)
+        Me.fraEsforços.Controls.Add(Me.TextBox1)
+        Me.fraEsforços.Controls.Add(Me.lblNUnidade)
+        Me.fraEsforços.Controls.Add(Me.lblMy)
+        Me.fraEsforços.Controls.Add(Me.TextBox2)
+        Me.fraEsforços.Controls.Add(Me.lblMyUnidade)
+        Me.fraEsforços.Controls.Add(Me.lblMz)
+        Me.fraEsforços.Controls.Add(Me.TextBox3)
+        Me.fraEsforços.Controls.Add(Me.lblMzUnidade)
+        Me.fraEsforços.Location = New System.Drawing.Point(292, 32)
+        Me.fraEsforços.Name = "fraEsforços"
+        Me.fraEsforços.Size = New System.Drawing.Size(256, 112)
+        Me.fraEsforços.Text = "Design values in fire situation"
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(10, 88)
+        Me.Label3.Location = New System.Drawing.Point(10, 25)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(160, 22)
-        Me.Label3.Text = "Label3"
-        '
-        'RadioButton1
-        '
-        Me.RadioButton1.Location = New System.Drawing.Point(10, 114)
-        Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(160, 22)
-        Me.RadioButton1.Text = "RadioButton1"
-        '
-        'RadioButton2
-        '
-        Me.RadioButton2.Location = New System.Drawing.Point(10, 140)
-        Me.RadioButton2.Name = "RadioButton2"
-        Me.RadioButton2.Size = New System.Drawing.Size(160, 22)
-        Me.RadioButton2.Text = "RadioButton2"
-        '
-        'RadioButton3
-        '
-        Me.RadioButton3.Location = New System.Drawing.Point(10, 166)
-        Me.RadioButton3.Name = "RadioButton3"
-        Me.RadioButton3.Size = New System.Drawing.Size(160, 22)
-        Me.RadioButton3.Text = "RadioButton3"
-        '
-        'RadioButton4
-        '
-        Me.RadioButton4.Location = New System.Drawing.Point(10, 192)
-        Me.RadioButton4.Name = "RadioButton4"
-        Me.RadioButton4.Size = New System.Drawing.Size(160, 22)
-        Me.RadioButton4.Text = "RadioButton4"
+        Me.Label3.Size = New System.Drawing.Size(110, 18)
+        Me.Label3.Text = "Tension force"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(10, 218)
+        Me.TextBox1.Location = New System.Drawing.Point(125, 22)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(160, 22)
+        Me.TextBox1.Size = New System.Drawing.Size(80, 20)
+        '
+        'lblNUnidade
+        '
+        Me.lblNUnidade.Location = New System.Drawing.Point(210, 25)
+        Me.lblNUnidade.Name = "lblNUnidade"
+        Me.lblNUnidade.Size = New System.Drawing.Size(36, 18)
+        Me.lblNUnidade.Text = "kN"
+        '
+        'lblMy
+        '
+        Me.lblMy.Location = New System.Drawing.Point(10, 53)
+        Me.lblMy.Name = "lblMy"
+        Me.lblMy.Size = New System.Drawing.Size(110, 18)
+        Me.lblMy.Text = "My,fi,Ed"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(10, 244)
+        Me.TextBox2.Location = New System.Drawing.Point(125, 50)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(160, 22)
+        Me.TextBox2.Size = New System.Drawing.Size(80, 20)
+        '
+        'lblMyUnidade
+        '
+        Me.lblMyUnidade.Location = New System.Drawing.Point(210, 53)
+        Me.lblMyUnidade.Name = "lblMyUnidade"
+        Me.lblMyUnidade.Size = New System.Drawing.Size(36, 18)
+        Me.lblMyUnidade.Text = "kNm"
+        '
+        'lblMz
+        '
+        Me.lblMz.Location = New System.Drawing.Point(10, 81)
+        Me.lblMz.Name = "lblMz"
+        Me.lblMz.Size = New System.Drawing.Size(110, 18)
+        Me.lblMz.Text = "Mz,fi,Ed"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(10, 270)
+        Me.TextBox3.Location = New System.Drawing.Point(125, 78)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(160, 22)
+        Me.TextBox3.Size = New System.Drawing.Size(80, 20)
         '
-        'TextBox4
+        'lblMzUnidade
         '
-        Me.TextBox4.Location = New System.Drawing.Point(10, 296)
-        Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(160, 22)
-        '
-        'TextBox5
-        '
-        Me.TextBox5.Location = New System.Drawing.Point(10, 322)
-        Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(160, 22)
+        Me.lblMzUnidade.Location = New System.Drawing.Point(210, 81)
+        Me.lblMzUnidade.Name = "lblMzUnidade"
+        Me.lblMzUnidade.Size = New System.Drawing.Size(36, 18)
+        Me.lblMzUnidade.Text = "kNm"
         '
         'calc_FlexãoTracção
         '
-        Me.ClientSize = New System.Drawing.Size(360, 358)
-        Me.Controls.Add(Me.Combo1)
-        Me.Controls.Add(Me.Combo2)
-        Me.Controls.Add(Me.Combo3)
-        Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.RadioButton1)
-        Me.Controls.Add(Me.RadioButton2)
-        Me.Controls.Add(Me.RadioButton3)
-        Me.Controls.Add(Me.RadioButton4)
-        Me.Controls.Add(Me.TextBox1)
-        Me.Controls.Add(Me.TextBox2)
-        Me.Controls.Add(Me.TextBox3)
-        Me.Controls.Add(Me.TextBox4)
-        Me.Controls.Add(Me.TextBox5)
+        Me.Controls.Add(Me.fraEsforços)
         Me.Name = "calc_FlexãoTracção"
-        Me.Text = "calc_FlexãoTracção"
+        Me.Text = "Bi-axial bending and axial force"
+        Me.fraEsforços.ResumeLayout(False)
+        Me.fraEsforços.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
 
+    Friend WithEvents fraEsforços As System.Windows.Forms.GroupBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblNUnidade As System.Windows.Forms.Label
+    Friend WithEvents lblMy As System.Windows.Forms.Label
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMyUnidade As System.Windows.Forms.Label
+    Friend WithEvents lblMz As System.Windows.Forms.Label
     Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMzUnidade As System.Windows.Forms.Label
 End Class
