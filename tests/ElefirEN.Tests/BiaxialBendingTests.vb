@@ -31,7 +31,7 @@ Public Class BiaxialBendingTests
         Dim calc As frmFlexãoDesviada = If(_Geral.opção10b, CType(MyProject.Forms.calc_BIFlexão, frmFlexãoDesviada), MyProject.Forms.calc_FlexãoTracção)
         Assert.True(calc.Visible)
         calc.Combo1.Text = "HE"
-        calc.Combo2.Text = "HE 140 B"
+        Perfil(calc, "HE 140 B")
         Dim caixas = If(_Geral.opção10b, {MyProject.Forms.calc_BIFlexão.txtMyFiEd, MyProject.Forms.calc_BIFlexão.txtMzFiEd},
                         {MyProject.Forms.calc_FlexãoTracção.TextBox1, MyProject.Forms.calc_FlexãoTracção.TextBox2, MyProject.Forms.calc_FlexãoTracção.TextBox3})
         For i As Integer = 0 To caixas.Length - 1
@@ -39,6 +39,10 @@ Public Class BiaxialBendingTests
         Next
         Return calc
     End Function
+
+    Private Shared Sub Perfil(ByVal calc As frmFlexãoDesviada, ByVal nome As String)
+        calc.Combo2.SelectedItem = calc.Combo2.Items.Cast(Of String)().First(Function(s) s.StartsWith(nome))
+    End Sub
 
     <Fact>
     Public Sub BiaxialBendingAtATemperatureIsCheckedReportedGoesBackAndRestarts()
@@ -133,9 +137,9 @@ Public Class BiaxialBendingTests
                                     Assert.False(MyProject.Forms.resFlexãoTracção.Visible)
                                     Assert.Contains(esperado, _Geral.mensagem)
                                 End Sub
-                   calc.Combo2.Text = "HE 160 B"
+                   Perfil(calc, "HE 160 B")
                    tentar("Only HEB 140")
-                   calc.Combo2.Text = "HE 140 B"
+                   Perfil(calc, "HE 140 B")
                    calc.RadioButton3.Checked = True
                    tentar("Please enter a temperature!")
                    MyProject.Forms.calc_FlexãoTracção.TextBox2.Text = "60"
