@@ -22,250 +22,357 @@ Partial Class ResultadosMec
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.Label1 = New System.Windows.Forms.Label
-        Me.Label2 = New System.Windows.Forms.Label
-        Me.Label5 = New System.Windows.Forms.Label
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ReportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Label6 = New System.Windows.Forms.Label
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.lblCriticalTemperatureResult1 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.Label14 = New System.Windows.Forms.Label
+        Me.Label2 = New System.Windows.Forms.Label
         Me.Label9 = New System.Windows.Forms.Label
+        Me.Label5 = New System.Windows.Forms.Label
         Me.Label10 = New System.Windows.Forms.Label
         Me.Label11 = New System.Windows.Forms.Label
-        Me.Label13 = New System.Windows.Forms.Label
-        Me.Label14 = New System.Windows.Forms.Label
-        Me.Label15 = New System.Windows.Forms.Label
-        Me.Label16 = New System.Windows.Forms.Label
-        Me.Label18 = New System.Windows.Forms.Label
-        Me.Panel1 = New System.Windows.Forms.Panel
-        Me.abcabc = New System.Windows.Forms.Label
-        Me.aquiiii = New System.Windows.Forms.Label
-        Me.gggg = New System.Windows.Forms.Label
         Me.hahaha = New System.Windows.Forms.Label
-        Me.lblCriticalTemperature = New System.Windows.Forms.Label
-        Me.lblCriticalTemperatureResult1 = New System.Windows.Forms.Label
-        Me.lblCriticalTemperatureResult2 = New System.Windows.Forms.Label
-        Me.lblCrossSection = New System.Windows.Forms.Label
+        Me.gggg = New System.Windows.Forms.Label
         Me.lblMom1 = New System.Windows.Forms.Label
-        Me.lblMomSignal = New System.Windows.Forms.Label
         Me.lblMomfiEd = New System.Windows.Forms.Label
+        Me.lblMomSignal = New System.Windows.Forms.Label
         Me.lblMomfiRd = New System.Windows.Forms.Label
         Me.lblResistanceElement = New System.Windows.Forms.Label
+        Me.abcabc = New System.Windows.Forms.Label
+        Me.Label13 = New System.Windows.Forms.Label
+        Me.lblCrossSection = New System.Windows.Forms.Label
+        Me.lblCriticalTemperatureResult2 = New System.Windows.Forms.Label
+        Me.lblCriticalTemperature = New System.Windows.Forms.Label
+        Me.Label15 = New System.Windows.Forms.Label
+        Me.Label16 = New System.Windows.Forms.Label
+        Me.aquiiii = New System.Windows.Forms.Label
+        Me.Label18 = New System.Windows.Forms.Label
+        Me.Button2 = New System.Windows.Forms.Button
+        Me.Button3 = New System.Windows.Forms.Button
+        Me.Button4 = New System.Windows.Forms.Button
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.MenuStrip1.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
-        'Label1
+        'MenuStrip1
         '
-        Me.Label1.Location = New System.Drawing.Point(10, 10)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(160, 22)
-        Me.Label1.Text = "Label1"
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(500, 24)
         '
-        'Label2
+        'FileToolStripMenuItem
         '
-        Me.Label2.Location = New System.Drawing.Point(10, 36)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(160, 22)
-        Me.Label2.Text = "Label2"
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ReportToolStripMenuItem, Me.ToolStripMenuItem1, Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Text = "&File"
         '
-        'Label5
+        'ReportToolStripMenuItem
         '
-        Me.Label5.Location = New System.Drawing.Point(10, 62)
-        Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(160, 22)
-        Me.Label5.Text = "Label5"
+        Me.ReportToolStripMenuItem.Name = "ReportToolStripMenuItem"
+        Me.ReportToolStripMenuItem.Text = "&Report..."
+        '
+        'ToolStripMenuItem1
+        '
+        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = "&New"
+        '
+        'ExitToolStripMenuItem
+        '
+        Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
+        Me.ExitToolStripMenuItem.Text = "E&xit"
+        '
+        'HelpToolStripMenuItem
+        '
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem})
+        Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
+        Me.HelpToolStripMenuItem.Text = "&Help"
+        '
+        'AboutToolStripMenuItem
+        '
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        Me.AboutToolStripMenuItem.Text = "&About..."
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(10, 88)
+        Me.Label6.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
+        Me.Label6.Location = New System.Drawing.Point(12, 32)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(160, 22)
-        Me.Label6.Text = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(476, 20)
         '
-        'Label9
+        'GroupBox1
         '
-        Me.Label9.Location = New System.Drawing.Point(10, 114)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(160, 22)
-        Me.Label9.Text = "Label9"
-        '
-        'Label10
-        '
-        Me.Label10.Location = New System.Drawing.Point(10, 140)
-        Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(160, 22)
-        Me.Label10.Text = "Label10"
-        '
-        'Label11
-        '
-        Me.Label11.Location = New System.Drawing.Point(10, 166)
-        Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(160, 22)
-        Me.Label11.Text = "Label11"
-        '
-        'Label13
-        '
-        Me.Label13.Location = New System.Drawing.Point(10, 192)
-        Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(160, 22)
-        Me.Label13.Text = "Label13"
-        '
-        'Label14
-        '
-        Me.Label14.Location = New System.Drawing.Point(10, 218)
-        Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(160, 22)
-        Me.Label14.Text = "Label14"
-        '
-        'Label15
-        '
-        Me.Label15.Location = New System.Drawing.Point(10, 244)
-        Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(160, 22)
-        Me.Label15.Text = "Label15"
-        '
-        'Label16
-        '
-        Me.Label16.Location = New System.Drawing.Point(10, 270)
-        Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(160, 22)
-        Me.Label16.Text = "Label16"
-        '
-        'Label18
-        '
-        Me.Label18.Location = New System.Drawing.Point(10, 296)
-        Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(160, 22)
-        Me.Label18.Text = "Label18"
+        Me.GroupBox1.Controls.Add(Me.Panel1)
+        Me.GroupBox1.Location = New System.Drawing.Point(12, 56)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(476, 212)
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Results"
         '
         'Panel1
         '
-        Me.Panel1.Location = New System.Drawing.Point(10, 322)
+        Me.Panel1.Controls.Add(Me.lblCriticalTemperatureResult1)
+        Me.Panel1.Controls.Add(Me.Label14)
+        Me.Panel1.Controls.Add(Me.Label1)
+        Me.Panel1.Controls.Add(Me.Label2)
+        Me.Panel1.Controls.Add(Me.Label9)
+        Me.Panel1.Controls.Add(Me.Label5)
+        Me.Panel1.Controls.Add(Me.Label10)
+        Me.Panel1.Controls.Add(Me.Label11)
+        Me.Panel1.Controls.Add(Me.hahaha)
+        Me.Panel1.Controls.Add(Me.gggg)
+        Me.Panel1.Controls.Add(Me.lblMom1)
+        Me.Panel1.Controls.Add(Me.lblMomfiEd)
+        Me.Panel1.Controls.Add(Me.lblMomSignal)
+        Me.Panel1.Controls.Add(Me.lblMomfiRd)
+        Me.Panel1.Controls.Add(Me.lblResistanceElement)
+        Me.Panel1.Controls.Add(Me.abcabc)
+        Me.Panel1.Controls.Add(Me.Label13)
+        Me.Panel1.Controls.Add(Me.lblCrossSection)
+        Me.Panel1.Controls.Add(Me.lblCriticalTemperatureResult2)
+        Me.Panel1.Controls.Add(Me.lblCriticalTemperature)
+        Me.Panel1.Controls.Add(Me.Label15)
+        Me.Panel1.Controls.Add(Me.Label16)
+        Me.Panel1.Controls.Add(Me.aquiiii)
+        Me.Panel1.Controls.Add(Me.Label18)
+        Me.Panel1.Location = New System.Drawing.Point(0, 16)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(160, 22)
-        '
-        'abcabc
-        '
-        Me.abcabc.Location = New System.Drawing.Point(10, 348)
-        Me.abcabc.Name = "abcabc"
-        Me.abcabc.Size = New System.Drawing.Size(160, 22)
-        Me.abcabc.Text = "abcabc"
-        '
-        'aquiiii
-        '
-        Me.aquiiii.Location = New System.Drawing.Point(10, 374)
-        Me.aquiiii.Name = "aquiiii"
-        Me.aquiiii.Size = New System.Drawing.Size(160, 22)
-        Me.aquiiii.Text = "aquiiii"
-        '
-        'gggg
-        '
-        Me.gggg.Location = New System.Drawing.Point(10, 400)
-        Me.gggg.Name = "gggg"
-        Me.gggg.Size = New System.Drawing.Size(160, 22)
-        Me.gggg.Text = "gggg"
-        '
-        'hahaha
-        '
-        Me.hahaha.Location = New System.Drawing.Point(10, 426)
-        Me.hahaha.Name = "hahaha"
-        Me.hahaha.Size = New System.Drawing.Size(160, 22)
-        Me.hahaha.Text = "hahaha"
-        '
-        'lblCriticalTemperature
-        '
-        Me.lblCriticalTemperature.Location = New System.Drawing.Point(10, 452)
-        Me.lblCriticalTemperature.Name = "lblCriticalTemperature"
-        Me.lblCriticalTemperature.Size = New System.Drawing.Size(160, 22)
-        Me.lblCriticalTemperature.Text = "lblCriticalTemperature"
+        Me.Panel1.Size = New System.Drawing.Size(474, 194)
         '
         'lblCriticalTemperatureResult1
         '
-        Me.lblCriticalTemperatureResult1.Location = New System.Drawing.Point(180, 10)
+        Me.lblCriticalTemperatureResult1.AutoSize = True
+        Me.lblCriticalTemperatureResult1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.lblCriticalTemperatureResult1.Location = New System.Drawing.Point(5, 8)
         Me.lblCriticalTemperatureResult1.Name = "lblCriticalTemperatureResult1"
-        Me.lblCriticalTemperatureResult1.Size = New System.Drawing.Size(160, 22)
-        Me.lblCriticalTemperatureResult1.Text = "lblCriticalTemperatureResult1"
         '
-        'lblCriticalTemperatureResult2
+        'Label1
         '
-        Me.lblCriticalTemperatureResult2.Location = New System.Drawing.Point(180, 36)
-        Me.lblCriticalTemperatureResult2.Name = "lblCriticalTemperatureResult2"
-        Me.lblCriticalTemperatureResult2.Size = New System.Drawing.Size(160, 22)
-        Me.lblCriticalTemperatureResult2.Text = "lblCriticalTemperatureResult2"
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.Label1.Location = New System.Drawing.Point(215, 8)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Visible = False
         '
-        'lblCrossSection
+        'Label14
         '
-        Me.lblCrossSection.Location = New System.Drawing.Point(180, 62)
-        Me.lblCrossSection.Name = "lblCrossSection"
-        Me.lblCrossSection.Size = New System.Drawing.Size(160, 22)
-        Me.lblCrossSection.Text = "lblCrossSection"
+        Me.Label14.AutoSize = True
+        Me.Label14.Font = New System.Drawing.Font("Arial", 6.0!)
+        Me.Label14.Location = New System.Drawing.Point(314, 13)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Text = "y,θ"
+        Me.Label14.Visible = False
+        '
+        'Label2
+        '
+        Me.Label2.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.Label2.Location = New System.Drawing.Point(5, 39)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(465, 18)
+        Me.Label2.Text = "The critical temperature is governed by the reduction of the modulus of elasticity."
+        Me.Label2.Visible = False
+        '
+        'Label9
+        '
+        Me.Label9.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.Label9.Location = New System.Drawing.Point(5, 65)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(465, 18)
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.Label5.Location = New System.Drawing.Point(5, 91)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Text = "Degree of utilisation at time t=0, μ0:"
+        Me.Label5.Visible = False
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.Label10.Location = New System.Drawing.Point(205, 91)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Visible = False
+        '
+        'Label11
+        '
+        Me.Label11.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.Label11.Location = New System.Drawing.Point(5, 117)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(465, 18)
+        '
+        'hahaha
+        '
+        Me.hahaha.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.hahaha.Location = New System.Drawing.Point(5, 143)
+        Me.hahaha.Name = "hahaha"
+        Me.hahaha.Size = New System.Drawing.Size(465, 18)
+        Me.hahaha.Visible = False
+        '
+        'gggg
+        '
+        Me.gggg.Font = New System.Drawing.Font("Arial", 8.25!)
+        Me.gggg.Location = New System.Drawing.Point(5, 169)
+        Me.gggg.Name = "gggg"
+        Me.gggg.Size = New System.Drawing.Size(465, 18)
+        Me.gggg.Visible = False
         '
         'lblMom1
         '
-        Me.lblMom1.Location = New System.Drawing.Point(180, 88)
+        Me.lblMom1.AutoSize = True
+        Me.lblMom1.Location = New System.Drawing.Point(5, 143)
         Me.lblMom1.Name = "lblMom1"
-        Me.lblMom1.Size = New System.Drawing.Size(160, 22)
-        Me.lblMom1.Text = "lblMom1"
-        '
-        'lblMomSignal
-        '
-        Me.lblMomSignal.Location = New System.Drawing.Point(180, 114)
-        Me.lblMomSignal.Name = "lblMomSignal"
-        Me.lblMomSignal.Size = New System.Drawing.Size(160, 22)
-        Me.lblMomSignal.Text = "lblMomSignal"
+        Me.lblMom1.Text = "Design moment:"
+        Me.lblMom1.Visible = False
         '
         'lblMomfiEd
         '
-        Me.lblMomfiEd.Location = New System.Drawing.Point(180, 140)
+        Me.lblMomfiEd.AutoSize = True
+        Me.lblMomfiEd.Location = New System.Drawing.Point(140, 143)
         Me.lblMomfiEd.Name = "lblMomfiEd"
-        Me.lblMomfiEd.Size = New System.Drawing.Size(160, 22)
-        Me.lblMomfiEd.Text = "lblMomfiEd"
+        Me.lblMomfiEd.Visible = False
+        '
+        'lblMomSignal
+        '
+        Me.lblMomSignal.AutoSize = True
+        Me.lblMomSignal.Location = New System.Drawing.Point(230, 143)
+        Me.lblMomSignal.Name = "lblMomSignal"
+        Me.lblMomSignal.Visible = False
         '
         'lblMomfiRd
         '
-        Me.lblMomfiRd.Location = New System.Drawing.Point(180, 166)
+        Me.lblMomfiRd.AutoSize = True
+        Me.lblMomfiRd.Location = New System.Drawing.Point(250, 143)
         Me.lblMomfiRd.Name = "lblMomfiRd"
-        Me.lblMomfiRd.Size = New System.Drawing.Size(160, 22)
-        Me.lblMomfiRd.Text = "lblMomfiRd"
+        Me.lblMomfiRd.Visible = False
         '
         'lblResistanceElement
         '
-        Me.lblResistanceElement.Location = New System.Drawing.Point(180, 192)
         Me.lblResistanceElement.Name = "lblResistanceElement"
-        Me.lblResistanceElement.Size = New System.Drawing.Size(160, 22)
-        Me.lblResistanceElement.Text = "lblResistanceElement"
+        Me.lblResistanceElement.Visible = False
+        '
+        'abcabc
+        '
+        Me.abcabc.Name = "abcabc"
+        Me.abcabc.Visible = False
+        '
+        'Label13
+        '
+        Me.Label13.Name = "Label13"
+        Me.Label13.Visible = False
+        '
+        'lblCrossSection
+        '
+        Me.lblCrossSection.Name = "lblCrossSection"
+        Me.lblCrossSection.Visible = False
+        '
+        'lblCriticalTemperatureResult2
+        '
+        Me.lblCriticalTemperatureResult2.Name = "lblCriticalTemperatureResult2"
+        Me.lblCriticalTemperatureResult2.Visible = False
+        '
+        'lblCriticalTemperature
+        '
+        Me.lblCriticalTemperature.Name = "lblCriticalTemperature"
+        Me.lblCriticalTemperature.Visible = False
+        '
+        'Label15
+        '
+        Me.Label15.Name = "Label15"
+        Me.Label15.Visible = False
+        '
+        'Label16
+        '
+        Me.Label16.Name = "Label16"
+        Me.Label16.Visible = False
+        '
+        'aquiiii
+        '
+        Me.aquiiii.Name = "aquiiii"
+        Me.aquiiii.Visible = False
+        '
+        'Label18
+        '
+        Me.Label18.Name = "Label18"
+        Me.Label18.Visible = False
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(12, 280)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(100, 30)
+        Me.Button2.TabIndex = 1
+        Me.Button2.Text = "<< Back"
+        '
+        'Button3
+        '
+        Me.Button3.Location = New System.Drawing.Point(128, 280)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(100, 30)
+        Me.Button3.TabIndex = 2
+        Me.Button3.Text = "New"
+        '
+        'Button4
+        '
+        Me.Button4.Location = New System.Drawing.Point(244, 280)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(100, 30)
+        Me.Button4.TabIndex = 3
+        Me.Button4.Text = "Exit"
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(388, 280)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(100, 30)
+        Me.Button1.TabIndex = 0
+        Me.Button1.Text = "Report"
         '
         'ResultadosMec
         '
-        Me.ClientSize = New System.Drawing.Size(360, 488)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Label5)
+        Me.ClientSize = New System.Drawing.Size(500, 322)
         Me.Controls.Add(Me.Label6)
-        Me.Controls.Add(Me.Label9)
-        Me.Controls.Add(Me.Label10)
-        Me.Controls.Add(Me.Label11)
-        Me.Controls.Add(Me.Label13)
-        Me.Controls.Add(Me.Label14)
-        Me.Controls.Add(Me.Label15)
-        Me.Controls.Add(Me.Label16)
-        Me.Controls.Add(Me.Label18)
-        Me.Controls.Add(Me.Panel1)
-        Me.Controls.Add(Me.abcabc)
-        Me.Controls.Add(Me.aquiiii)
-        Me.Controls.Add(Me.gggg)
-        Me.Controls.Add(Me.hahaha)
-        Me.Controls.Add(Me.lblCriticalTemperature)
-        Me.Controls.Add(Me.lblCriticalTemperatureResult1)
-        Me.Controls.Add(Me.lblCriticalTemperatureResult2)
-        Me.Controls.Add(Me.lblCrossSection)
-        Me.Controls.Add(Me.lblMom1)
-        Me.Controls.Add(Me.lblMomSignal)
-        Me.Controls.Add(Me.lblMomfiEd)
-        Me.Controls.Add(Me.lblMomfiRd)
-        Me.Controls.Add(Me.lblResistanceElement)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Button3)
+        Me.Controls.Add(Me.Button4)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.MaximizeBox = False
         Me.Name = "ResultadosMec"
-        Me.Text = "ResultadosMec"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Results"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
 
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
@@ -292,4 +399,8 @@ Partial Class ResultadosMec
     Friend WithEvents lblMomfiEd As System.Windows.Forms.Label
     Friend WithEvents lblMomfiRd As System.Windows.Forms.Label
     Friend WithEvents lblResistanceElement As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
 End Class

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class calc_EsforçoTransverso
-    Inherits frmSecçãoAço
+    Inherits frmVerificaçãoSimples
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,135 +22,77 @@ Partial Class calc_EsforçoTransverso
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.Combo1 = New System.Windows.Forms.ComboBox
-        Me.Combo2 = New System.Windows.Forms.ComboBox
-        Me.Combo3 = New System.Windows.Forms.ComboBox
-        Me.Option1 = New System.Windows.Forms.RadioButton
-        Me.Option2 = New System.Windows.Forms.RadioButton
-        Me.Option3 = New System.Windows.Forms.RadioButton
+        Me.RadioButton3 = New System.Windows.Forms.RadioButton
+        Me.TextBox1 = New System.Windows.Forms.TextBox
         Me.RadioButton1 = New System.Windows.Forms.RadioButton
         Me.RadioButton2 = New System.Windows.Forms.RadioButton
-        Me.RadioButton3 = New System.Windows.Forms.RadioButton
-        Me.Text1 = New System.Windows.Forms.TextBox
-        Me.Text2 = New System.Windows.Forms.TextBox
-        Me.Text3 = New System.Windows.Forms.TextBox
-        Me.TextBox1 = New System.Windows.Forms.TextBox
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
-        'Combo1
+        'GroupBox1
         '
-        Me.Combo1.Location = New System.Drawing.Point(10, 10)
-        Me.Combo1.Name = "Combo1"
-        Me.Combo1.Size = New System.Drawing.Size(160, 22)
-        '
-        'Combo2
-        '
-        Me.Combo2.Location = New System.Drawing.Point(10, 36)
-        Me.Combo2.Name = "Combo2"
-        Me.Combo2.Size = New System.Drawing.Size(160, 22)
-        '
-        'Combo3
-        '
-        Me.Combo3.Location = New System.Drawing.Point(10, 62)
-        Me.Combo3.Name = "Combo3"
-        Me.Combo3.Size = New System.Drawing.Size(160, 22)
-        '
-        'Option1
-        '
-        Me.Option1.Location = New System.Drawing.Point(10, 88)
-        Me.Option1.Name = "Option1"
-        Me.Option1.Size = New System.Drawing.Size(160, 22)
-        Me.Option1.Text = "Option1"
-        '
-        'Option2
-        '
-        Me.Option2.Location = New System.Drawing.Point(10, 114)
-        Me.Option2.Name = "Option2"
-        Me.Option2.Size = New System.Drawing.Size(160, 22)
-        Me.Option2.Text = "Option2"
-        '
-        'Option3
-        '
-        Me.Option3.Location = New System.Drawing.Point(10, 140)
-        Me.Option3.Name = "Option3"
-        Me.Option3.Size = New System.Drawing.Size(160, 22)
-        Me.Option3.Text = "Option3"
+        Me.GroupBox1.Controls.Add(Me.RadioButton1)
+        Me.GroupBox1.Controls.Add(Me.RadioButton2)
+        Me.GroupBox1.Location = New System.Drawing.Point(12, 148)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(440, 50)
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Shear direction"
         '
         'RadioButton1
         '
-        Me.RadioButton1.Location = New System.Drawing.Point(10, 166)
+        Me.RadioButton1.Location = New System.Drawing.Point(12, 18)
         Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(160, 22)
-        Me.RadioButton1.Text = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(200, 24)
+        Me.RadioButton1.TabIndex = 3
+        Me.RadioButton1.Text = "Shear parallel to the web"
         '
         'RadioButton2
         '
-        Me.RadioButton2.Location = New System.Drawing.Point(10, 192)
+        Me.RadioButton2.Location = New System.Drawing.Point(220, 18)
         Me.RadioButton2.Name = "RadioButton2"
-        Me.RadioButton2.Size = New System.Drawing.Size(160, 22)
-        Me.RadioButton2.Text = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(210, 24)
+        Me.RadioButton2.TabIndex = 4
+        Me.RadioButton2.Text = "Shear parallel to the flanges"
         '
         'RadioButton3
         '
-        Me.RadioButton3.Location = New System.Drawing.Point(10, 218)
+        Me.RadioButton3.Location = New System.Drawing.Point(12, 104)
         Me.RadioButton3.Name = "RadioButton3"
-        Me.RadioButton3.Size = New System.Drawing.Size(160, 22)
-        Me.RadioButton3.Text = "RadioButton3"
-        '
-        'Text1
-        '
-        Me.Text1.Location = New System.Drawing.Point(10, 244)
-        Me.Text1.Name = "Text1"
-        Me.Text1.Size = New System.Drawing.Size(160, 22)
-        '
-        'Text2
-        '
-        Me.Text2.Location = New System.Drawing.Point(10, 270)
-        Me.Text2.Name = "Text2"
-        Me.Text2.Size = New System.Drawing.Size(160, 22)
-        '
-        'Text3
-        '
-        Me.Text3.Location = New System.Drawing.Point(10, 296)
-        Me.Text3.Name = "Text3"
-        Me.Text3.Size = New System.Drawing.Size(160, 22)
+        Me.RadioButton3.Size = New System.Drawing.Size(255, 24)
+        Me.RadioButton3.TabIndex = 13
+        Me.RadioButton3.Text = "Fire resistance time for a given load"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(10, 322)
+        Me.TextBox1.Location = New System.Drawing.Point(66, 1)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(160, 22)
+        Me.TextBox1.Size = New System.Drawing.Size(64, 20)
+        Me.TextBox1.TabIndex = 14
+        Me.Frame2.Controls.Add(Me.RadioButton3)
+        Me.Panel4.Controls.Add(Me.TextBox1)
+        Me.Label4.Text = "V fi,Ed ="
+        Me.Label10.Text = "V fi,Ed ="
+        Me.Frame2.Location = New System.Drawing.Point(12, 206)
+        Me.Command3.Location = New System.Drawing.Point(352, 356)
+        Me.Command1.Location = New System.Drawing.Point(182, 356)
+        Me.Command2.Location = New System.Drawing.Point(12, 356)
         '
         'calc_EsforçoTransverso
         '
-        Me.ClientSize = New System.Drawing.Size(360, 358)
-        Me.Controls.Add(Me.Combo1)
-        Me.Controls.Add(Me.Combo2)
-        Me.Controls.Add(Me.Combo3)
-        Me.Controls.Add(Me.Option1)
-        Me.Controls.Add(Me.Option2)
-        Me.Controls.Add(Me.Option3)
-        Me.Controls.Add(Me.RadioButton1)
-        Me.Controls.Add(Me.RadioButton2)
-        Me.Controls.Add(Me.RadioButton3)
-        Me.Controls.Add(Me.Text1)
-        Me.Controls.Add(Me.Text2)
-        Me.Controls.Add(Me.Text3)
-        Me.Controls.Add(Me.TextBox1)
+        Me.ClientSize = New System.Drawing.Size(464, 398)
+        Me.Controls.Add(Me.GroupBox1)
         Me.Name = "calc_EsforçoTransverso"
-        Me.Text = "calc_EsforçoTransverso"
+        Me.Text = "Shear"
+        Me.GroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
 
-    Friend WithEvents Option1 As System.Windows.Forms.RadioButton
-    Friend WithEvents Option2 As System.Windows.Forms.RadioButton
-    Friend WithEvents Option3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
-    Friend WithEvents Text1 As System.Windows.Forms.TextBox
-    Friend WithEvents Text2 As System.Windows.Forms.TextBox
-    Friend WithEvents Text3 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
 End Class

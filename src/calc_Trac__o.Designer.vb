@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class calc_Tracção
-    Inherits frmSecçãoAço
+    Inherits frmVerificaçãoSimples
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,115 +22,40 @@ Partial Class calc_Tracção
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.Combo1 = New System.Windows.Forms.ComboBox
-        Me.Combo2 = New System.Windows.Forms.ComboBox
-        Me.Combo3 = New System.Windows.Forms.ComboBox
-        Me.Option1 = New System.Windows.Forms.RadioButton
-        Me.Option2 = New System.Windows.Forms.RadioButton
-        Me.Option3 = New System.Windows.Forms.RadioButton
         Me.Option4 = New System.Windows.Forms.RadioButton
-        Me.Text1 = New System.Windows.Forms.TextBox
-        Me.Text2 = New System.Windows.Forms.TextBox
-        Me.Text3 = New System.Windows.Forms.TextBox
         Me.TextBox1 = New System.Windows.Forms.TextBox
         Me.SuspendLayout()
         '
-        'Combo1
-        '
-        Me.Combo1.Location = New System.Drawing.Point(10, 10)
-        Me.Combo1.Name = "Combo1"
-        Me.Combo1.Size = New System.Drawing.Size(160, 22)
-        '
-        'Combo2
-        '
-        Me.Combo2.Location = New System.Drawing.Point(10, 36)
-        Me.Combo2.Name = "Combo2"
-        Me.Combo2.Size = New System.Drawing.Size(160, 22)
-        '
-        'Combo3
-        '
-        Me.Combo3.Location = New System.Drawing.Point(10, 62)
-        Me.Combo3.Name = "Combo3"
-        Me.Combo3.Size = New System.Drawing.Size(160, 22)
-        '
-        'Option1
-        '
-        Me.Option1.Location = New System.Drawing.Point(10, 88)
-        Me.Option1.Name = "Option1"
-        Me.Option1.Size = New System.Drawing.Size(160, 22)
-        Me.Option1.Text = "Option1"
-        '
-        'Option2
-        '
-        Me.Option2.Location = New System.Drawing.Point(10, 114)
-        Me.Option2.Name = "Option2"
-        Me.Option2.Size = New System.Drawing.Size(160, 22)
-        Me.Option2.Text = "Option2"
-        '
-        'Option3
-        '
-        Me.Option3.Location = New System.Drawing.Point(10, 140)
-        Me.Option3.Name = "Option3"
-        Me.Option3.Size = New System.Drawing.Size(160, 22)
-        Me.Option3.Text = "Option3"
-        '
         'Option4
         '
-        Me.Option4.Location = New System.Drawing.Point(10, 166)
+        Me.Option4.Location = New System.Drawing.Point(12, 104)
         Me.Option4.Name = "Option4"
-        Me.Option4.Size = New System.Drawing.Size(160, 22)
-        Me.Option4.Text = "Option4"
-        '
-        'Text1
-        '
-        Me.Text1.Location = New System.Drawing.Point(10, 192)
-        Me.Text1.Name = "Text1"
-        Me.Text1.Size = New System.Drawing.Size(160, 22)
-        '
-        'Text2
-        '
-        Me.Text2.Location = New System.Drawing.Point(10, 218)
-        Me.Text2.Name = "Text2"
-        Me.Text2.Size = New System.Drawing.Size(160, 22)
-        '
-        'Text3
-        '
-        Me.Text3.Location = New System.Drawing.Point(10, 244)
-        Me.Text3.Name = "Text3"
-        Me.Text3.Size = New System.Drawing.Size(160, 22)
+        Me.Option4.Size = New System.Drawing.Size(255, 24)
+        Me.Option4.TabIndex = 13
+        Me.Option4.Text = "Fire resistance time for a given load"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(10, 270)
+        Me.TextBox1.Location = New System.Drawing.Point(66, 1)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(160, 22)
+        Me.TextBox1.Size = New System.Drawing.Size(64, 20)
+        Me.TextBox1.TabIndex = 14
+        Me.Frame2.Controls.Add(Me.Option4)
+        Me.Panel4.Controls.Add(Me.TextBox1)
+        Me.Frame2.Location = New System.Drawing.Point(12, 148)
+        Me.Command3.Location = New System.Drawing.Point(352, 298)
+        Me.Command1.Location = New System.Drawing.Point(182, 298)
+        Me.Command2.Location = New System.Drawing.Point(12, 298)
         '
         'calc_Tracção
         '
-        Me.ClientSize = New System.Drawing.Size(360, 306)
-        Me.Controls.Add(Me.Combo1)
-        Me.Controls.Add(Me.Combo2)
-        Me.Controls.Add(Me.Combo3)
-        Me.Controls.Add(Me.Option1)
-        Me.Controls.Add(Me.Option2)
-        Me.Controls.Add(Me.Option3)
-        Me.Controls.Add(Me.Option4)
-        Me.Controls.Add(Me.Text1)
-        Me.Controls.Add(Me.Text2)
-        Me.Controls.Add(Me.Text3)
-        Me.Controls.Add(Me.TextBox1)
+        Me.ClientSize = New System.Drawing.Size(464, 340)
         Me.Name = "calc_Tracção"
-        Me.Text = "calc_Tracção"
+        Me.Text = "Tension member"
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
 
-    Friend WithEvents Option1 As System.Windows.Forms.RadioButton
-    Friend WithEvents Option2 As System.Windows.Forms.RadioButton
-    Friend WithEvents Option3 As System.Windows.Forms.RadioButton
     Friend WithEvents Option4 As System.Windows.Forms.RadioButton
-    Friend WithEvents Text1 As System.Windows.Forms.TextBox
-    Friend WithEvents Text2 As System.Windows.Forms.TextBox
-    Friend WithEvents Text3 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
 End Class
