@@ -26,7 +26,7 @@ Partial Module _Relatório
                     value &= "\par " & .RadioButton1.Text & ": "
             End Select
             value &= "\par\par " & .Label9.Text & " V\dn3\fs15 fi,Ed\up0\fs18  = " & .TextBox2.Text & " kN"
-            value &= "\par\par " & .Label25.Text & " M\dn3\fs15 fi,Ed\up0\fs18  = " & .TextBox3.Text & " kN"
+            value &= "\par\par " & .Label25.Text & " M\dn3\fs15 fi,Ed\up0\fs18  = " & .TextBox3.Text & " kNm"
             value &= "\par\par{\ul " & .Frame1.Text & "}"
             value &= "\par " & .Label4.Text & ": k\dn3\fs15 1\up0\fs18  = " & .Label30.Text
             value &= "\par " & .Label5.Text & ": k\dn3\fs15 2\up0\fs18  = " & .Label31.Text

@@ -10,8 +10,8 @@ Public Class dlgFlexãoVCTipoAnálise
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        ' Only opção4 is cleared here. opção4b keeps whichever option was last selected.
         opção4 = False
+        opção4b = False
         Me.Close()
     End Sub
 

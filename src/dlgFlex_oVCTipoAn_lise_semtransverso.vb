@@ -10,8 +10,8 @@ Public Class dlgFlexãoVCTipoAnálise_semtransverso
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        ' Cancel clears only opção4. opção4c keeps the last selection.
         opção4 = False
+        opção4c = False
         Me.Close()
     End Sub
 
