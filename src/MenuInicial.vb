@@ -147,7 +147,7 @@ Friend Class MenuInicial
 
         ElseIf inicio = RadioButton4.Checked Then
             'FLEXÃO COMPOSTA SEM ESFORÇO TRANSVERSO
-            calc_FlexãoComposta.RadioButton2.Checked = True
+            calc_Flexão.optNO_LTB.Checked = True
             ' If the dialog is not confirmed with OK, nothing else happens and the menu stays
             ' visible.
             Dim res As DialogResult = dlgFlexãoVCTipoAnálise_semtransverso.ShowDialog()
@@ -209,8 +209,7 @@ Friend Class MenuInicial
 
 
         ElseIf inicio = RadioButton6.Checked Then
-            ' This sets an option on calc_Flexão, not on the form shown below.
-            calc_Flexão.optNO_LTB.Checked = True
+            calc_FlexãoComposta.RadioButton2.Checked = True
             _Geral.opção6 = True
             Me.Hide()
             calc_FlexãoComposta.txtBuckZ.Text = ""

@@ -91,7 +91,7 @@ Partial Module _Geral
             ' Only tipo 1 and 3 continue into calcEncLat, which replaces C1 and C2 but leaves C3.
             If tipo = 1 Or tipo = 3 Then
                 If opção4 Then
-                    calcEncLat(Val(calc_Flexão.Text4.Text / 10))
+                    calcEncLat(Val(calc_Flexão.Text4.Text) / 10)
                 Else
                     calcEncLat(Val(calc_FlexãoComposta.txtEncLatL.Text) / 10)
                 End If

@@ -224,6 +224,7 @@ Partial Public Class calc_Flexão
         ResultadosMec.Label11.Text = ""
         ResultadosMec.Label14.Visible = False
         ResultadosMec.Label1.Visible = False
+        ResultadosMec.gggg.Visible = False
 
         ' Label14 holds the subscript that sits in the gap left after "k" in Label1's text. That
         ' is why its position is set separately for each language.
@@ -326,7 +327,7 @@ Partial Public Class calc_Flexão
                         cExposiçãoC.BringToFront()
                     ElseIf perfil = "SHS" Or perfil = "RHS" Or (perfil = opçãoTemp And DefPerfil.RadioButton2.Checked = True) Then
                         cExposiçãoSR.Picture1.Image = My.Resources._4s_SR
-                        If opção5_3 Then cExposiçãoSR.Picture1.Image = My.Resources._4s_SR_fraco
+                        If opção5_1 Then cExposiçãoSR.Picture1.Image = My.Resources._4s_SR_fraco
                         ' Which exposure options are preset and enabled depends on the k1 option
                         ' chosen in k1k2.
                         If k1k2.ValorK1_1.Checked Then
@@ -362,7 +363,7 @@ Partial Public Class calc_Flexão
 
                     Else 'Exposição a 3 ou 4 faces
                         cExposiçãoIH.Picture1.Image = My.Resources._4s
-                        If opção5_3 Then cExposiçãoIH.Picture1.Image = My.Resources._4s_fraco
+                        If opção5_1 Then cExposiçãoIH.Picture1.Image = My.Resources._4s_fraco
                         If k1k2.ValorK1_1.Checked Then
                             cExposiçãoIH.Option1.Checked = True
                             cExposiçãoIH.Option2.Enabled = False

@@ -37,7 +37,7 @@ Partial Public Class calc_Flexão
     ''' Checks the inputs and the length between restraints. It then resets the lateral-buckling
     ''' dialog to its defaults, hides this form and shows that dialog without waiting.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butDefine.Click
 
         If CheckValues(False) = False Then
             Exit Sub
@@ -118,7 +118,7 @@ Partial Public Class calc_Flexão
     ''' Changing the LTB choice drops the defined load. With LTB, K1 and K2 show "?" until the
     ''' factors are defined again.
     ''' </summary>
-    Private Sub RadioButton12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optNO_LTB.CheckedChanged, optWith_LTB.CheckedChanged
         EncLat = False
         If optWith_LTB.Checked Then
             Label9.Enabled = True
@@ -153,7 +153,7 @@ Partial Public Class calc_Flexão
     ''' The dialog offers fewer correction-factor options for CHS sections, and for "Other" sections
     ''' when DefPerfil.RadioButton3 is checked.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         ' And binds tighter than Or, so this reads as CHS Or ((Other/Outro) And
         ' DefPerfil.RadioButton3). CHS always takes this branch, whatever DefPerfil holds.
@@ -174,7 +174,7 @@ Partial Public Class calc_Flexão
         k1k2.BringToFront()
     End Sub
 
-    Private Sub Text4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Text4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text4.TextChanged
         mensagem = ""
         If Not IsNumeric(sender.Text) And sender.Text <> "" And sender.text <> "." Then
             If My.Settings.UserLanguagePreference = "pt" Then
@@ -198,7 +198,7 @@ Partial Public Class calc_Flexão
         End If
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         ' This form is hidden while About is shown modally, then brought back.
         Me.Hide()
         About.ShowDialog()
@@ -206,11 +206,11 @@ Partial Public Class calc_Flexão
         Me.Focus()
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         sair()
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is always cancelled, so this form is never closed here. Only a user close goes
         ' on to sair(); any other close reason just leaves the form shown.
         e.Cancel = True
@@ -224,7 +224,7 @@ Partial Public Class calc_Flexão
         End If
     End Sub
 
-    Private Sub ComoCalcularATemperaturaCríticaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComoCalcularATemperaturaCríticaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComoCalcularATemperaturaCríticaToolStripMenuItem.Click
         Dim dlgTemperatura1 As New dlgTemperatura
         dlgTemperatura1.ShowDialog()
     End Sub

@@ -25,8 +25,14 @@ Partial Public Class calc_Flexão
             zg = -h * 0.1 / 2
         End If
 
-        TextBox1.Text = FormatarNum(C1, 3)
-        TextBox2.Text = FormatarNum(C2, 3)
+        ' With user-defined values (RadioButton3), Mcr follows the C1 and C2 typed in.
+        If RadioButton3.Checked Then
+            C1 = Val(TextBox1.Text)
+            C2 = Val(TextBox2.Text)
+        Else
+            TextBox1.Text = FormatarNum(C1, 3)
+            TextBox2.Text = FormatarNum(C2, 3)
+        End If
         TextBox3.Text = FormatarNum(C1 * 9.869604401089358 * _E_ * Inz / (k * Val(Text4.Text) / 10) ^ 2 * (((k / kw) ^ 2 * Iw / Inz + (((k * Val(Text4.Text)) / 10) ^ 2 * _E_ / 2.6 * It / (9.869604401089358 * _E_ * Inz)) + (C2 * zg) ^ 2) ^ 0.5 - C2 * zg), 3)
     End Sub
 

@@ -34,6 +34,8 @@ Partial Public Class calc_Flexão
                     ' P and L must be nonzero here. Worked numbers: b = 0, c = 0, P = 8, L = 6
                     ' gives (24)^2 / 16 = 36, the same as P*L^2/8.
                     M_2 = Abs(b + 1 / (2 * P) * ((c - b) / L + P * L / 2) ^ 2) ' Mm2
+                    ' As in encLateral, the span moment counts only when zero shear lies inside the span.
+                    If ((c - b) / L + P * L / 2) / P < 0 Or ((c - b) / L + P * L / 2) / P > L Then M_2 = 0
                     ' The value shown is the largest magnitude among the two end moments and the
                     ' span moment.
                     Text1.Text = FormatarNum(Max(Max(M_2, Abs(b)), Abs(c)), 3)
@@ -50,9 +52,10 @@ Partial Public Class calc_Flexão
                 ' value on screen.
                 If encLateral.ComboExperiencia.SelectedIndex = 0 Then Text1.Text = FormatarNum(P * L ^ 2 / 8, 3) 'CC1
                 If encLateral.ComboExperiencia.SelectedIndex = 2 Then Text1.Text = FormatarNum(P * L / 4, 3) 'CC2
-                If encLateral.ComboExperiencia.SelectedIndex = 4 Then Text1.Text = FormatarNum(P * L / 3, 3) 'CC4
+                If encLateral.ComboExperiencia.SelectedIndex = 4 Then Text1.Text = FormatarNum(P * L / 4, 3) 'CC4
 
             End If
+            TextBox4.Text = Text1.Text
 
 
         End If
@@ -156,11 +159,11 @@ Partial Public Class calc_Flexão
         Me.Height = 447
     End Sub
 
-    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
         sair()
     End Sub
 
-    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
         Navigation.MechanicalForm = Me
         Calcular(False)
     End Sub
