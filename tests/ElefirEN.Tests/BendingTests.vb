@@ -6,6 +6,14 @@ Imports Elefir_EN.My
 ''' and the class rules it rests on.
 ''' </summary>
 Public Class BendingTests
+    Implements IDisposable
+
+    ''' <summary>
+    ''' After each test, Restart: calc_Flexão back to no LTB, the first option and cleared boxes.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(Sub() _Geral.reiniciarTUDO())
+    End Sub
 
     ''' <summary>
     ''' Main menu, Bending, first choice of the analysis dialog: calc_Flexão with HE 140 B.
@@ -14,6 +22,10 @@ Public Class BendingTests
         ' The splash's Load sets the data folder and, unregistered, the demo mode.
         If _Geral.dir_Renamed = "" Then MyProject.Forms.Splash.Show()
         Assert.True(_Geral.demo)
+        ' The partial factors as saved settings, which calcfy reloads.
+        MySettings.Default.UserGamaM0 = "1.0"
+        MySettings.Default.UserGamaMfi = "1.0"
+        MySettings.Default.Save()
         _Geral.reiniciarTUDO()
         MyProject.Forms.ResultadosMec.Hide()
         MyProject.Forms.cExposiçãoIH.Hide()
@@ -29,6 +41,7 @@ Public Class BendingTests
         Assert.Equal("?", f.lblK1.Text)
         f.Combo1.SelectedIndex = 1
         f.Combo2.SelectedIndex = f.Combo2.FindString("HE 140 B")
+        f.Combo3.SelectedIndex = 0
         Return f
     End Function
 
