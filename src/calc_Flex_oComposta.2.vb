@@ -265,7 +265,7 @@ Partial Public Class calc_FlexãoComposta
         ResultadosFlexãoComposta.lblProfile.Text = secção & " (Class"
 
         ' The critical-temperature branch rebuilds this text for both languages further down.
-        If My.Settings.UserLanguagePreference = "en" Then
+        If My.Settings.UserLanguagePreference = "pt" Then
             ResultadosFlexãoComposta.lblProfile.Text &= "e"
         End If
 
@@ -365,8 +365,9 @@ Partial Public Class calc_FlexãoComposta
                     Else
 
                         ' With a single moment axis, the design moments are used directly and no
-                        ' scan is made.
-                        M = temp_FT(Val(classe), NfiEd, MyfiEd, MzfiEd)
+                        ' scan is made. An axis without a diagram (e.g. "None") adds no moment,
+                        ' whatever an earlier diagram of it left in MyfiEd or MzfiEd.
+                        M = temp_FT(Val(classe), NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
 
                         If mensagem <> "" Then
                             Exit Sub
@@ -393,12 +394,19 @@ Partial Public Class calc_FlexãoComposta
 
                     result.lblCrossSection.Text = "Resistência do elemento à encurvadura"
 
+                    textCrit_y_T = {FormatarNum(d, 1), FormatarNum(kfy(d), 3)}
+                    result.cclblCriticalTemperatureResult1.Text = T("Temperatura crítica: %0 ºC  (Factor de redução, k<sub>y,<sym>q</sym></sub>: %1)", textCrit_y_T)
+                    If modYoung = True Then result.cclblCriticalTemperatureResult1.Text &= vbCrLf & vbCrLf & result.lblModYoung.Text
+
                     If M = 9999 Then
                         result.Label13.Text = "Como Ly ≠ Lz, a resistência da secção transversal deve ser verificada usando a opção ""Elemento sujeito a flexão e esforço axial (verificação da secção transversal)"" do menu inicial."
+                        result.cclblCriticalTemperatureResult2.Text = ""
                         result.lblCrossSection.Visible = False
                         result.Label13.Visible = True
                     Else
-                        result.lblCrossSection.Text = "Resistência da secção transversal"
+                        result.lblCrossSection.Text = ""
+                        textCrit_y_T = {FormatarNum(M, 1), FormatarNum(kfy(M), 3)}
+                        result.cclblCriticalTemperatureResult2.Text = "<b>Resistência da secção transversal</b>" & vbCrLf & T("Temperatura crítica: %0 ºC  (Factor de redução, k<sub>y,<sym>q</sym></sub>: %1)", textCrit_y_T)
                         result.lblCrossSection.Visible = True
                         result.Label13.Visible = False
                     End If
@@ -564,9 +572,9 @@ Partial Public Class calc_FlexãoComposta
                 ' Class 3 uses the class 3 section check; classes 1 and 2 use the class 1–2 check.
                 ' The member check that follows uses the same split.
                 If Val(classe) > 2 Then
-                    verifFT3(temperatura_critica, NfiEd, MyfiEd, MzfiEd)
+                    verifFT3(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
                 Else
-                    verifFT12(temperatura_critica, NfiEd, MyfiEd, MzfiEd)
+                    verifFT12(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
                 End If
 
                 If mensagem <> "" Then
@@ -647,7 +655,7 @@ Partial Public Class calc_FlexãoComposta
                         End If
                     Else
 
-                        verifFT3(temperatura_critica, NfiEd, MyfiEd, MzfiEd)
+                        verifFT3(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
                         If mensagem <> "" Then
                             Exit Sub
                         End If
@@ -703,7 +711,7 @@ Partial Public Class calc_FlexãoComposta
                         End If
                     Else
 
-                        verifFT12(temperatura_critica, NfiEd, MyfiEd, MzfiEd)
+                        verifFT12(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
                         If mensagem <> "" Then
                             Exit Sub
                         End If

@@ -362,7 +362,7 @@ Partial Public Class calc_FlexãoComposta
         ValidateTextBoxs(Me)
     End Sub
 
-    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
         sair()
     End Sub
 

@@ -38,8 +38,8 @@ Partial Public Class calc_FlexãoComposta
 
     ''' <summary>
     ''' Handles both options, so one switch raises this twice. The kz checks run only on the call
-    ''' where RadioButton2 is the sender and RadioButton1 is already checked, which is once per
-    ''' switch to "LTB applies".
+    ''' where RadioButton1 is the sender and is checked, which is once per switch to "LTB applies"
+    ''' (after EnableLTB neither option is checked, so RadioButton2 then raises nothing).
     ''' </summary>
     Private Sub RadioButton12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged, _
       RadioButton2.CheckedChanged
@@ -47,7 +47,7 @@ Partial Public Class calc_FlexãoComposta
         ' kz above 1.0 with Ly equal to Lz hands the Elastic Critical Moment (Mcr) to the user.
         ' With unequal lengths the switch is undone. The Return keeps this call from laying out
         ' the LTB panel.
-        If Val(txtBuckZ.Text) > 1 And RadioButton1.Checked = True And sender Is RadioButton2 Then
+        If Val(txtBuckZ.Text) > 1 And RadioButton1.Checked = True And sender Is RadioButton1 Then
             ' Compares the raw texts, not the values, so "5" and "5.0" count as different lengths.
             If TextBox4.Text = TextBox5.Text Then
                 UserDefineMcr(T("Since lz,fi/L > 1.0, the Elastic Critical Moment (Mcr) has to be defined by the user."))
@@ -62,7 +62,7 @@ Partial Public Class calc_FlexãoComposta
 
         ' Val reads only a period as the decimal mark and stops at the first other character, so
         ' "0,8" gives 0. Values below 0.5 skip every kz branch here.
-        If Val(txtBuckZ.Text) >= 0.5 And Val(txtBuckZ.Text) < 1 And RadioButton1.Checked = True And sender Is RadioButton2 Then
+        If Val(txtBuckZ.Text) >= 0.5 And Val(txtBuckZ.Text) < 1 And RadioButton1.Checked = True And sender Is RadioButton1 Then
             Select Case DiagramaMomentosY
                 ' Only these major-axis diagram types let the buckling factor kz be copied into
                 ' the LTB form. Any other type needs a user-defined Mcr.
@@ -75,7 +75,7 @@ Partial Public Class calc_FlexãoComposta
             End Select
         End If
 
-        If Val(txtBuckZ.Text) = 1 And RadioButton1.Checked = True And sender Is RadioButton2 Then
+        If Val(txtBuckZ.Text) = 1 And RadioButton1.Checked = True And sender Is RadioButton1 Then
             encLateral.txtKz.Text = "1.0"
             encLateral.txtKz.Enabled = False
         End If
@@ -128,7 +128,7 @@ Partial Public Class calc_FlexãoComposta
     ''' Option1 is major-axis bending only, Option2 is minor-axis only, and Option3 is both.
     ''' sender.Checked is not tested, so the option being unchecked also runs this.
     ''' </summary>
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option1.CheckedChanged, _
+    Friend Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option1.CheckedChanged, _
                 Option2.CheckedChanged, Option3.CheckedChanged
 
         Option1.Font = New System.Drawing.Font("microsoft sans serif", 8, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -386,7 +386,7 @@ Partial Public Class calc_FlexãoComposta
             Me.Focus()
         End If
     End Sub
-    Private Sub ComoCalcularATemperaturaCríticaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComoCalcularATemperaturaCríticaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComoCalcularATemperaturaCríticaToolStripMenuItem.Click
         Dim tcr As New dlgTemperatura
         tcr.ShowDialog()
     End Sub
@@ -416,7 +416,7 @@ Partial Public Class calc_FlexãoComposta
     ''' "Yes" opens C1, C2 and Mcr for manual entry. "No" locks them and, with LTB on, recomputes
     ''' them.
     ''' </summary>
-    Private Sub RadioButton14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radioChangeYes.CheckedChanged, radioChangeNo.CheckedChanged
 
         If sender Is radioChangeYes Then
             TextBox9.Enabled = True
@@ -433,7 +433,7 @@ Partial Public Class calc_FlexãoComposta
         End If
     End Sub
 
-    Private Sub TextBox98_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox98_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox9.TextChanged, TextBox8.TextChanged
         If EncLat = True Then
             refreshC1C2Mcr()
         End If
@@ -451,7 +451,7 @@ Partial Public Class calc_FlexãoComposta
     ''' A checked option is bold Arial Narrow 9 and shows its label and text box. An unchecked
     ''' option goes back to regular Arial 8.
     ''' </summary>
-    Private Sub RadioButton5678_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton5678_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.CheckedChanged, RadioButton6.CheckedChanged, RadioButton7.CheckedChanged, RadioButton8.CheckedChanged
         If sender.Checked Then
             sender.Font = New System.Drawing.Font("Arial Narrow", 9, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
             Select Case True
@@ -491,7 +491,7 @@ Partial Public Class calc_FlexãoComposta
     End Sub
 
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
+    Friend Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
         If My.Settings.UserLanguagePreference = "pt" Then
             mensagem = "Alguns dados serão perdidos. Tem a certeza que pretende reiniciar o cálculo?"
             titulo = "Aviso"
@@ -519,7 +519,7 @@ Partial Public Class calc_FlexãoComposta
 
     End Sub
 
-    Private Sub ReductionFactorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReductionFactorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReductionFactorsToolStripMenuItem.Click
         Dim frmSteel = New frmSteelProperties
         frmSteel.ShowDialog()
     End Sub
@@ -528,7 +528,7 @@ Partial Public Class calc_FlexãoComposta
     ''' A new Lz length also becomes the LTB length, switches LTB off and invalidates the minor-axis
     ''' diagram.
     ''' </summary>
-    Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.TextChanged
         txtEncLatL.Text = TextBox5.Text
         RadioButton2.Checked = True
         momdef_z = 0
@@ -548,7 +548,7 @@ Partial Public Class calc_FlexãoComposta
     ''' <summary>
     ''' A new Ly length invalidates the major-axis diagram and zeroes all of its stored moments.
     ''' </summary>
-    Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox4.TextChanged
 
         momdef_y = 0
         If My.Settings.UserLanguagePreference = "en" Then
@@ -571,21 +571,21 @@ Partial Public Class calc_FlexãoComposta
     End Sub
 
 
-    Private Sub GroupBox4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupBox4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox4.Enter
 
     End Sub
 
-    Private Sub txtMcr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMcr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMcr.TextChanged
 
     End Sub
 
-    Private Sub txtBuckZ_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBuckZ_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBuckZ.TextChanged
         ' A new kz switches LTB off, so the kz checks run again when LTB is selected again.
         RadioButton2.Checked = True
     End Sub
 
 
-    Private Sub GroupBox6_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupBox6_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox6.Enter
 
     End Sub
 End Class

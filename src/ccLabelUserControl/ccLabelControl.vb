@@ -245,7 +245,10 @@ Public Class ccLabel
                         If t.StartsWith(" ") Then Palavra = " " & Palavra
                         ' Every word except the last in a piece is measured with a trailing space.
                         ' Text that directly follows a tag therefore has no gap before it.
-                        CharSpace = TextRenderer.MeasureText(e, Palavra & " ", fonte, New Size(0, 0), TextFormatFlags.NoPadding)
+                        ' The space is measured before a "|" taken off again, since Mono does not
+                        ' count a trailing space.
+                        CharSpace = TextRenderer.MeasureText(e, Palavra & " |", fonte, New Size(0, 0), TextFormatFlags.NoPadding)
+                        CharSpace.Width -= TextRenderer.MeasureText(e, "|", fonte, New Size(0, 0), TextFormatFlags.NoPadding).Width
                     Else
                         CharSpace = TextRenderer.MeasureText(e, Palavra, fonte, New Size(0, 0), TextFormatFlags.NoPadding)
                     End If
