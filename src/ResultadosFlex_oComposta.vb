@@ -4,30 +4,35 @@
 ''' </summary>
 Public Class ResultadosFlexãoComposta
 
-    Private Sub butBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butBack.Click
-        Me.Hide()
-        calc_FlexãoComposta.Show()
-        calc_FlexãoComposta.BringToFront()
+    Private Sub Botões(ByVal sender As Object, ByVal e As EventArgs) Handles butBack.Click, butReport.Click, butRestart.Click, butExit.Click, Me.FormClosing
+        Botão(Me, sender, e)
     End Sub
 
-    Private Sub butReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butReport.Click
-        HideWindow(Me)
-        relatorio4()
-        Me.Show()
-        Me.BringToFront()
-    End Sub
-
-    Private Sub butRestart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butRestart.Click
-        calc_FlexãoComposta.ToolStripMenuItem1_Click(sender, e)
-        If MenuInicial.Visible Then Me.Hide()
-    End Sub
-
-    Private Sub butExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butExit.Click, Me.FormClosing
-        If TypeOf e Is FormClosingEventArgs Then
-            If CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Exit Sub
-            CType(e, FormClosingEventArgs).Cancel = True
-        End If
-        sair()
+    ''' <summary>
+    ''' Back, Report, Restart and Exit of this form and of resFlexãoComposta (whose report is
+    ''' relatorio5); closing the window by the user counts as Exit.
+    ''' </summary>
+    Friend Shared Sub Botão(ByVal janela As Form, ByVal sender As Object, ByVal e As EventArgs)
+        Select Case sender.Name
+            Case "butBack"
+                janela.Hide()
+                calc_FlexãoComposta.Show()
+                calc_FlexãoComposta.BringToFront()
+            Case "butReport"
+                HideWindow(janela)
+                If TypeOf janela Is resFlexãoComposta Then relatorio5() Else relatorio4()
+                janela.Show()
+                janela.BringToFront()
+            Case "butRestart"
+                calc_FlexãoComposta.ToolStripMenuItem1_Click(sender, e)
+                If MenuInicial.Visible Then janela.Hide()
+            Case Else
+                If TypeOf e Is FormClosingEventArgs Then
+                    If CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Exit Sub
+                    CType(e, FormClosingEventArgs).Cancel = True
+                End If
+                sair()
+        End Select
     End Sub
 
 End Class

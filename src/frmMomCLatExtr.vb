@@ -6,12 +6,7 @@
 Public Class frmMomCLatExtr
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        If Val(TextBox4.Text) = 0 Then
-            If My.Settings.UserLanguagePreference = "pt" Then mensagem = "Introduza a carga!"
-            If My.Settings.UserLanguagePreference = "en" Then mensagem = "Please enter load!"
-            MsgBox(mensagem, MsgBoxStyle.Exclamation, titulo)
-            Exit Sub
-        End If
+        If frmMomCargLat.SemCarga(TextBox4) Then Exit Sub
         Me.Hide()
         If RadioButton1.Checked Then
             frmDiagMomentos.Definir(Val(TextBox1.Text), Val(TextBox2.Text), 1, Val(TextBox4.Text), Val(TextBox7.Text) / 1000, DiagramaMomentosY_tipo.Pontual_CLat_Ext)
@@ -21,9 +16,7 @@ Public Class frmMomCLatExtr
     End Sub
 
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
-        Label1.Text = If(RadioButton1.Checked, "F =", "q =")
-        Label2.Text = If(RadioButton1.Checked, "kN", "kN/m")
-        PictureBox1.Image = If(RadioButton1.Checked, My.Resources.MomLatCargaConc, My.Resources.MomLatCargaDist)
+        frmMomCargLat.MostrarCarga(RadioButton1.Checked, Label1, Label2, PictureBox1)
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click, Me.FormClosing

@@ -62,10 +62,11 @@ Partial Class resFlexãoComposta
         Me.Label11.Text = "y,θ"
         Me.Label11.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!)
         Me.Label11.AutoSize = True
+        Me.Label11.BackColor = System.Drawing.Color.Transparent
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(205, 30)
+        Me.Label10.Location = New System.Drawing.Point(208, 30)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(270, 16)
         Me.Label10.Text = ""
