@@ -1919,14 +1919,13 @@ Module _Curvas
 
         ' The total is capped at 100000. The dialog appears only on the first excess while
         ' fl_HFlag is False; later excesses are capped silently. If fl_HFlag is set but
-        ' fl_HFlagContinue is False, the result is 0.
+        ' fl_HFlagContinue is False (the dialog cancelled), the result is 0.
         If tetagazaco > 100000 Then
 
             If Not fl_HFlag Then
                 fl_HFlag = True
                 dlgHTot.Text = titulo
-                dlgHTot.ShowDialog()
-                fl_HFlagContinue = True
+                fl_HFlagContinue = (dlgHTot.ShowDialog() = DialogResult.OK)
                 mensagem = ""
             Else
                 If Not fl_HFlagContinue Then Return 0

@@ -189,6 +189,77 @@ Module _FogoLocalizado
     End Function
 
     ''' <summary>
+    ''' With one fire and unsaved changes, asks whether to save the thermal data and saves through
+    ''' SaveAs, the flame form's own dialog. False when the user asked to save and did not.
+    ''' </summary>
+    Function fl_OferecerGravar(ByVal SaveAs As Func(Of Boolean)) As Boolean
+        Dim SaveChanges As Boolean
+        Dim A As DialogResult
+        If QfuncT Then
+            SaveChanges = fl_SaveAsQfunct_Changes
+        Else : SaveChanges = fl_SaveAsUser_Changes
+        End If
+        If SaveChanges Then
+            If My.Settings.UserLanguagePreference = "pt" Then mensagem = "Deseja gravar os dados térmicos?"
+            If My.Settings.UserLanguagePreference = "en" Then mensagem = "Do you wish to save thermal data?"
+            Dialog4.Label1.Text = mensagem
+            Dialog4.Text = titulo
+            A = Dialog4.ShowDialog
+            If A = Windows.Forms.DialogResult.Yes Then
+                ' SaveAs returns False when the dialog is cancelled, so the calculation does
+                ' not go ahead without the save the user asked for.
+                If Not SaveAs() Then
+                    Return False
+                End If
+            Else
+                ' Declining clears the change flag, so the question is not asked again until r
+                ' is edited.
+                If QfuncT Then fl_SaveAsQfunct_Changes = False
+                If QfuncT = False Then fl_SaveAsUser_Changes = False
+            End If
+        End If
+        mensagem = ""
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Heats the steel under the localised fire and hands on to the results. A flame reaching the
+    ''' ceiling (Hasemi) uses the fl_ routines, with the flux of every fire; one that does not
+    ''' (Heskestad) uses the routines of the nominal curves, whose gas temperature is then
+    ''' tetafogolocal at the height fl_z.
+    ''' </summary>
+    Sub fl_Calcular(ByVal Hasemi As Boolean, ByVal Janela As Form)
+        fl_HFlag = False
+        fl_HFlagContinue = False
+        ' Each run grows the fire areas again from the start.
+        ReDim fl_MaxAreaFlag(fl_MaxNumFL)
+        ' The message and both flags are reset before the calculations, so any value they hold
+        ' afterwards comes only from these calls.
+        mensagem = ""
+
+        If Hasemi Then
+            If protecção = False And (opção7 = True Or calctemp = True) Then temperatura_critica = fl_temperaturasprot(tempo_critico)
+            If protecção = False And (opção8 = True Or calctempo = True) Then tempo_critico = fl_temposprot(temperatura_critica)
+            If protecção = True And (opção7 = True Or calctemp = True) Then temperatura_critica = fl_temperaturaprot(tempo_critico)
+            If protecção = True And (opção8 = True Or calctempo = True) Then tempo_critico = fl_tempoprot(temperatura_critica)
+        Else
+            If protecção = False And (opção7 = True Or calctemp = True) Then temperatura_critica = temperaturasprot(tempo_critico)
+            If protecção = False And (opção8 = True Or calctempo = True) Then tempo_critico = temposprot(temperatura_critica)
+            If protecção = True And (opção7 = True Or calctemp = True) Then temperatura_critica = temperaturaprot(tempo_critico)
+            If protecção = True And (opção8 = True Or calctempo = True) Then tempo_critico = tempoprot(temperatura_critica)
+        End If
+
+        If mensagem <> "" Then
+            MsgBox(mensagem, MsgBoxStyle.Exclamation, titulo)
+        ElseIf fl_HFlag = True And fl_HFlagContinue = False Then
+            Exit Sub
+        Else
+            Janela.Hide()
+            Curvas.CalcMechanicResponse(enumMechanicResponseType.Localized)
+        End If
+    End Sub
+
+    ''' <summary>
     ''' This returns True only after a full read. An empty Filename, a bad header (Exit Try) or any
     ''' exception leaves the default False.
     ''' </summary>
@@ -341,7 +412,9 @@ Module _FogoLocalizado
                                     If s.EndsWith(";") = False Then s = s & ";"
                                     s = s.Replace(vbTab, ";")
                                     strSeparado = s.Split(";")
-                                    .DataGridView1.Rows.Add(strSeparado)
+                                    ' Only the two columns: Mono's grid fails on the empty token
+                                    ' after the last ";".
+                                    .DataGridView1.Rows.Add(strSeparado(0), strSeparado(1))
                                 Loop Until s Is Nothing
                             End With
 

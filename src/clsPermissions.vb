@@ -24,7 +24,13 @@ Public Class clsPermissions
         End Try
 
         Dim DInfo As DirectoryInfo = New DirectoryInfo(Replace(Directory, Chr(34), ""))
-        Dim DSec As DirectorySecurity = DInfo.GetAccessControl()
+        Dim DSec As DirectorySecurity
+        Try
+            DSec = DInfo.GetAccessControl()
+        Catch ex As PlatformNotSupportedException
+            ' No access rules to read here (Mono): the probe write above decides.
+            Return True
+        End Try
         Dim AuthRules As AuthorizationRuleCollection = DSec.GetAccessRules(True, True, Type.GetType("System.Security.Principal.NTAccount"))
         Dim fsAR As FileSystemAccessRule
 

@@ -1,21 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class dlgArea
-    Inherits System.Windows.Forms.Form
-
-    'Form overrides dispose to clean up the component list.
-    <System.Diagnostics.DebuggerNonUserCode()> _
-    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        Try
-            If disposing AndAlso components IsNot Nothing Then
-                components.Dispose()
-            End If
-        Finally
-            MyBase.Dispose(disposing)
-        End Try
-    End Sub
-
-    'Required by the Windows Form Designer
-    Private components As System.ComponentModel.IContainer
+    Inherits dlgQ
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.
@@ -24,11 +9,13 @@ Partial Class dlgArea
     Private Sub InitializeComponent()
         Me.SuspendLayout()
         '
+        'Label1
+        '
+        Me.Label1.Text = "The diameter of a circle with the maximum area of the fire is greater than 10 m. The localised fire model of EN 1991-1-2, Annex C, is valid for a diameter of the fire not greater than 10 m." & vbCrLf & vbCrLf & "Do you want to continue?"
+        '
         'dlgArea
         '
-        Me.ClientSize = New System.Drawing.Size(360, 20)
         Me.Name = "dlgArea"
-        Me.Text = "dlgArea"
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub

@@ -24,6 +24,7 @@ Partial Class dlgHTot
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(dlgHTot))
         Me.butNext = New System.Windows.Forms.Button
+        Me.Cancel_Button = New System.Windows.Forms.Button
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
@@ -39,6 +40,12 @@ Partial Class dlgHTot
         Me.butNext.Cursor = System.Windows.Forms.Cursors.Hand
         Me.butNext.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.butNext.Name = "butNext"
+        '
+        'Cancel_Button
+        '
+        resources.ApplyResources(Me.Cancel_Button, "Cancel_Button")
+        Me.Cancel_Button.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Cancel_Button.Name = "Cancel_Button"
         '
         'Label2
         '
@@ -87,6 +94,7 @@ Partial Class dlgHTot
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.butNext)
+        Me.Controls.Add(Me.Cancel_Button)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -99,6 +107,7 @@ Partial Class dlgHTot
     End Sub
 
     Friend WithEvents butNext As System.Windows.Forms.Button
+    Friend WithEvents Cancel_Button As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label

@@ -86,7 +86,7 @@ Public Class fl_AtingeTecto
             ' changes the shared fl_CurSeparated before it is shown in the title.
             While fl_ChamaAtingeTecto(fl_CurSeparated) = False
                 fl_CurSeparated += 1
-                If fl_CurSeparated = 5 Then Stop
+                If fl_CurSeparated = fl_MaxNumFL Then Exit While
             End While
             If My.Settings.UserLanguagePreference = "pt" Then mensagem = mensagem & " - Incêndio separado " & fl_CurSeparated
             If My.Settings.UserLanguagePreference = "en" Then mensagem = mensagem & " - Separated fire " & fl_CurSeparated
@@ -141,8 +141,6 @@ Public Class fl_AtingeTecto
     End Sub
 
     Private Sub Command4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butNext.Click
-        Dim SaveChanges As Boolean
-        Dim A As DialogResult
         If CheckValues() = False Then Exit Sub
         mensagem = ""
         If TextBox1.Text = "" Then
@@ -159,30 +157,7 @@ Public Class fl_AtingeTecto
         ' With one fire the calculation runs here. With several fires this only stores r, marks
         ' the fire as defined and goes back to the list.
         If fl_NumSeparated = 1 Then
-            If QfuncT Then
-                SaveChanges = fl_SaveAsQfunct_Changes
-            Else : SaveChanges = fl_SaveAsUser_Changes
-            End If
-            If SaveChanges Then
-                If My.Settings.UserLanguagePreference = "pt" Then mensagem = "Deseja gravar os dados térmicos?"
-                If My.Settings.UserLanguagePreference = "en" Then mensagem = "Do you wish to save thermal data?"
-                Dialog4.Label1.Text = mensagem
-                Dialog4.Text = titulo
-                A = Dialog4.ShowDialog
-                If A = Windows.Forms.DialogResult.Yes Then
-                    ' SaveAs returns False when the dialog is cancelled, so the calculation does
-                    ' not go ahead without the save the user asked for.
-                    If Not SaveAs() Then
-                        Exit Sub
-                    End If
-                Else
-                    ' Declining clears the change flag, so the question is not asked again until r
-                    ' is edited.
-                    If QfuncT Then fl_SaveAsQfunct_Changes = False
-                    If QfuncT = False Then fl_SaveAsUser_Changes = False
-                End If
-            End If
-            mensagem = ""
+            If Not fl_OferecerGravar(AddressOf SaveAs) Then Exit Sub
         Else
             Me.Hide()
             fl_Definido(fl_CurSeparated) = True
@@ -193,25 +168,7 @@ Public Class fl_AtingeTecto
             Exit Sub
         End If
 
-        fl_HFlag = False
-        fl_HFlagContinue = False
-        ' The message and both flags are reset before the calculations, so any value they hold
-        ' afterwards comes only from these calls.
-        mensagem = ""
-
-        If protecção = False And (opção7 = True Or calctemp = True) Then temperatura_critica = fl_temperaturasprot(tempo_critico)
-        If protecção = False And (opção8 = True Or calctempo = True) Then tempo_critico = fl_temposprot(temperatura_critica)
-        If protecção = True And (opção7 = True Or calctemp = True) Then temperatura_critica = fl_temperaturaprot(tempo_critico)
-        If protecção = True And (opção8 = True Or calctempo = True) Then tempo_critico = fl_tempoprot(temperatura_critica)
-
-        If mensagem <> "" Then
-            MsgBox(mensagem, MsgBoxStyle.Exclamation, titulo)
-        ElseIf fl_HFlag = True And fl_HFlagContinue = False Then
-            Exit Sub
-        Else
-            Me.Hide()
-            Curvas.CalcMechanicResponse(enumMechanicResponseType.Localized)
-        End If
+        fl_Calcular(True, Me)
 
     End Sub
 

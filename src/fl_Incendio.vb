@@ -141,6 +141,8 @@ Partial Public Class fl_Incêndio
         Dim I As Short
         Dim line As String = ""
 
+        ' LoadMe runs again from fl_OpenFile, so the list is rebuilt rather than added to.
+        ComboBox1.Items.Clear()
         If My.Settings.UserLanguagePreference = "pt" Then
             FileOpen(1, dir_Renamed & "\data\ocupacao_pt.ini", OpenMode.Input)
         End If
@@ -276,7 +278,7 @@ Partial Public Class fl_Incêndio
 
     End Sub
 
-    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
         sair()
     End Sub
 

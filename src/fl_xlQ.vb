@@ -346,12 +346,13 @@ Public Class fl_xlQ
 
                                 ' The line is given a trailing ";" and tabs are read as
                                 ' separators. For example, "0<tab>100" becomes "0;100;" and splits
-                                ' into "0", "100" and an empty trailing token that has no column.
+                                ' into "0", "100" and an empty trailing token, which is not added:
+                                ' the grid has two columns (Mono's grid fails on a third value).
                                 If Not line.EndsWith(";") Then line = line & ";"
 
                                 line = line.Replace(vbTab, ";")
                                 tokens = line.Split(";")
-                                DataGridView1.Rows.Add(tokens)
+                                DataGridView1.Rows.Add(tokens(0), tokens(1))
 
 
                             Loop Until line Is Nothing

@@ -108,7 +108,7 @@ Partial Public Class fl_Incêndio
         ' The suffix length is relied on at 378.
         Label77.Text = TextBox13.Text & " MJ/m²"
     End Sub
-    Private Sub flIncêndio_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub flIncêndio_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Me.Visible Then
             Dim Ai As Double
             If RadioButton5.Checked Then
@@ -137,7 +137,7 @@ Partial Public Class fl_Incêndio
             End If
         End If
     End Sub
-    Private Sub flIncêndio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub flIncêndio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadMe(True)
         ValidateTextBoxs(Me)
         ' Falls back to the first item when nothing is selected after loading.
@@ -426,7 +426,7 @@ Partial Public Class fl_Incêndio
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         sair()
     End Sub
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is always cancelled. The form is only shown again, and a user close is routed to
         ' sair().
         e.Cancel = True
@@ -441,6 +441,22 @@ Partial Public Class fl_Incêndio
     End Sub
     Private Sub CustomizeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomizeToolStripMenuItem.Click
         relatorio2()
+    End Sub
+    ''' <summary>
+    ''' Opens a localised-fire .thermal file: fl_OpenFile fills this form, or the heat-release
+    ''' table and fl_Utilizador2, and r or z. A table goes on through fl_xlQ, as from Curvas.
+    ''' </summary>
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
+        OpenFileDialog1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
+        If OpenFileDialog1.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+        If Not fl_OpenFile(OpenFileDialog1.FileName) Or Not QfuncT Then Exit Sub
+        Me.Hide()
+        If fl_xlQ.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            fl_Utilizador2.Show()
+            fl_Utilizador2.BringToFront()
+        Else
+            Me.Show()
+        End If
     End Sub
     Private Sub TextBox1415_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox15.TextChanged, TextBox14.TextChanged
 

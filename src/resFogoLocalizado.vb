@@ -1127,7 +1127,7 @@ Public Sub Actualizar(Optional ByVal Relatorio As Boolean = False)
     ''' CheckedChanged fires for both the button being cleared and the one being set, so one user
     ''' selection refreshes the flame block twice.
     ''' </summary>
-    Private Sub Chama_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chama4.CheckedChanged, Chama3.CheckedChanged, Chama2.CheckedChanged, Chama6.CheckedChanged, Chama1.CheckedChanged
+    Private Sub Chama_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chama4.CheckedChanged, Chama3.CheckedChanged, Chama2.CheckedChanged, Chama6.CheckedChanged, Chama1.CheckedChanged, Chama5.CheckedChanged, Chama7.CheckedChanged
         Me.ActualizarChamaApenas()
     End Sub
 
