@@ -23,24 +23,52 @@ Partial Class Dialog4
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.Label1 = New System.Windows.Forms.Label
+        Me.Yes_Button = New System.Windows.Forms.Button
+        Me.No_Button = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(10, 10)
+        Me.Label1.Location = New System.Drawing.Point(12, 12)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(160, 22)
-        Me.Label1.Text = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(336, 64)
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Yes_Button
+        '
+        Me.Yes_Button.DialogResult = System.Windows.Forms.DialogResult.Yes
+        Me.Yes_Button.Location = New System.Drawing.Point(176, 86)
+        Me.Yes_Button.Name = "Yes_Button"
+        Me.Yes_Button.Size = New System.Drawing.Size(80, 26)
+        Me.Yes_Button.Text = "&Yes"
+        '
+        'No_Button
+        '
+        Me.No_Button.DialogResult = System.Windows.Forms.DialogResult.No
+        Me.No_Button.Location = New System.Drawing.Point(268, 86)
+        Me.No_Button.Name = "No_Button"
+        Me.No_Button.Size = New System.Drawing.Size(80, 26)
+        Me.No_Button.Text = "&No"
         '
         'Dialog4
         '
-        Me.ClientSize = New System.Drawing.Size(360, 46)
+        Me.AcceptButton = Me.Yes_Button
+        Me.CancelButton = Me.No_Button
+        Me.ClientSize = New System.Drawing.Size(360, 124)
         Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Yes_Button)
+        Me.Controls.Add(Me.No_Button)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
         Me.Name = "Dialog4"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Dialog4"
         Me.ResumeLayout(False)
-        Me.PerformLayout()
     End Sub
 
     Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Yes_Button As System.Windows.Forms.Button
+    Friend WithEvents No_Button As System.Windows.Forms.Button
 End Class

@@ -457,7 +457,7 @@ Friend Class MenuInicial
                 If MsgBox(_Geral.mensagem, MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     ' End stops the process at once, so the last-check date below is not saved on
                     ' this path.
-                    Shell("explorer.exe http://downloads.example/download.html")
+                    AbrirEndereço("http://downloads.example/download.html")
                     End
                 End If
 

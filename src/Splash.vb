@@ -55,11 +55,9 @@ Class Splash
             End If
 
             If MsgBox(strMsg, MsgBoxStyle.Information + MsgBoxStyle.YesNo, capt) = MsgBoxResult.Yes Then
-                ' abre página de compra no Explorer                            
+                ' abre página de compra no browser
                 If webPurchasePage <> "" Then
-                    ' Quotes are stripped from the address so it cannot end the quoted argument
-                    ' early. Style 2 is MinimizedFocus.
-                    Shell("explorer.exe """ & webPurchasePage.Replace("""", "") & """", 2)
+                    AbrirEndereço(webPurchasePage)
                 Else
                     ' offline mode...
                     MsgBox("It was not possible to retrieve the purchase page of the book, please try again later!", MsgBoxStyle.Critical)

@@ -163,6 +163,18 @@ Partial Module _Geral
 		Return False
 	End Function
 
+	''' <summary>
+	''' Opens a web or mail address with the system's handler for it; where there is none, shows
+	''' the address and the reason instead.
+	''' </summary>
+	Public Sub AbrirEndereço(ByVal endereço As String)
+		Try
+			Process.Start(endereço)
+		Catch ex As Exception
+			MsgBox(endereço & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Critical)
+		End Try
+	End Sub
+
 	Public Enum enumTiposAco
 		Carbono
 		InoxidavelCold

@@ -6,9 +6,8 @@ Public Class dlgPermissions
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
-        ' Leaves the dialog open. The quotes keep the URL as one argument because the OS version
-        ' string contains spaces, and Shell does not wait for explorer.
-        Shell("explorer.exe " & Chr(34) & "http://support.example/help/iopermissions.asp?os=" & Environment.OSVersion.ToString & Chr(34), , False)
+        ' Leaves the dialog open.
+        AbrirEndereço("http://support.example/help/iopermissions.asp?os=" & Environment.OSVersion.ToString)
     End Sub
 
     Private Sub dlgPermissions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -11,8 +11,8 @@ Public Class frmLicAgreement
     End Sub
 
     Private Sub RichTextBox1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles RichTextBox1.LinkClicked
-        ' Explorer hands the link to its default handler, such as the browser.
-        Shell("explorer " & e.LinkText)
+        ' The link goes to its default handler, such as the browser.
+        AbrirEndereço(e.LinkText)
     End Sub
 
     Private Sub RichTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RichTextBox1.TextChanged

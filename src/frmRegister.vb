@@ -9,7 +9,7 @@ Imports System.Web
 Public Class frmRegister
     Private num_try As Integer
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Shell("explorer.exe mailto:support@firedesign.example")
+        AbrirEndereço("mailto:support@firedesign.example")
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' Setting DialogResult closes the dialog with Cancel.
@@ -90,8 +90,9 @@ Public Class frmRegister
             Application.DoEvents()
             Me.Cursor = Cursors.WaitCursor
 
-            ' Ok goes straight to CreateLicense and OkNewRegistration registers first. Any other
-            ' result falls to Case Else, which opens the web registration page.
+            ' Ok goes straight to CreateLicense. Invalid (LOGIN_ERROR: this e-mail and bookcode
+            ' are not registered) registers first. Any other result falls to Case Else, which
+            ' opens the web registration page.
             Select Case e_net.Login(email, bookcode)
                 Case clsElefirNetRegistration.response_result.Ok ' already registered
                     ' code continues to next step

@@ -27,7 +27,9 @@ Public Class xlCamadas
             Do
                 texto = arq.ReadLine
                 If texto Is Nothing Then Exit Do
-                strArray = texto.Split(";"c)
+                ' Each line ends with ";", as Command3 writes it; the empty field after it is
+                ' dropped so that the row gets one value per column.
+                strArray = texto.TrimEnd(";"c).Split(";"c)
                 DataGridView1.Rows.Add(strArray)
             Loop Until texto Is Nothing
             arq.Close()

@@ -18,7 +18,9 @@ Public Class xlRevestimento
             Do
                 linha = ficheiro.ReadLine
                 If linha Is Nothing Then Exit Do
-                Dim linhas As String() = linha.Split(";"c)
+                ' Each line ends with ";", as Command3 writes it; the empty field after it is
+                ' dropped so that the row gets one value per column.
+                Dim linhas As String() = linha.TrimEnd(";"c).Split(";"c)
                 Me.DataGridView1.Rows.Add(linhas)
             Loop While linha IsNot Nothing
 
