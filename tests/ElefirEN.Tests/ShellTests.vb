@@ -96,6 +96,7 @@ Public Class ShellTests
                    Assert.True(_Geral.demo)
                    Assert.True(splash.Visible)
                    Assert.Equal("Software not registered.", splash.Label1.Text)
+                   splash.Hide()
                End Sub)
     End Sub
 
@@ -242,6 +243,8 @@ Public Class ShellTests
                        Assert.Equal(1.2, _Geral.gamaMfi)
                    Finally
                        _Geral.ActualTipoAco = _Geral.enumTiposAco.Carbono
+                       _Geral.gamaM0 = 1
+                       _Geral.gamaMfi = 1
                        Settings.UserGamaM0 = "1.0"
                        Settings.UserGamaMfi = "1.0"
                        Settings.UserGamaM0SS = "1.1"
@@ -328,6 +331,7 @@ Public Class ShellTests
     Public Sub SteelPropertiesShowTheReductionFactors()
         Ui.Run(Sub()
                    Dim menu = StartedMenu()
+                   Dim aço As Integer = _Geral.tipo_aço, secção As String = _Geral.perfil
                    _Geral.kfy_calc = 0
                    _Geral.ActualTipoAco = _Geral.enumTiposAco.Carbono
                    _Geral.tipo_aço = 3
@@ -350,6 +354,8 @@ Public Class ShellTests
                    Assert.Equal(_Geral.enumTiposAco.Carbono, _Geral.ActualTipoAco)
                    Assert.Equal(3, _Geral.tipo_aço)
                    Assert.Equal("HE", _Geral.perfil)
+                   _Geral.tipo_aço = aço
+                   _Geral.perfil = secção
                End Sub)
     End Sub
 
