@@ -5,6 +5,8 @@ Public Class dlgFlexãoVCTipoAnálise
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
+        ' Cancel clears the flag, and Load runs only once, so OK takes it from the buttons.
+        opção4b = RadioButton2.Checked
         Me.Close()
     End Sub
 

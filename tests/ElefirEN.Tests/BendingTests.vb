@@ -32,6 +32,7 @@ Public Class BendingTests
         Dim menu = MyProject.Forms.MenuInicial
         menu.Show()
         menu.RadioButton4.Checked = True
+        MyProject.Forms.dlgFlexãoVCTipoAnálise_semtransverso.RadioButton1.Checked = True
         Ui.AnswerModals(DialogResult.OK)
         menu.Command2.PerformClick()
         Ui.Pump()
