@@ -182,7 +182,7 @@ Public Class revTemperatura
 
     End Sub
 
-    Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
+    Friend Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
 
         Me.Hide()
 
@@ -271,9 +271,10 @@ Public Class revTemperatura
                             Dim s As String = MyReader.ReadLine
                             If s Is Nothing Then Exit While
                             ' The trailing ';' that the save code writes yields an empty sixth
-                            ' field.
+                            ' field. Only the four grid columns are added: Mono's grid throws on
+                            ' values beyond its columns.
                             Dim ss() As String = s.Split(CChar(";"))
-                            DataGridView1.Rows.Add(ss)
+                            DataGridView1.Rows.Add(ss.Take(DataGridView1.ColumnCount).ToArray())
                             ' Moisture is the fifth field. Every line sets TextBox2, so the value
                             ' from the last line is the one kept. A line with fewer than five
                             ' fields makes ss(4) throw, and the Catch below clears the form.

@@ -8,7 +8,7 @@ Public Class MemberTests
     ''' <summary>
     ''' The check T opened by the menu radio and Next, after a restart, on HE 140 B.
     ''' </summary>
-    Private Shared Function Abrir(Of T As frmVerificaçãoSimples)(ByVal escolha As Func(Of MenuInicial, RadioButton)) As T
+    Friend Shared Function Abrir(Of T As frmVerificaçãoSimples)(ByVal escolha As Func(Of MenuInicial, RadioButton)) As T
         ' The splash's Load sets the language, the data folder and the demo mode.
         If _Geral.dir_Renamed = "" Then MyProject.Forms.Splash.Show() : MyProject.Forms.Splash.Hide()
         ' The partial factors as saved settings (calcfy reloads them) and the tabulated k_y,θ.
@@ -36,7 +36,7 @@ Public Class MemberTests
     ''' <summary>
     ''' Calculate; with a message (or dialog) expected, it is answered and must be seen.
     ''' </summary>
-    Private Shared Sub Calcular(ByVal f As frmVerificaçãoSimples, Optional ByVal mensagem As Boolean = False, Optional ByVal resposta As DialogResult = DialogResult.OK)
+    Friend Shared Sub Calcular(ByVal f As frmVerificaçãoSimples, Optional ByVal mensagem As Boolean = False, Optional ByVal resposta As DialogResult = DialogResult.OK)
         Dim seen = If(mensagem, Ui.AnswerModals(resposta), Nothing)
         f.Command3.PerformClick()
         Ui.Pump()
