@@ -4,6 +4,8 @@ Public Class StartTests
     <Fact>
     Public Sub StartDemoOpensTheMainMenuUnregistered()
         Ui.Run(Sub()
+                   ' A new splash, as at the program's start, whatever earlier tests did with it.
+                   MyProject.Forms.Splash = Nothing
                    Dim splash = MyProject.Forms.Splash
                    splash.Show()
                    Assert.Equal("Start Demo", splash.Button2.Text)
