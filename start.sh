@@ -8,5 +8,6 @@ dotnet build src/ElefirEN.vbproj -nologo -v q
 mkdir -p /usr/share/Elefir-EN/data
 cp -r src/data/. /usr/share/Elefir-EN/data/
 . stubs/ElefirSite/site.sh
+. ./printer.sh
 export MONO_IOMAP=all
 mono src/bin/Debug/net48/ElefirEN.exe

@@ -106,8 +106,9 @@ Public Class Resultados_FO
                         End If
 
                         ms = New MemoryStream
-                        ' The image goes through a temporary file so that it can be loaded as a
-                        ' Metafile and placed on the clipboard owned by MenuInicial.
+                        ' The image is written to a file, and loaded as a Metafile from its bytes
+                        ' (Mono can't open a path written with "\") to be placed on the clipboard
+                        ' owned by MenuInicial.
                         Gráfico.AxMSChart1.SaveImage(ms, System.Drawing.Imaging.ImageFormat.Emf)
                         data = ms.ToArray()
 
@@ -115,11 +116,9 @@ Public Class Resultados_FO
                         My.Computer.FileSystem.WriteAllBytes(dir_Renamed & "\graficoLf.wmf", data, False)
                         ms.Dispose()
 
-                        emf = New System.Drawing.Imaging.Metafile(dir_Renamed & "\graficoLf.wmf")
+                        emf = New System.Drawing.Imaging.Metafile(New MemoryStream(data))
                         h.PutEnhMetafileOnClipboard(MenuInicial.Handle, emf)
 
-                        ' The Metafile keeps its file open until disposed, so it must be released
-                        ' before graphLf deletes the same path.
                         emf.Dispose()
 
                         graphLf()
@@ -206,7 +205,7 @@ Public Class Resultados_FO
                         My.Computer.FileSystem.WriteAllBytes(dir_Renamed & "\graficoArea.wmf", data, False)
                         ms.Dispose()
 
-                        emf = New System.Drawing.Imaging.Metafile(dir_Renamed & "\graficoArea.wmf")
+                        emf = New System.Drawing.Imaging.Metafile(New MemoryStream(data))
                         h.PutEnhMetafileOnClipboard(MenuInicial.Handle, emf)
 
                         emf.Dispose()
@@ -280,7 +279,7 @@ Public Class Resultados_FO
                         My.Computer.FileSystem.WriteAllBytes(dir_Renamed & "\graficoDiam.wmf", data, False)
                         ms.Dispose()
 
-                        emf = New System.Drawing.Imaging.Metafile(dir_Renamed & "\graficoDiam.wmf")
+                        emf = New System.Drawing.Imaging.Metafile(New MemoryStream(data))
                         h.PutEnhMetafileOnClipboard(MenuInicial.Handle, emf)
 
                         emf.Dispose()
@@ -431,7 +430,7 @@ Public Class Resultados_FO
                         My.Computer.FileSystem.WriteAllBytes(dir_Renamed & "\graficoQ.wmf", data, False)
                         ms.Dispose()
 
-                        emf = New System.Drawing.Imaging.Metafile(dir_Renamed & "\graficoQ.wmf")
+                        emf = New System.Drawing.Imaging.Metafile(New MemoryStream(data))
                         h.PutEnhMetafileOnClipboard(MenuInicial.Handle, emf)
 
                         emf.Dispose()
@@ -554,7 +553,7 @@ Public Class Resultados_FO
                 ms.Dispose()
 
                 h = New ClipboardMetafileHelper
-                emf = New System.Drawing.Imaging.Metafile(dir_Renamed & "\graficoTT.wmf")
+                emf = New System.Drawing.Imaging.Metafile(New MemoryStream(data))
                 h.PutEnhMetafileOnClipboard(MenuInicial.Handle, emf)
 
                 emf.Dispose()
@@ -571,8 +570,9 @@ Public Class Resultados_FO
         value &= "\f1\fs22\par}"
 
         ' Assigning Rtf raises TextChanged, so NeedRefresh is True until the first EndPrint. If
-        ' showGraph is False, only the closing text is added to value.
-        RichTextBox1.Rtf = value
+        ' showGraph is False, only the closing text is added to value. Non-ASCII characters (ºC,
+        ' mm², accents) go in as \uN? escapes: Mono's RichTextBox shows them raw as "?".
+        RichTextBox1.Rtf = System.Text.RegularExpressions.Regex.Replace(value, "[^\x00-\x7F]", Function(c) "\u" & AscW(c.Value) & "?")
 
         'Assign Pages
         checkPrint = 0
@@ -765,6 +765,8 @@ Public Class Resultados_FO
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+            ' Mono's preview leaves its own controller on the document, which would print to it.
+            PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
             PrintDocument1.Print()
         End If
     End Sub

@@ -22,24 +22,38 @@ Partial Class pbGráfico
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar
         Me.SuspendLayout()
         '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 9)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "Preparing the graphs of the report..."
+        '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(10, 10)
+        Me.ProgressBar1.Location = New System.Drawing.Point(12, 32)
         Me.ProgressBar1.Name = "ProgressBar1"
-        Me.ProgressBar1.Size = New System.Drawing.Size(160, 22)
+        Me.ProgressBar1.Size = New System.Drawing.Size(336, 23)
         '
         'pbGráfico
         '
-        Me.ClientSize = New System.Drawing.Size(360, 46)
+        Me.ClientSize = New System.Drawing.Size(360, 67)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.ProgressBar1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "pbGráfico"
-        Me.Text = "pbGráfico"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Report"
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
 
+    Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
 End Class

@@ -1,6 +1,6 @@
 ' Stand-in for the outside control RichTextBoxPrintCtrl (a RichTextBox that prints a range of
-' its text), not available here. Print lays the plain text out in the page's margins with the
-' control's font, prints one page and returns the offset where the next page starts.
+' its text), not available here. Print lays the plain text out line by line in the page's margins
+' with the control's font, prints one page and returns the offset where the next page starts.
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Windows.Forms
@@ -10,14 +10,32 @@ Namespace Global.RichTextBoxPrintCtrl.RichTextBoxPrintCtrl
         Inherits RichTextBox
 
         Public Function Print(charFrom As Integer, charTo As Integer, e As PrintPageEventArgs) As Integer
+            ' On a printer page (not a preview, drawn at the screen's 96 dpi) Mono places text in
+            ' points whatever the page unit, while lines and images follow the unit. In points
+            ' scaled to hundredths of an inch, both land where the page's bounds say, for this text
+            ' and what the caller draws after it; text then comes out at 72% of its size, so the
+            ' control's own text is drawn with a font that much larger.
+            Dim f As Font = Font
+            If e.Graphics.DpiX <> 96 Then
+                e.Graphics.PageUnit = GraphicsUnit.Point
+                e.Graphics.ScaleTransform(0.72F, 0.72F)
+                f = New Font(Font.FontFamily, Font.SizeInPoints / 0.72F, Font.Style)
+            End If
             Dim bounds As Rectangle = e.MarginBounds
-            Dim rest As String = Text.Substring(Math.Min(charFrom, Text.Length), Math.Max(0, Math.Min(charTo, Text.Length) - charFrom))
-            Dim fitted As Integer, lines As Integer
-            Using format As New StringFormat(StringFormatFlags.LineLimit)
-                e.Graphics.MeasureString(rest, Font, bounds.Size, format, fitted, lines)
-                e.Graphics.DrawString(rest.Substring(0, fitted), Font, Brushes.Black, bounds, format)
-            End Using
-            Return charFrom + fitted
+            Dim all As String = Text
+            Dim last As Integer = Math.Min(charTo, all.Length)
+            Dim pos As Integer = charFrom, y As Single = bounds.Top
+            While pos < last
+                Dim lineEnd As Integer = all.IndexOf(ControlChars.Lf, pos, last - pos)
+                If lineEnd < 0 Then lineEnd = last
+                Dim line As String = all.Substring(pos, lineEnd - pos)
+                Dim height As Single = e.Graphics.MeasureString(line & " ", f, bounds.Width).Height
+                If y + height > bounds.Bottom AndAlso y > bounds.Top Then Exit While
+                e.Graphics.DrawString(line, f, Brushes.Black, New RectangleF(bounds.Left, y, bounds.Width, height))
+                y += height
+                pos = lineEnd + 1
+            End While
+            Return Math.Min(pos, last)
         End Function
     End Class
 End Namespace

@@ -1,6 +1,7 @@
 ' Stand-in for System.Windows.Forms.DataVisualization (the chart control), whose Mono copy throws
 ' NotImplementedException. A renderer stand-in: only the members the program calls, drawing the
-' chart area with axis titles, ranges and grid, line series in their colours, and a legend.
+' chart area with axis titles, ranges and grid, line series in their colours, and a legend, and
+' saving that drawing as an image.
 Imports System.Collections.ObjectModel
 Imports System.Drawing
 Imports System.Drawing.Drawing2D
@@ -159,16 +160,38 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
-        ' Writes the chart as drawn on screen. An EMF can't be recorded here, so every format is
-        ' written as PNG.
+        ' Writes the chart as drawn on screen in the format asked. An EMF can't be recorded here, so
+        ' an EMF holds the drawing as one bitmap record (EMR_STRETCHDIBITS).
         Public Sub SaveImage(imageStream As IO.Stream, format As Imaging.ImageFormat)
             Using bmp As New Bitmap(Math.Max(Width, 1), Math.Max(Height, 1))
                 Using g As Graphics = Graphics.FromImage(bmp)
                     g.Clear(BackColor)
                     Draw(g, New Rectangle(0, 0, bmp.Width, bmp.Height))
                 End Using
-                bmp.Save(imageStream, Imaging.ImageFormat.Png)
+                If format.Equals(Imaging.ImageFormat.Emf) Then WriteEmf(bmp, imageStream) Else bmp.Save(imageStream, format)
             End Using
+        End Sub
+
+        ' Header, the bitmap as a bottom-up 32-bit DIB, end of file; sizes at 96 dpi.
+        Private Shared Sub WriteEmf(bmp As Bitmap, imageStream As IO.Stream)
+            Dim w As Integer = bmp.Width, h As Integer = bmp.Height
+            Dim bits(w * h * 4 - 1) As Byte
+            bmp.RotateFlip(RotateFlipType.RotateNoneFlipY)
+            Dim locked = bmp.LockBits(New Rectangle(0, 0, w, h), Imaging.ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppRgb)
+            Runtime.InteropServices.Marshal.Copy(locked.Scan0, bits, 0, bits.Length)
+            bmp.UnlockBits(locked)
+            Dim record As Integer = 80 + 40 + bits.Length
+            Dim o As New IO.BinaryWriter(imageStream)
+            For Each v As Integer In {1, 88, 0, 0, w - 1, h - 1, 0, 0, w * 2540 \ 96, h * 2540 \ 96, &H464D4520, &H10000, 88 + record + 20, 3, 1, 0, 0, 0, 1024, 768, 271, 203,
+                                      81, record, 0, 0, w - 1, h - 1, 0, 0, 0, 0, w, h, 80, 40, 120, bits.Length, 0, &HCC0020, w, h,
+                                      40, w, h, &H200001, 0, bits.Length, 0, 0, 0, 0}
+                o.Write(v)
+            Next
+            o.Write(bits)
+            For Each v As Integer In {14, 20, 0, 16, 20}
+                o.Write(v)
+            Next
+            o.Flush()
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
