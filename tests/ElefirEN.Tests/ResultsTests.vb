@@ -62,4 +62,65 @@ Public Class ResultsTests
                    g.Hide()
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ReportOfABendingCheckIsEditedSavedAndPrintedToPdf()
+        Ui.Run(Sub()
+                   MyProject.Forms.Splash.Show()
+                   Dim menu = MyProject.Forms.MenuInicial
+                   menu.Show()
+                   menu.TextBox2.Text = "Beam B1"
+                   menu.RadioButton4.Checked = True
+                   Ui.AnswerModals(DialogResult.OK)
+                   menu.Command2.PerformClick()
+                   Dim c = MyProject.Forms.calc_Flexão
+                   c.Combo1.SelectedItem = "HE" : c.Combo2.SelectedIndex = c.Combo2.FindString("HE 140 B") : c.Combo3.SelectedItem = "S275"
+                   c.optMajorAxis.Checked = True : c.optNO_LTB.Checked = True
+                   c.optFireResistanceFunctionLoads.Checked = True : c.TextBox4.Text = "20"
+                   c.Button2.PerformClick()
+                   MyProject.Forms.k1k2.ValorK1_1.Checked = True
+                   MyProject.Forms.k1k2.OK_Button.PerformClick()
+                   c.Command3.PerformClick()
+                   Assert.True(MyProject.Forms.cExposiçãoIH.Visible)
+                   HeatingRun()
+                   MyProject.Forms.Gráfico.Show()
+
+                   Dim saved As String = IO.Path.GetTempFileName() & ".rtf"
+                   Dim pdfs As IO.DirectoryInfo = IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/PDF")
+                   Dim started As Date = Now
+                   Dim failure = WhenShown(Of Resultados_FO)(Sub(f)
+                                                                 Assert.Contains("\pict", value)
+                                                                 Assert.Contains("HE 140 B", f.RichTextBox1.Text)
+                                                                 Assert.Contains("Steel: 789.6 ºC", f.RichTextBox1.Text)
+                                                                 f.Button3.PerformClick()
+                                                                 Assert.True(f.RichTextBox1.Visible)
+                                                                 f.RichTextBox1.AppendText(vbLf & "Checked: área OK")
+                                                                 f.SaveFileDialog1.FileName = saved
+                                                                 Ui.AnswerModals(DialogResult.OK)
+                                                                 f.butSave.PerformClick()
+                                                                 f.Button3.PerformClick()
+                                                                 Ui.AnswerModals(DialogResult.OK)
+                                                                 f.btnPrint.PerformClick()
+                                                             End Sub)
+                   MyProject.Forms.Gráfico.Button1.PerformClick()
+                   If failure() IsNot Nothing Then Throw failure()
+                   MyProject.Forms.Gráfico.Hide()
+
+                   Dim rtf As String = IO.File.ReadAllText(saved)
+                   Assert.Contains("Project name: Beam B1", rtf)
+                   Assert.Contains("checked: \'e1rea ok", rtf.ToLower())
+                   ' The PDF printer writes ~/PDF/<title>.pdf a little after the job is sent.
+                   Dim text As String = ""
+                   For i As Integer = 1 To 150
+                       Threading.Thread.Sleep(200)
+                       Dim pdf = pdfs.GetFiles("*.pdf").FirstOrDefault(Function(x) x.LastWriteTime >= started)
+                       If pdf Is Nothing Then Continue For
+                       text = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
+                       If text.Contains("Page 2") Then Exit For
+                   Next
+                   For Each key In {"ELEFIR-EN REPORT", "Project name: Beam B1", "HE 140 B", "= 20 kNm", "Steel: 789.6 ºC", "Checked: área OK", "Demonstration version", "Page 2"}
+                       Assert.Contains(key, text)
+                   Next
+               End Sub)
+    End Sub
 End Class
