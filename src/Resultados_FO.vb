@@ -570,9 +570,8 @@ Public Class Resultados_FO
         value &= "\f1\fs22\par}"
 
         ' Assigning Rtf raises TextChanged, so NeedRefresh is True until the first EndPrint. If
-        ' showGraph is False, only the closing text is added to value. Non-ASCII characters (ºC,
-        ' mm², accents) go in as \uN? escapes: Mono's RichTextBox shows them raw as "?".
-        RichTextBox1.Rtf = System.Text.RegularExpressions.Regex.Replace(value, "[^\x00-\x7F]", Function(c) "\u" & AscW(c.Value) & "?")
+        ' showGraph is False, only the closing text is added to value.
+        RichTextBox1.Rtf = value
 
         'Assign Pages
         checkPrint = 0

@@ -1,13 +1,26 @@
 ' Stand-in for the outside control RichTextBoxPrintCtrl (a RichTextBox that prints a range of
 ' its text), not available here. Print lays the plain text out line by line in the page's margins
 ' with the control's font, prints one page and returns the offset where the next page starts.
+' Rtf takes what the Windows control takes: Mono's RichTextBox shows raw non-ASCII characters as
+' "?" and fails on a second picture (it draws none), so they go in as \uN? escapes and the
+' pictures are left out.
 Imports System.Drawing
 Imports System.Drawing.Printing
+Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 
 Namespace Global.RichTextBoxPrintCtrl.RichTextBoxPrintCtrl
     Public Class RichTextBoxPrintCtrl
         Inherits RichTextBox
+
+        Public Shadows Property Rtf As String
+            Get
+                Return MyBase.Rtf
+            End Get
+            Set(value As String)
+                MyBase.Rtf = Regex.Replace(Regex.Replace(value, "\{\\pict[^}]*\}", ""), "[^\x00-\x7F]", Function(c) "\u" & AscW(c.Value) & "?")
+            End Set
+        End Property
 
         Public Function Print(charFrom As Integer, charTo As Integer, e As PrintPageEventArgs) As Integer
             ' On a printer page (not a preview, drawn at the screen's 96 dpi) Mono places text in

@@ -117,8 +117,18 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Inherits Collection(Of Legend)
     End Class
 
+    ' Adding or clearing series redraws the chart (once the caller has filled them).
     Public Class SeriesCollection
         Inherits Collection(Of Series)
+        Friend Owner As Control
+        Protected Overrides Sub InsertItem(index As Integer, item As Series)
+            MyBase.InsertItem(index, item)
+            Owner?.Invalidate()
+        End Sub
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            Owner?.Invalidate()
+        End Sub
         Public Overloads Function Add(name As String) As Series
             If Me.Any(Function(x) x.Name = name) Then Throw New ArgumentException("A series named " & name & " already exists.")
             Dim s As New Series(name)
@@ -150,6 +160,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Private Shared ReadOnly DefaultColors As Color() = {Color.Red, Color.Blue, Color.Green, Color.DarkOrange, Color.Purple, Color.Brown, Color.Teal, Color.Magenta}
 
         Public Sub New()
+            Series.Owner = Me
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
             BackColor = Color.White
         End Sub

@@ -32,7 +32,7 @@ Public Class ResultsTests
     ''' </summary>
     Private Shared Sub HeatingRun()
         MyProject.Forms.Splash.Show()
-        opção7_1 = False : opção8_1 = False
+        opção7_1 = False : opção8_1 = False : Navigation.HasLocalizedFire = False
         perfil = "HE" : calcperf("HE 140 B")
         MyProject.Forms.cExposiçãoIH.Option1.Checked = True
         MyProject.Forms.Curvas.Option1.Checked = True
@@ -77,10 +77,9 @@ Public Class ResultsTests
                    c.Combo1.SelectedItem = "HE" : c.Combo2.SelectedIndex = c.Combo2.FindString("HE 140 B") : c.Combo3.SelectedItem = "S275"
                    c.optMajorAxis.Checked = True : c.optNO_LTB.Checked = True
                    c.optFireResistanceFunctionLoads.Checked = True : c.TextBox4.Text = "20"
-                   c.Button2.PerformClick()
                    MyProject.Forms.k1k2.ValorK1_1.Checked = True
-                   MyProject.Forms.k1k2.OK_Button.PerformClick()
-                   c.Command3.PerformClick()
+                   c.lblK1.Text = "1.00" : c.lblK2.Text = "1.00"
+                   c.Calcular()
                    Assert.True(MyProject.Forms.cExposiçãoIH.Visible)
                    HeatingRun()
                    MyProject.Forms.Gráfico.Show()
