@@ -409,11 +409,11 @@ Public Class Resultados_FO
 
                                 ' With Object operands, <> Nothing is also False for a zero x or
                                 ' an empty string. Such points are skipped, except in row 1, where
-                                ' the point is added with SharedData(0, 0) as its y value.
+                                ' a point at y = 0 starts the curve at the origin, as in Gráfico.
                                 If SharedData(n, r) <> Nothing Then
                                     .Series(c).Points.AddXY(SharedData(n, r), New Object() {SharedData(n, r + 1)})
                                 Else
-                                    If n = 1 Then .Series(c).Points.AddXY(SharedData(n, r), New Object() {SharedData(0, 0)})
+                                    If n = 1 Then .Series(c).Points.AddXY(SharedData(n, r), New Object() {0})
                                 End If
                             Next
                         Next
@@ -764,14 +764,17 @@ Public Class Resultados_FO
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' Mono's preview leaves its own controller on the document, which would print to it.
-            PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
+            ' Mono's previews leave their controller on the document and reuse any such one they
+            ' find, so each print or dialog preview starts from a plain one.
+            PrintDocument1.PrintController = New StandardPrintController
             PrintDocument1.Print()
         End If
     End Sub
 
     Private Sub btnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintPreview.Click
+        PrintDocument1.PrintController = New StandardPrintController
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = New StandardPrintController
     End Sub
 
     ''' <summary>
