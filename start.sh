@@ -1,7 +1,7 @@
 #!/bin/sh
 # Builds the program, installs its data files where it reads them (as its installer would) and
-# starts it, with the stand-in for its web site (stubs/ElefirSite). Needs a display; without one:
-# xvfb-run -a ./start.sh
+# starts it, with the stand-in for its web site (stubs/ElefirSite) and the PDF printer
+# (printer.sh). Needs a display; without one: xvfb-run -a ./start.sh
 set -e
 cd "$(dirname "$0")"
 dotnet build src/ElefirEN.vbproj -nologo -v q
