@@ -4,6 +4,15 @@ Imports Elefir_EN.My
 ''' The temperature graph (Gráfico) and the report (Resultados_FO).
 ''' </summary>
 Public Class ResultsTests
+    Implements IDisposable
+
+    ''' <summary>
+    ''' After each test, Restart, as the other test classes expect the program.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(Sub() _Geral.reiniciarTUDO())
+    End Sub
+
     ''' <summary>
     ''' Runs act on the first visible form of type T once a modal loop shows it, then closes it;
     ''' the function returned gives what act threw.
@@ -67,19 +76,22 @@ Public Class ResultsTests
     Public Sub ReportOfABendingCheckIsEditedSavedAndPrintedToPdf()
         Ui.Run(Sub()
                    MyProject.Forms.Splash.Show()
+                   _Geral.reiniciarTUDO()
                    Dim menu = MyProject.Forms.MenuInicial
                    menu.Show()
                    menu.TextBox2.Text = "Beam B1"
                    menu.RadioButton4.Checked = True
+                   MyProject.Forms.dlgFlexãoVCTipoAnálise_semtransverso.RadioButton1.Checked = True
                    Ui.AnswerModals(DialogResult.OK)
                    menu.Command2.PerformClick()
                    Dim c = MyProject.Forms.calc_Flexão
-                   c.Combo1.SelectedItem = "HE" : c.Combo2.SelectedIndex = c.Combo2.FindString("HE 140 B") : c.Combo3.SelectedItem = "S275"
-                   c.optMajorAxis.Checked = True : c.optNO_LTB.Checked = True
+                   c.Combo1.SelectedIndex = 1 : c.Combo2.SelectedIndex = c.Combo2.FindString("HE 140 B") : c.Combo3.SelectedItem = "S275"
+                   c.optMajorAxis.Checked = True
                    c.optFireResistanceFunctionLoads.Checked = True : c.TextBox4.Text = "20"
+                   c.Button2.PerformClick()
                    MyProject.Forms.k1k2.ValorK1_1.Checked = True
-                   c.lblK1.Text = "1.00" : c.lblK2.Text = "1.00"
-                   c.Calcular()
+                   MyProject.Forms.k1k2.OK_Button.PerformClick()
+                   c.Command3.PerformClick()
                    Assert.True(MyProject.Forms.cExposiçãoIH.Visible)
                    HeatingRun()
                    MyProject.Forms.Gráfico.Show()
@@ -104,6 +116,7 @@ Public Class ResultsTests
                    MyProject.Forms.Gráfico.Button1.PerformClick()
                    If failure() IsNot Nothing Then Throw failure()
                    MyProject.Forms.Gráfico.Hide()
+                   MyProject.Forms.cExposiçãoIH.Hide()
 
                    Dim rtf As String = IO.File.ReadAllText(saved)
                    Assert.Contains("Project name: Beam B1", rtf)
