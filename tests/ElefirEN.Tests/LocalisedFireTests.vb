@@ -8,6 +8,9 @@ Imports Elefir_EN.My
 Public Class LocalisedFireTests
     Private Shared Sub Preparar(Optional ByVal tabela As Boolean = False, Optional ByVal fogos As Integer = 1)
         If _Geral.dir_Renamed = "" Then MyProject.Forms.Splash.Show() : MyProject.Forms.Splash.Hide()
+        ' Unprotected: Restart keeps the protection while a temperature table is on (as
+        ' ProtectionTests leave it).
+        _Geral.revInterpol = False
         _Geral.reiniciarTUDO()
         For Each w In Application.OpenForms.Cast(Of Form)().ToList()
             w.Hide()
