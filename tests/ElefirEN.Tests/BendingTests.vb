@@ -18,7 +18,7 @@ Public Class BendingTests
     ''' <summary>
     ''' Main menu, Bending, first choice of the analysis dialog: calc_Flexão with HE 140 B.
     ''' </summary>
-    Private Shared Function AbrirFlexão() As calc_Flexão
+    Friend Shared Function AbrirFlexão() As calc_Flexão
         ' The splash's Load sets the data folder and, unregistered, the demo mode.
         If _Geral.dir_Renamed = "" Then MyProject.Forms.Splash.Show()
         Assert.True(_Geral.demo)
@@ -49,7 +49,7 @@ Public Class BendingTests
     ''' <summary>
     ''' k1k2 from Button2: the caller hides, OK writes k1 and k2 on it and shows it again.
     ''' </summary>
-    Private Shared Sub DefinirK(ByVal f As calc_Flexão, ByVal k1 As RadioButton)
+    Friend Shared Sub DefinirK(ByVal f As calc_Flexão, ByVal k1 As RadioButton)
         f.Button2.PerformClick()
         Dim k = MyProject.Forms.k1k2
         Assert.True(k.Visible)

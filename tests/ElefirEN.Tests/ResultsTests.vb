@@ -14,33 +14,10 @@ Public Class ResultsTests
     End Sub
 
     ''' <summary>
-    ''' Runs act on the first visible form of type T once a modal loop shows it, then closes it;
-    ''' the function returned gives what act threw.
-    ''' </summary>
-    Private Shared Function WhenShown(Of T As Form)(ByVal act As Action(Of T)) As Func(Of Exception)
-        Dim failure As Exception = Nothing
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                   If f Is Nothing Then Return
-                                   timer.Stop()
-                                   Try
-                                       act(f)
-                                   Catch ex As Exception
-                                       failure = ex
-                                   Finally
-                                       f.Close()
-                                   End Try
-                               End Sub
-        timer.Start()
-        Return Function() failure
-    End Function
-
-    ''' <summary>
     ''' A 30-minute ISO 834 heating run of an unprotected HE 140 B exposed on four sides.
     ''' </summary>
     Private Shared Sub HeatingRun()
-        MyProject.Forms.Splash.Show()
+        If _Geral.dir_Renamed = "" Then MyProject.Forms.Splash.Show() : MyProject.Forms.Splash.Hide()
         opção7_1 = False : opção8_1 = False : Navigation.HasLocalizedFire = False
         perfil = "HE" : calcperf("HE 140 B")
         MyProject.Forms.cExposiçãoIH.Option1.Checked = True
@@ -75,22 +52,12 @@ Public Class ResultsTests
     <Fact>
     Public Sub ReportOfABendingCheckIsEditedSavedAndPrintedToPdf()
         Ui.Run(Sub()
-                   MyProject.Forms.Splash.Show()
-                   _Geral.reiniciarTUDO()
-                   Dim menu = MyProject.Forms.MenuInicial
-                   menu.Show()
-                   menu.TextBox2.Text = "Beam B1"
-                   menu.RadioButton4.Checked = True
-                   MyProject.Forms.dlgFlexãoVCTipoAnálise_semtransverso.RadioButton1.Checked = True
-                   Ui.AnswerModals(DialogResult.OK)
-                   menu.Command2.PerformClick()
-                   Dim c = MyProject.Forms.calc_Flexão
-                   c.Combo1.SelectedIndex = 1 : c.Combo2.SelectedIndex = c.Combo2.FindString("HE 140 B") : c.Combo3.SelectedItem = "S275"
+                   ' Fire resistance time of HE 140 B for 20 kNm: θcr, then the exposure form.
+                   Dim c = BendingTests.AbrirFlexão()
+                   MyProject.Forms.MenuInicial.TextBox2.Text = "Beam B1"
                    c.optMajorAxis.Checked = True
                    c.optFireResistanceFunctionLoads.Checked = True : c.TextBox4.Text = "20"
-                   c.Button2.PerformClick()
-                   MyProject.Forms.k1k2.ValorK1_1.Checked = True
-                   MyProject.Forms.k1k2.OK_Button.PerformClick()
+                   BendingTests.DefinirK(c, MyProject.Forms.k1k2.ValorK1_1)
                    c.Command3.PerformClick()
                    Assert.True(MyProject.Forms.cExposiçãoIH.Visible)
                    HeatingRun()
@@ -99,22 +66,22 @@ Public Class ResultsTests
                    Dim saved As String = IO.Path.GetTempFileName() & ".rtf"
                    Dim pdfs As IO.DirectoryInfo = IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/PDF")
                    Dim started As Date = Now
-                   Dim failure = WhenShown(Of Resultados_FO)(Sub(f)
-                                                                 Assert.Contains("\pict", value)
-                                                                 Assert.Contains("HE 140 B", f.RichTextBox1.Text)
-                                                                 Assert.Contains("Steel: 789.6 ºC", f.RichTextBox1.Text)
-                                                                 f.Button3.PerformClick()
-                                                                 Assert.True(f.RichTextBox1.Visible)
-                                                                 f.RichTextBox1.AppendText(vbLf & "Checked: área OK")
-                                                                 f.SaveFileDialog1.FileName = saved
-                                                                 Ui.AnswerModals(DialogResult.OK)
-                                                                 f.butSave.PerformClick()
-                                                                 f.Button3.PerformClick()
-                                                                 Ui.AnswerModals(DialogResult.OK)
-                                                                 f.btnPrint.PerformClick()
-                                                             End Sub)
-                   MyProject.Forms.Gráfico.Button1.PerformClick()
-                   If failure() IsNot Nothing Then Throw failure()
+                   ShellTests.Drive(Of Resultados_FO)(AddressOf MyProject.Forms.Gráfico.Button1.PerformClick,
+                                                      Sub(f)
+                                                          Assert.Contains("\pict", value)
+                                                          Assert.Contains("HE 140 B", f.RichTextBox1.Text)
+                                                          Assert.Contains("Steel: 789.6 ºC", f.RichTextBox1.Text)
+                                                          f.Button3.PerformClick()
+                                                          Assert.True(f.RichTextBox1.Visible)
+                                                          f.RichTextBox1.AppendText(vbLf & "Checked: área OK")
+                                                          f.SaveFileDialog1.FileName = saved
+                                                          Ui.AnswerModals(DialogResult.OK)
+                                                          f.butSave.PerformClick()
+                                                          f.Button3.PerformClick()
+                                                          Ui.AnswerModals(DialogResult.OK)
+                                                          f.btnPrint.PerformClick()
+                                                          f.Button2.PerformClick()
+                                                      End Sub)
                    MyProject.Forms.Gráfico.Hide()
                    MyProject.Forms.cExposiçãoIH.Hide()
 

@@ -29,7 +29,7 @@ Public Class ShellTests
     ''' Runs open, which shows a T modally, and act on that T once it is shown. A failure in act
     ''' closes the T and is thrown here.
     ''' </summary>
-    Private Shared Sub Drive(Of T As Form)(ByVal open As Action, ByVal act As Action(Of T))
+    Friend Shared Sub Drive(Of T As Form)(ByVal open As Action, ByVal act As Action(Of T))
         Dim failure As Exception = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
