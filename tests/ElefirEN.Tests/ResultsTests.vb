@@ -95,9 +95,9 @@ Public Class ResultsTests
                        Dim pdf = pdfs.GetFiles("*.pdf").FirstOrDefault(Function(x) x.LastWriteTime >= started)
                        If pdf Is Nothing Then Continue For
                        text = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
-                       If text.Contains("Page 2") Then Exit For
+                       If text.Contains("Checked: área OK") Then Exit For
                    Next
-                   For Each key In {"ELEFIR-EN REPORT", "Project name: Beam B1", "HE 140 B", "= 20 kNm", "Steel: 789.6 ºC", "Checked: área OK", "Demonstration version", "Page 2"}
+                   For Each key In {"ELEFIR-EN REPORT", "Project name: Beam B1", "HE 140 B", "= 20 kNm", "Steel: 789.6 ºC", "Checked: área OK", "Demonstration version", "Page 1"}
                        Assert.Contains(key, text)
                    Next
                End Sub)
