@@ -44,8 +44,9 @@ Partial Module _Relatório
             End If
             ' When opção7_1 is True, the section line is left out entirely.
             If opção7_1 = False Then
-                ' Entry 12 of Combo1 prints the Text2 value with its m-1 unit instead of secção.
-                If .Combo1.SelectedIndex = 12 Then
+                ' Entry 13 of Combo1 (typed section factor) prints the Text2 value with its m-1 unit
+                ' instead of secção.
+                If .Combo1.SelectedIndex = 13 Then
                     value &= "\par\par " & .Frame1.Text & " " & .Combo1.Text & " - " & .Label4.Text & " " & .Text2.Text & " m-1"
                 Else
                     value &= "\par\par " & .Frame1.Text & " " & secção

@@ -94,4 +94,20 @@ Module _Verificação
         form.Show()
         form.Focus()
     End Sub
+
+    ''' <summary>
+    ''' One handler for File > New (ToolStripMenuItem1), File > Exit, Help > About and the closing
+    ''' of a form.
+    ''' </summary>
+    Public Sub menuJanela(ByVal form As Form, ByVal sender As Object, ByVal e As EventArgs)
+        If TypeOf e Is FormClosingEventArgs Then
+            fecharJanela(form, e)
+        ElseIf sender.Name = "ExitToolStripMenuItem" Then
+            sair()
+        ElseIf sender.Name = "AboutToolStripMenuItem" Then
+            mostrarAcerca(form)
+        Else
+            novoCálculo(form)
+        End If
+    End Sub
 End Module

@@ -1365,7 +1365,7 @@ Module _Curvas
                 End If
 
 
-                pbResultados.ProgressBar1.Value = x_tempo(i)
+                pbResultados.ProgressBar1.Value = x_tempo(i - 1)
 
                 tetaaco_prev = tetaaco
 
@@ -2201,7 +2201,16 @@ Module _Curvas
 
     End Function
 
+    ''' <summary>
+    ''' The fire whose results Curvas.CalcMechanicResponse shows: ISO 834 (resNormal), hydrocarbon
+    ''' (resOutras), user-defined (resUtilizador), parametric (resParametrica), localised
+    ''' (resFogoLocalizado).
+    ''' </summary>
     Public Enum enumMechanicResponseType
+        Normal
+        Outras
+        Utilizador
+        Parametric
         Localized
     End Enum
 

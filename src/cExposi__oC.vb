@@ -58,7 +58,14 @@ Public Class cExposiçãoC
         Option4.Enabled = True
         Option5.Enabled = True
         Option3.Checked = True
+        Voltar()
+    End Sub
 
+    ''' <summary>
+    ''' Shows the form that opened the exposure forms: the member check, Form10 or the mechanical
+    ''' results.
+    ''' </summary>
+    Friend Shared Sub Voltar()
         Dim y As Boolean = True
         ' Each test compares True with the whole condition, and the first match wins. Reordering
         ' the branches changes which form is reopened when several flags are set.
@@ -103,12 +110,13 @@ Public Class cExposiçãoC
         End If
     End Sub
 
-    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
-        Dim resposta As DialogResult
-        ' k1 must agree with the protection choice: 0.7 for the unprotected option, 0.85 for
-        ' either encasement. Any other k1 value passes without a prompt.
+    ''' <summary>
+    ''' k1 must agree with the protection choice: 0.7 for the unprotected option, 0.85 for
+    ''' either encasement. Any other k1 value passes without a prompt. False when the user keeps k1.
+    ''' </summary>
+    Friend Shared Function K1Confirmado(ByVal desprotegido As Boolean) As Boolean
         If Navigation.HasK1 Then
-            If k1 = 0.7 And Option3.Checked = False Then
+            If k1 = 0.7 And desprotegido = False Then
                 If My.Settings.UserLanguagePreference = "pt" Then _
                 mensagem = "O factor de adaptação está actualmente definido para um perfil sem protecção (k1=0.7). Se o perfil estiver protegido este valor terá que ser k1=0.85!" + vbNewLine + vbNewLine + "Deseja adoptar k1=0.85 e continuar?"
                 If My.Settings.UserLanguagePreference = "en" Then _
@@ -117,14 +125,14 @@ Public Class cExposiçãoC
                 ' Declining leaves k1 unchanged and keeps this screen open without moving on.
                 If MsgBox(mensagem, vbYesNo + vbCritical + vbQuestion, titulo) = vbNo Then
                     mensagem = ""
-                    Exit Sub
+                    Return False
                 Else
                     k1 = 0.85
                     k1k2.ValorK1_085.Checked = True
                     ' The intermediate values are recomputed so that they use the new k1.
                     _Geral.Navigation.MechanicalForm.calcularintermedio()
                 End If
-            ElseIf k1 = 0.85 And Option3.Checked = True Then
+            ElseIf k1 = 0.85 And desprotegido = True Then
                 If My.Settings.UserLanguagePreference = "pt" Then _
                 mensagem = "O factor de adaptação está actualmente definido para um perfil com protecção (k1=0.85). Se o perfil não estiver protegido este valor terá que ser k1=0.7!" + vbNewLine + vbNewLine + "Deseja adoptar k1=0.7 e continuar?"
                 If My.Settings.UserLanguagePreference = "en" Then _
@@ -132,7 +140,7 @@ Public Class cExposiçãoC
 
                 If MsgBox(mensagem, vbYesNo + vbCritical + vbQuestion, titulo) = vbNo Then
                     mensagem = ""
-                    Exit Sub
+                    Return False
                 Else
                     k1 = 0.7
                     k1k2.ValorK1_07.Checked = True
@@ -141,6 +149,11 @@ Public Class cExposiçãoC
             End If
 
         End If
+        Return True
+    End Function
+
+    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
+        If Not K1Confirmado(Option3.Checked) Then Exit Sub
 
         ' The message is cleared here because both k1 branches may have left text in it.
         mensagem = ""
@@ -150,20 +163,8 @@ Public Class cExposiçãoC
             MsgBox(mensagem, vbExclamation, titulo)
             Exit Sub
         ElseIf Option3.Checked = True Then
-            ' Command6 on Curvas is disabled for the unprotected profile and enabled for both
-            ' encasement types.
-            Curvas.Command6.Enabled = False
-            If My.Settings.UserLanguagePreference = "pt" Then
-                Curvas.Label3.Text = "Perfil sem revestimento"
-                Curvas.Label4.Text = "Sem material de protecção"
-            End If
-            If My.Settings.UserLanguagePreference = "en" Then
-                Curvas.Label3.Text = "Unprotected profile"
-                Curvas.Label4.Text = "No protection material"
-            End If
-            protecção = False
-            Curvas.Show()
-            Curvas.BringToFront()
+            If My.Settings.UserLanguagePreference = "pt" Then Curvas.Label3.Text = "Perfil sem revestimento"
+            If My.Settings.UserLanguagePreference = "en" Then Curvas.Label3.Text = "Unprotected profile"
         Else
             If My.Settings.UserLanguagePreference = "pt" Then
                 If Option4.Checked Then Curvas.Label3.Text = "Perfil com revestimento no contorno"
@@ -173,30 +174,38 @@ Public Class cExposiçãoC
                 If Option4.Checked Then Curvas.Label3.Text = "Profile with contour encasement"
                 If Option5.Checked Then Curvas.Label3.Text = "Profile with hollow encasement"
             End If
-
-            Curvas.Command6.Enabled = True
-            protecção = True
-
-            ' OK leads to revTemperatura, but only if HasWritePermissions returns True. Any other
-            ' result opens Revestimento.
-            resposta = dlgRevestimento.ShowDialog()
-            If resposta = Windows.Forms.DialogResult.OK Then
-                If Not HasWritePermissions() Then
-                    ' Leaving here skips the line that sets cExposição and the line that hides
-                    ' this screen.
-                    Exit Sub
-                End If
-                revTemperatura.Show()
-                revTemperatura.BringToFront()
-            Else
-                Revestimento.Show()
-                Revestimento.BringToFront()
-            End If
         End If
+        ' Leaving here skips the line that sets cExposição and the line that hides this screen.
+        If Not Proteger(Not Option3.Checked) Then Exit Sub
         ' This runs only when navigation went ahead. Every early exit leaves cExposição unchanged.
         cExposição = 1
+        Navigation.ExpositionForm = Me
         Me.Hide()
     End Sub
+
+    ''' <summary>
+    ''' Unprotected: on to Curvas. Protected: dlgRevestimento OK leads to revTemperatura, but only
+    ''' if HasWritePermissions returns True (else False); any other result opens Revestimento.
+    ''' Command6 on Curvas (back to the protection) is enabled only for a protected member.
+    ''' </summary>
+    Friend Shared Function Proteger(ByVal protegido As Boolean) As Boolean
+        Curvas.Command6.Enabled = protegido
+        protecção = protegido
+        If Not protegido Then
+            If My.Settings.UserLanguagePreference = "pt" Then Curvas.Label4.Text = "Sem material de protecção"
+            If My.Settings.UserLanguagePreference = "en" Then Curvas.Label4.Text = "No protection material"
+            Curvas.Show()
+            Curvas.BringToFront()
+        ElseIf dlgRevestimento.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            If Not HasWritePermissions() Then Return False
+            revTemperatura.Show()
+            revTemperatura.BringToFront()
+        Else
+            Revestimento.Show()
+            Revestimento.BringToFront()
+        End If
+        Return True
+    End Function
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         ' The screen is hidden while About is shown as a modal dialog, then shown again.

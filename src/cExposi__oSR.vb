@@ -273,6 +273,7 @@ Public Class cExposiçãoSR
 
         ' This is set only when no earlier Exit Sub was taken.
         cExposição = 4
+        Navigation.ExpositionForm = Me
         Me.Hide()
     End Sub
 

@@ -60,7 +60,7 @@ Public Class frmSecçãoAço
     ''' record); "Other" defines the section in DefPerfil, and Cancel there goes back to the first
     ''' family.
     ''' </summary>
-    Private Sub Combo1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo1.SelectedIndexChanged
+    Protected Overridable Sub Combo1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo1.SelectedIndexChanged
         Combo2.Items.Clear()
         If Combo1.Text <> Outro Then
             FileOpen(1, dir_Renamed & "\data\" & Combo1.Text.ToLower & ".dat", OpenMode.Input)

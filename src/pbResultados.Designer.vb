@@ -27,16 +27,21 @@ Partial Class pbResultados
         '
         'ProgressBar1
         '
-        Me.ProgressBar1.Location = New System.Drawing.Point(10, 10)
+        Me.ProgressBar1.Location = New System.Drawing.Point(12, 18)
         Me.ProgressBar1.Name = "ProgressBar1"
-        Me.ProgressBar1.Size = New System.Drawing.Size(160, 22)
+        Me.ProgressBar1.Size = New System.Drawing.Size(276, 24)
         '
         'pbResultados
         '
-        Me.ClientSize = New System.Drawing.Size(360, 46)
+        Me.ClientSize = New System.Drawing.Size(300, 60)
+        Me.ControlBox = False
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Calculating..."
+        Me.TopMost = True
         Me.Controls.Add(Me.ProgressBar1)
         Me.Name = "pbResultados"
-        Me.Text = "pbResultados"
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub

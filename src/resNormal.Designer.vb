@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class resNormal
-    Inherits System.Windows.Forms.Form
+    Inherits frmResultadosCurva
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,135 +22,298 @@ Partial Class resNormal
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.Label2 = New System.Windows.Forms.Label
-        Me.Label3 = New System.Windows.Forms.Label
-        Me.Label5 = New System.Windows.Forms.Label
-        Me.Label10 = New System.Windows.Forms.Label
-        Me.Label11 = New System.Windows.Forms.Label
-        Me.Label15 = New System.Windows.Forms.Label
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CustomizeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.Panel2 = New System.Windows.Forms.Panel
         Me.Label16 = New System.Windows.Forms.Label
-        Me.Label17 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label6 = New System.Windows.Forms.Label
         Me.Label20 = New System.Windows.Forms.Label
-        Me.lblMomSignal = New System.Windows.Forms.Label
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.Label11 = New System.Windows.Forms.Label
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.Label10 = New System.Windows.Forms.Label
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.Label17 = New System.Windows.Forms.Label
+        Me.Label15 = New System.Windows.Forms.Label
         Me.lblMomfiEd = New System.Windows.Forms.Label
+        Me.lblMomSignal = New System.Windows.Forms.Label
         Me.lblMomfiRd = New System.Windows.Forms.Label
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.Button2 = New System.Windows.Forms.Button
+        Me.MenuStrip1.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
-        'Label2
+        'MenuStrip1
         '
-        Me.Label2.Location = New System.Drawing.Point(10, 10)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(160, 22)
-        Me.Label2.Text = "Label2"
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.HelpToolStripMenuItem})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
         '
-        'Label3
+        'FileToolStripMenuItem
         '
-        Me.Label3.Location = New System.Drawing.Point(10, 36)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(160, 22)
-        Me.Label3.Text = "Label3"
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripSeparator1, Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Text = "&File"
         '
-        'Label5
+        'ToolStripMenuItem1
         '
-        Me.Label5.Location = New System.Drawing.Point(10, 62)
-        Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(160, 22)
-        Me.Label5.Text = "Label5"
+        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Text = "New"
         '
-        'Label10
+        'ToolStripSeparator1
         '
-        Me.Label10.Location = New System.Drawing.Point(10, 88)
-        Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(160, 22)
-        Me.Label10.Text = "Label10"
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         '
-        'Label11
+        'ExitToolStripMenuItem
         '
-        Me.Label11.Location = New System.Drawing.Point(10, 114)
-        Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(160, 22)
-        Me.Label11.Text = "Label11"
+        Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
+        Me.ExitToolStripMenuItem.Text = "E&xit"
         '
-        'Label15
+        'ToolsToolStripMenuItem
         '
-        Me.Label15.Location = New System.Drawing.Point(10, 140)
-        Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(160, 22)
-        Me.Label15.Text = "Label15"
+        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CustomizeToolStripMenuItem})
+        Me.ToolsToolStripMenuItem.Name = "ToolsToolStripMenuItem"
+        Me.ToolsToolStripMenuItem.Text = "&Tools"
+        '
+        'CustomizeToolStripMenuItem
+        '
+        Me.CustomizeToolStripMenuItem.Name = "CustomizeToolStripMenuItem"
+        Me.CustomizeToolStripMenuItem.Text = "Report..."
+        '
+        'HelpToolStripMenuItem
+        '
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem})
+        Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
+        Me.HelpToolStripMenuItem.Text = "&Help"
+        '
+        'AboutToolStripMenuItem
+        '
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        Me.AboutToolStripMenuItem.Text = "About..."
+        '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.Label16)
+        Me.Panel2.Controls.Add(Me.Label1)
+        Me.Panel2.Controls.Add(Me.Label2)
+        Me.Panel2.Controls.Add(Me.Label4)
+        Me.Panel2.Controls.Add(Me.Label5)
+        Me.Panel2.Controls.Add(Me.Label6)
+        Me.Panel2.Controls.Add(Me.Label20)
+        Me.Panel2.Controls.Add(Me.Panel1)
+        Me.Panel2.Location = New System.Drawing.Point(12, 40)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(536, 48)
         '
         'Label16
         '
-        Me.Label16.Location = New System.Drawing.Point(10, 166)
+        Me.Label16.Location = New System.Drawing.Point(0, 0)
         Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(160, 22)
-        Me.Label16.Text = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(220, 20)
+        Me.Label16.Text = "Section factor"
         '
-        'Label17
+        'Label1
         '
-        Me.Label17.Location = New System.Drawing.Point(10, 192)
-        Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(160, 22)
-        Me.Label17.Text = "Label17"
+        Me.Label1.Location = New System.Drawing.Point(224, 0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(12, 20)
+        Me.Label1.Text = "A"
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(235, 5)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(12, 20)
+        Me.Label2.Text = "m"
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!)
+        '
+        'Label4
+        '
+        Me.Label4.Location = New System.Drawing.Point(247, 0)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(44, 20)
+        Me.Label4.Text = "/V ="
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(304, 0)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(70, 20)
+        Me.Label5.Text = ""
+        '
+        'Label6
+        '
+        Me.Label6.Location = New System.Drawing.Point(376, 0)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(30, 20)
+        Me.Label6.Text = "m-1"
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(10, 218)
+        Me.Label20.Location = New System.Drawing.Point(408, 0)
         Me.Label20.Name = "Label20"
-        Me.Label20.Size = New System.Drawing.Size(160, 22)
-        Me.Label20.Text = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(128, 20)
+        Me.Label20.Text = ""
         '
-        'lblMomSignal
+        'Panel1
         '
-        Me.lblMomSignal.Location = New System.Drawing.Point(10, 244)
-        Me.lblMomSignal.Name = "lblMomSignal"
-        Me.lblMomSignal.Size = New System.Drawing.Size(160, 22)
-        Me.lblMomSignal.Text = "lblMomSignal"
+        Me.Panel1.Controls.Add(Me.Label11)
+        Me.Panel1.Controls.Add(Me.Label7)
+        Me.Panel1.Controls.Add(Me.Label10)
+        Me.Panel1.Controls.Add(Me.Label8)
+        Me.Panel1.Location = New System.Drawing.Point(0, 24)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(536, 24)
+        '
+        'Label11
+        '
+        Me.Label11.Location = New System.Drawing.Point(0, 0)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(220, 20)
+        Me.Label11.Text = "Section factor with shadow effect"
+        '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(224, 0)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(78, 20)
+        Me.Label7.Text = "ksh [Am/V] ="
+        '
+        'Label10
+        '
+        Me.Label10.Location = New System.Drawing.Point(304, 0)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(70, 20)
+        Me.Label10.Text = ""
+        '
+        'Label8
+        '
+        Me.Label8.Location = New System.Drawing.Point(376, 0)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(30, 20)
+        Me.Label8.Text = "m-1"
+        '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(12, 96)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(536, 40)
+        Me.Label3.Text = ""
+        '
+        'Label17
+        '
+        Me.Label17.Location = New System.Drawing.Point(12, 160)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(536, 20)
+        Me.Label17.Text = ""
+        '
+        'Label15
+        '
+        Me.Label15.Location = New System.Drawing.Point(12, 184)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(536, 36)
+        Me.Label15.Text = ""
         '
         'lblMomfiEd
         '
-        Me.lblMomfiEd.Location = New System.Drawing.Point(10, 270)
+        Me.lblMomfiEd.Location = New System.Drawing.Point(12, 222)
         Me.lblMomfiEd.Name = "lblMomfiEd"
-        Me.lblMomfiEd.Size = New System.Drawing.Size(160, 22)
-        Me.lblMomfiEd.Text = "lblMomfiEd"
+        Me.lblMomfiEd.Size = New System.Drawing.Size(100, 20)
+        Me.lblMomfiEd.Text = ""
+        '
+        'lblMomSignal
+        '
+        Me.lblMomSignal.Location = New System.Drawing.Point(116, 222)
+        Me.lblMomSignal.Name = "lblMomSignal"
+        Me.lblMomSignal.Size = New System.Drawing.Size(20, 20)
+        Me.lblMomSignal.Text = ""
         '
         'lblMomfiRd
         '
-        Me.lblMomfiRd.Location = New System.Drawing.Point(10, 296)
+        Me.lblMomfiRd.Location = New System.Drawing.Point(140, 222)
         Me.lblMomfiRd.Name = "lblMomfiRd"
-        Me.lblMomfiRd.Size = New System.Drawing.Size(160, 22)
-        Me.lblMomfiRd.Text = "lblMomfiRd"
+        Me.lblMomfiRd.Size = New System.Drawing.Size(100, 20)
+        Me.lblMomfiRd.Text = ""
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(12, 256)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(110, 30)
+        Me.Button1.Text = "Graph"
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(134, 256)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(110, 30)
+        Me.Button2.Text = "<< Back"
         '
         'resNormal
         '
-        Me.ClientSize = New System.Drawing.Size(360, 332)
-        Me.Controls.Add(Me.Label2)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.ClientSize = New System.Drawing.Size(560, 300)
+        Me.Text = "ISO 834 standard fire curve"
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.Label5)
-        Me.Controls.Add(Me.Label10)
-        Me.Controls.Add(Me.Label11)
-        Me.Controls.Add(Me.Label15)
-        Me.Controls.Add(Me.Label16)
         Me.Controls.Add(Me.Label17)
-        Me.Controls.Add(Me.Label20)
-        Me.Controls.Add(Me.lblMomSignal)
+        Me.Controls.Add(Me.Label15)
         Me.Controls.Add(Me.lblMomfiEd)
+        Me.Controls.Add(Me.lblMomSignal)
         Me.Controls.Add(Me.lblMomfiRd)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Button2)
+        Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "resNormal"
-        Me.Text = "resNormal"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
 
-    Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents lblMomSignal As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents lblMomfiEd As System.Windows.Forms.Label
+    Friend WithEvents lblMomSignal As System.Windows.Forms.Label
     Friend WithEvents lblMomfiRd As System.Windows.Forms.Label
 End Class

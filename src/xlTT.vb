@@ -41,10 +41,10 @@ Public Class xlTT
     End Function
 
     ''' <summary>
-    ''' The checks run in a fixed order: folder permission, coefficient, cell values, ascending
-    ''' order, writing TT.txt and mTemperatura, t=0, the save prompt, the duration checks for the
+    ''' The checks run in a fixed order: folder permission, coefficient, cell values, writing
+    ''' TT.txt and mTemperatura, ascending order, t=0, the save prompt, the duration checks for the
     ''' selected calculation, then the load calculation. TT.txt and mTemperatura are already
-    ''' rewritten when the t=0 check or any later check stops the OK.
+    ''' rewritten when the order check or any later check stops the OK.
     ''' </summary>
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
 
@@ -112,14 +112,6 @@ Public Class xlTT
         Next
 
 
-        'YES crescente
-        If Not éCrescente(mTemperatura) Then
-            If My.Settings.UserLanguagePreference = "pt" Then mensagem = "Ordene por ordem crescente!"
-            If My.Settings.UserLanguagePreference = "en" Then mensagem = "Sort in ascending order!"
-            MsgBox(mensagem, MsgBoxStyle.Exclamation, titulo)
-            Exit Sub
-        End If
-
         '///Text file
         f = New StreamWriter(dir_Renamed & "\data\TT.txt", False, System.Text.Encoding.Default)
         ' TT.txt is overwritten, not appended, with one "time;temp;" line per row in the system
@@ -147,6 +139,14 @@ Public Class xlTT
         Finally
             If f IsNot Nothing Then f.Dispose()
         End Try
+
+        'YES crescente
+        If Not éCrescente(mTemperatura) Then
+            If My.Settings.UserLanguagePreference = "pt" Then mensagem = "Ordene por ordem crescente!"
+            If My.Settings.UserLanguagePreference = "en" Then mensagem = "Sort in ascending order!"
+            MsgBox(mensagem, MsgBoxStyle.Exclamation, titulo)
+            Exit Sub
+        End If
 
         ' The curve must start at exactly time 0.
         If mTemperatura(0, 0) <> 0 Then
@@ -519,8 +519,8 @@ Public Class xlTT
                         End If
 
                         row += 1
-                        ' "10<tab>500" becomes "10;500;" and splits into "10", "500" and "".
-                        ' Rows.Add ignores values beyond the two columns.
+                        ' "10<tab>500" becomes "10;500;" and splits into "10", "500" and "";
+                        ' only the two columns are added (Mono refuses more values than columns).
                         If Not l.EndsWith(";") Then
                             l &= ";"
                         End If
@@ -529,7 +529,7 @@ Public Class xlTT
                         parts = l.Split(";") ' new
                         If parts.Length = 1 Then parts = l.Split(vbTab)
 
-                        DataGridView1.Rows.Add(parts)
+                        DataGridView1.Rows.Add(parts(0), parts(1))
 
                     Loop While l IsNot Nothing
 
@@ -655,7 +655,7 @@ Public Class xlTT
                                 If split.Length = 1 Then
                                     split = l.Split(vbTab) 'DEPRECATED
                                 End If
-                                DataGridView1.Rows.Add(split)
+                                DataGridView1.Rows.Add(split(0), split(1))
 
                             Loop While l IsNot Nothing
 
