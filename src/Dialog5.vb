@@ -17,7 +17,16 @@ Public Class Dialog5
         Me.Close()
     End Sub
 
-  
+    ''' <summary>
+    ''' The number of fires is asked for the localised fire only; the parametric fire keeps one,
+    ''' which leaves No enabled.
+    ''' </summary>
+    Private Sub Dialog5_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        Label2.Visible = Not Curvas.Option4.Checked
+        ComboBox1.Visible = Label2.Visible
+        If Curvas.Option4.Checked Or ComboBox1.SelectedIndex < 0 Then ComboBox1.SelectedIndex = 0
+    End Sub
+
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Only the first curve type (index 0) allows No; any other selection leaves Yes as the
         ' only way forward.

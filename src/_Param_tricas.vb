@@ -199,7 +199,8 @@ Module _Paramétricas
     Sub p_desprotegido()
         Dim dhi, ksh, raio, esp_isolante, tfo, tfi2, dltf, esp_fantasma, dtf, tfaux, fs, dlx, dltx, cqfdi, xf As Double
         Dim tr, dlt, dlti, tempo_parcial As Double
-        Dim gama As Double
+        ' k is this routine's own factor, not the shared lateral-torsional buckling k of _Geral.
+        Dim gama, k As Double
         Dim tlim As Double
         Dim dtg, tg, tf_novo, tfi As Double
         Dim tmax, xmax, t As Double
@@ -472,7 +473,7 @@ Initiation:
 
         Dim tfi2, esp_fantasma, massividade_bruta, kprot, cprot, roprot, raio, esp_isolante, hr11 As Double
         Dim tr, dlt, dlti, delta_temp, tempo_parcial As Double
-        Dim gama, cqfdi, xf, deltag_corrigido, ha, dp1, dp2, dltx, dlx As Double
+        Dim gama, cqfdi, xf, deltag_corrigido, ha, dp1, dp2, dltx, dlx, k As Double
         Dim tlim As Double
         Dim dtg, tg, tgi, tfi As Double
         Dim tmax, xmax As Double
@@ -616,10 +617,14 @@ aqui:
                 pbResultados.Close()
                 Exit Sub
             End If
+            ' Each pass starts afresh: the step and the steel temperature of the previous pass
+            ' are not carried over.
+            hr11 = 0.05
             tempo_parcial = 0.0
             dlti = 0.0
             tgi = 20
             tfi = 20
+            tfi2 = tfi
             contador1 = 0
 
             Do
@@ -737,10 +742,12 @@ Initiate:
         pbResultados.BringToFront()
 
 
+        hr11 = 0.05
         tempo_parcial = 0.0
         dlti = 0.0
         tgi = 20
         tfi = 20
+        tfi2 = tfi
 
         ReDim Preserve x_tempo(0)
         ReDim Preserve y_aço(0)
@@ -883,6 +890,68 @@ Iniciar:
         pbResultados.Close()
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Thermal absorptivity b of the enclosure (EN 1991-1-2 A.2): the b of each surface (two
+    ''' layers through factor_b, which reads p_tmax) weighted by its area less its openings, over
+    ''' A_t - A_v. Walls 1 and 3 span the width and walls 2 and 4 the depth, as in the opening
+    ''' checks of pCompartimento.
+    ''' </summary>
+    Function p_bCompartimento() As Double
+        Dim soma, area, b1, b2 As Double
+        For j As Integer = 1 To 6
+            With p_Camadas(j)
+                b1 = Math.Sqrt(.Densidade1 * .condTermica1 * .calorEspec1)
+                ' One layer only: b2 = b1 makes factor_b give b1.
+                b2 = b1
+                If .Material2 <> "" Then b2 = Math.Sqrt(.Densidade2 * .condTermica2 * .calorEspec2)
+                Select Case j
+                    Case 1, 2
+                        area = p_comprimento * p_largura
+                    Case 3, 5
+                        area = p_largura * p_altura - p_Aberturas(j - 2).areav
+                    Case Else
+                        area = p_comprimento * p_altura - p_Aberturas(j - 2).areav
+                End Select
+                soma += factor_b(b1, b2, .S1, .S2, .condTermica1, .calorEspec1, .Densidade1) * area
+            End With
+        Next
+        Return soma / (p_areat - p_areav)
+    End Function
+
+    ''' <summary>
+    ''' Before a run: when the data changed since it was last saved or opened, asks whether to save
+    ''' it. Yes saves through gravar (a cancelled save stops the run); No clears the change flag.
+    ''' </summary>
+    Function p_PerguntaGravar(ByRef alterado As Boolean, ByVal gravar As Func(Of Boolean)) As Boolean
+        If Not alterado Then Return True
+        Dialog4.Label1.Text = ptEn("Deseja gravar os dados térmicos?", "Do you wish to save thermal data?")
+        Dialog4.Text = titulo
+        If Dialog4.ShowDialog() = DialogResult.Yes Then Return gravar()
+        alterado = False
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Next of pIncêndio and pUtilizador (p_qtd, p_O, p_tlim set, and p_b for user parameters):
+    ''' t_max in hours and Γ of the parametric curve (EN 1991-1-2 A.2), the heating of the
+    ''' unprotected or protected member, then the results in place of the input form.
+    ''' </summary>
+    Sub p_Aquecimento(ByVal janela As Form)
+        p_tmax = Math.Max(0.0002 * p_qtd / p_O, p_tlim)
+        If Not utilizador Then p_b = p_bCompartimento()
+        p_gama = (p_O / p_b) ^ 2 / (0.04 / 1160) ^ 2
+        mensagem = ""
+        If protecção Then p_protegido() Else p_desprotegido()
+        If mensagem <> "" Then
+            pbResultados.Close()
+            MsgBox(mensagem, MsgBoxStyle.Exclamation, titulo)
+            Exit Sub
+        End If
+        janela.Hide()
+        resParametrica.Show()
+        resParametrica.BringToFront()
     End Sub
 
 End Module

@@ -81,6 +81,11 @@ Partial Public Class pCompartimento
         [Save]()
     End Sub
 
+    Private Sub OpenCompartmentPropertiesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenCompartmentPropertiesToolStripMenuItem.Click
+        OpenFileDialog1.Filter = ptEn("Ficheiros térmicos do Elefir-EN (*.thermal)|*.thermal|Todos os ficheiros (*.*)|*.*", "Elefir-EN thermal files (*.thermal)|*.thermal|All files (*.*)|*.*")
+        If OpenFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then Open(OpenFileDialog1.FileName)
+    End Sub
+
     ''' <summary>
     ''' Returns True only when the dialog is confirmed and the write completes. Cancel returns
     ''' False. An exception shows the error box and falls through, so the default False is returned.
