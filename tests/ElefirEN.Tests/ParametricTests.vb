@@ -122,20 +122,32 @@ Public Class ParametricTests
     End Sub
 
     ''' <summary>
-    ''' Clicks the button with this text in the next file dialog (Mono draws it as a modal form).
+    ''' Clicks the button with this text in the next file dialog (Mono draws it as a modal form),
+    ''' a second after it opens: Mono's dialog lists its folder on a thread that fails once the
+    ''' dialog is gone.
     ''' </summary>
     Private Shared Sub Clicar(ByVal texto As String)
         Dim timer As New Timer With {.Interval = 100}
+        Dim vezes As Integer = 0
         Dim todos As Func(Of Control, IEnumerable(Of Control)) = Function(c) c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(todos(x)))
         AddHandler timer.Tick, Sub()
                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
                                        Dim b = todos(f).OfType(Of Button)().FirstOrDefault(Function(x) x.Text = texto)
-                                       If b IsNot Nothing Then timer.Stop() : b.PerformClick()
+                                       If b IsNot Nothing Then vezes += 1
+                                       If vezes > 10 Then timer.Stop() : b.PerformClick() : Exit For
                                    Next
                                End Sub
         timer.Start()
     End Sub
 
+    ''' <summary>
+    ''' A new file in a folder of its own, which the file dialogs list quickly.
+    ''' </summary>
+    Private Shared Function NovoFicheiro(ByVal nome As String) As String
+        Dim pasta = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ElefirEN.Tests.thermal")).FullName
+        File.Delete(Path.Combine(pasta, nome))
+        Return Path.Combine(pasta, nome)
+    End Function
 
     <Fact>
     Public Sub UserParametersFromAFileHeatTheUnprotectedSection()
@@ -147,8 +159,7 @@ Public Class ParametricTests
                    For i As Integer = 0 To 5
                        caixas(i).Text = valores(i)
                    Next
-                   Dim ficheiro = Path.Combine(Path.GetTempPath(), "i12-utilizador.thermal")
-                   File.Delete(ficheiro)
+                   Dim ficheiro = NovoFicheiro("utilizador.thermal")
                    u.SaveFileDialog1.FileName = ficheiro
                    Clicar("Save")
                    u.SaveToolStripMenuItem.PerformClick()
@@ -204,8 +215,7 @@ Public Class ParametricTests
                    Dim i = Forms.pIncêndio
                    i.TextBox11.Text = "600"
                    i.ComboBox2.Text = "18"
-                   Dim ficheiro = Path.Combine(Path.GetTempPath(), "i12-compartimento.thermal")
-                   File.Delete(ficheiro)
+                   Dim ficheiro = NovoFicheiro("compartimento.thermal")
                    c.SaveFileDialog1.FileName = ficheiro
                    Clicar("Save")
                    i.SaveToolStripMenuItem.PerformClick()
