@@ -936,7 +936,7 @@ Iniciar:
     ''' <summary>
     ''' Next of pIncêndio and pUtilizador (p_qtd, p_O, p_tlim set, and p_b for user parameters):
     ''' t_max in hours and Γ of the parametric curve (EN 1991-1-2 A.2), the heating of the
-    ''' unprotected or protected member, then the results in place of the input form.
+    ''' unprotected or protected member, then the results (resParametrica) in place of the input form.
     ''' </summary>
     Sub p_Aquecimento(ByVal janela As Form)
         p_tmax = Math.Max(0.0002 * p_qtd / p_O, p_tlim)
@@ -950,8 +950,7 @@ Iniciar:
             Exit Sub
         End If
         janela.Hide()
-        resParametrica.Show()
-        resParametrica.BringToFront()
+        Curvas.CalcMechanicResponse(enumMechanicResponseType.Parametric)
     End Sub
 
 End Module

@@ -59,7 +59,7 @@ Public Class pCamadas
 
     Private Function Texto(ByVal v As Double) As String
         If v = 0 Then Return ""
-        Return Str(v).Trim
+        Return v.ToString(Globalization.CultureInfo.InvariantCulture)
     End Function
 
     Private Function Valor(ByVal caixa As TextBox) As Double
@@ -141,6 +141,6 @@ Public Class pCamadas
     End Sub
 
     Private Sub pCamadas_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        fecharJanela(Me, e)
+        menuJanela(Me, sender, e)
     End Sub
 End Class

@@ -103,7 +103,6 @@ Public Class pIncêndio
             Exit Sub
         End If
         If Not p_PerguntaGravar(p_SaveAsCurva_Changes, AddressOf pCompartimento.Save) Then Exit Sub
-        utilizador = False
         p_qfd = Val(TextBox13.Text)
         p_tlim = Val(ComboBox2.Text) / 60
         ' Fire load density related to the total area of the enclosure.
@@ -121,23 +120,11 @@ Public Class pIncêndio
         pCompartimento.Save()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        novoCálculo(Me)
-    End Sub
-
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
-        sair()
-    End Sub
-
     Private Sub CustomizeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomizeToolStripMenuItem.Click
         relatorio2()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        mostrarAcerca(Me)
-    End Sub
-
-    Private Sub pIncêndio_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        fecharJanela(Me, e)
+    Private Sub Menus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click, ExitToolStripMenuItem.Click, AboutToolStripMenuItem.Click, Me.FormClosing
+        menuJanela(Me, sender, e)
     End Sub
 End Class

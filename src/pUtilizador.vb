@@ -73,7 +73,6 @@ Public Class pUtilizador
             Exit Sub
         End If
         If Not p_PerguntaGravar(p_SaveAsUser_Changes, AddressOf Save) Then Exit Sub
-        utilizador = True
         p_tlim = Val(TextBox1.Text) / 60
         p_areat = Val(TextBox2.Text)
         p_area = Val(TextBox3.Text)
@@ -94,23 +93,11 @@ Public Class pUtilizador
         Save()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        novoCálculo(Me)
-    End Sub
-
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
-        sair()
-    End Sub
-
     Private Sub CustomizeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomizeToolStripMenuItem.Click
         relatorio2()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        mostrarAcerca(Me)
-    End Sub
-
-    Private Sub pUtilizador_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        fecharJanela(Me, e)
+    Private Sub Menus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click, ExitToolStripMenuItem.Click, AboutToolStripMenuItem.Click, Me.FormClosing
+        menuJanela(Me, sender, e)
     End Sub
 End Class

@@ -4,8 +4,8 @@ Imports Elefir_EN.My
 ''' <summary>
 ''' Job 28: the parametric fire on an unprotected HE 140 B in tension (mode d, 500 kN: critical
 ''' temperature 591.8 ºC), exposed on four sides, from the compartment (pCompartimento, pCamadas,
-''' pAberturas, pIncêndio) or from user parameters (pUtilizador) to resParametrica. Curvas is
-''' stood in for: its Option4 checked and the forms opened as its Dialog5 answer would.
+''' pAberturas, pIncêndio) or from user parameters (pUtilizador), from Curvas (Option4) and Dialog5
+''' to resParametrica.
 ''' </summary>
 Public Class ParametricTests
     ''' <summary>
@@ -18,7 +18,8 @@ Public Class ParametricTests
     End Property
 
     ''' <summary>
-    ''' The member and exposure as the tension check leaves them, and an empty compartment.
+    ''' The tension check and its exposure on to Curvas, the parametric fire chosen there, and an
+    ''' empty compartment.
     ''' </summary>
     Private Shared Sub Membro()
         For Each w In Application.OpenForms.Cast(Of Form)().ToList()
@@ -29,10 +30,8 @@ Public Class ParametricTests
         f.TextBox1.Text = "500"
         f.Command3.PerformClick()
         Ui.Pump()
-        Forms.cExposiçãoIH.Option1.Checked = True
-        Forms.cExposiçãoIH.Hide()
+        ThermalTests.ExposiçãoIH()
         Forms.Curvas.Option4.Checked = True
-        _Geral.protecção = False
         _Paramétricas.p_Camadas = New _Paramétricas.p_Camada(6) {}
         _Paramétricas.p_Aberturas = New _Paramétricas.pAbertura(4) {}
         With Forms.pCompartimento
@@ -43,12 +42,25 @@ Public Class ParametricTests
     End Sub
 
     ''' <summary>
+    ''' Next on Curvas, Dialog5 answered: Yes for the user parameters, No for the compartment.
+    ''' </summary>
+    Private Shared Sub Curvas(ByVal resposta As DialogResult)
+        Assert.True(Forms.Curvas.Visible)
+        Dim seen = Ui.AnswerModals(resposta)
+        Forms.Curvas.Command1.PerformClick()
+        Ui.Pump()
+        Assert.Single(seen)
+    End Sub
+
+    ''' <summary>
     ''' A 3 m high, 5 m deep, 4 m wide room of 0.2 m of concrete (b = √(2300·1.6·1000) = 1918.3),
     ''' with a 2 m by 1.5 m window on wall 1 (O = 3·√2/94 = 0.0451 m½), through the forms.
     ''' </summary>
     Private Shared Sub Compartimento(Optional ByVal janela As String = "1.5")
         Dim c = Forms.pCompartimento
-        c.Show()
+        Curvas(DialogResult.No)
+        Assert.True(c.Visible)
+        Assert.False(_Geral.utilizador)
         c.TextBox1.Text = "3" : c.TextBox2.Text = "5" : c.TextBox3.Text = "4"
         For s As Integer = 0 To 5
             c.ComboBox1.SelectedIndex = s
@@ -153,7 +165,9 @@ Public Class ParametricTests
     Public Sub UserParametersFromAFileHeatTheUnprotectedSection()
         Ui.Run(Sub()
                    Membro()
+                   Curvas(DialogResult.Yes)
                    Dim u = Forms.pUtilizador
+                   Assert.True(u.Visible)
                    Dim valores() As String = {"20", "94", "20", "1918.3", "0.0451", "441.5"}
                    Dim caixas() As TextBox = {u.TextBox1, u.TextBox2, u.TextBox3, u.TextBox4, u.TextBox5, u.TextBox6}
                    For i As Integer = 0 To 5
@@ -166,19 +180,21 @@ Public Class ParametricTests
                    Ui.Pump()
                    Assert.Equal("#parametric curve userdefined 1.0", File.ReadLines(ficheiro).First())
 
-                   ' Dialog5 opens it: Yes, the user parameters.
+                   ' Back; Dialog5 opens it (no number of fires asked): Yes, the user parameters.
                    For Each c In caixas
                        c.Text = ""
                    Next
+                   u.Command2.PerformClick()
                    Dim d = Forms.Dialog5
                    d.OpenFileDialog1.FileName = ficheiro
                    Clicar("Open file...")
                    Clicar("Open")
-                   Assert.Equal(DialogResult.Yes, d.ShowDialog())
+                   Forms.Curvas.Command1.PerformClick()
+                   Ui.Pump()
                    Assert.False(d.ComboBox1.Visible)
+                   Assert.True(u.Visible)
                    Assert.Equal(valores, caixas.Select(Function(c) c.Text).ToArray())
 
-                   u.Show()
                    u.Command3.PerformClick()
                    Ui.Pump()
                    Dim r = Forms.resParametrica
@@ -190,10 +206,10 @@ Public Class ParametricTests
 
                    r.Button1.PerformClick()
                    Assert.True(Forms.Gráfico.Visible)
-                   Forms.Gráfico.Hide()
 
                    ' A fuel controlled fire (qt,d = 42.6 MJ/m²): its k of A.2 leaves the shared one.
                    _Geral.k = 0.5
+                   Forms.Gráfico.Hide()
                    u.Show()
                    u.TextBox4.Text = "1000" : u.TextBox5.Text = "0.1" : u.TextBox6.Text = "200"
                    Dim seen = Ui.AnswerModals(DialogResult.No)
@@ -223,6 +239,7 @@ Public Class ParametricTests
                    Assert.False(_Paramétricas.p_SaveAsCurva_Changes)
 
                    Membro()
+                   Curvas(DialogResult.No)
                    c.TextBox1.Text = "" : i.TextBox11.Text = ""
                    Assert.True(c.Open(ficheiro))
                    Assert.Equal("3", c.TextBox1.Text)
@@ -247,8 +264,8 @@ Public Class ParametricTests
     Public Sub CompartmentChecksLayersOpeningFactorAndFloorArea()
         Ui.Run(Sub()
                    Membro()
+                   Curvas(DialogResult.No)
                    Dim c = Forms.pCompartimento
-                   c.Show()
                    c.TextBox1.Text = "3" : c.TextBox2.Text = "5" : c.TextBox3.Text = "4"
                    Dim seen = Ui.AnswerModals(DialogResult.OK)
                    c.Command3.PerformClick()
@@ -265,7 +282,8 @@ Public Class ParametricTests
                    Assert.Single(seen)
                    Assert.StartsWith("Please define the material, thickness", _Geral.mensagem)
                    Assert.True(Forms.pCamadas.Visible)
-                   Forms.pCamadas.Hide()
+                   Forms.pCamadas.Command2.PerformClick()
+                   c.Command2.PerformClick()
 
                    ' A 2 m by 0.2 m window: O = 0.4·√2/94 = 0.0060 m½.
                    Compartimento("0.2")
@@ -285,8 +303,9 @@ Public Class ParametricTests
                    Assert.Equal("", c.TextBox2.Text)
 
                    ' User parameters: O within 0.02 to 0.20.
+                   c.Command2.PerformClick()
+                   Curvas(DialogResult.Yes)
                    Dim u = Forms.pUtilizador
-                   u.Show()
                    For Each caixa In {u.TextBox1, u.TextBox2, u.TextBox3, u.TextBox4, u.TextBox6}
                        caixa.Text = "1"
                    Next

@@ -77,7 +77,7 @@ Public Class ThermalTests
     ''' Next on cExposiçãoIH for four sides, unprotected (ProtectionTests may leave Option4 checked
     ''' beside Option3, through AutoCheck).
     ''' </summary>
-    Private Shared Sub ExposiçãoIH()
+    Friend Shared Sub ExposiçãoIH()
         Jan.cExposiçãoIH.Option1.Checked = True
         Jan.cExposiçãoIH.Option4.Checked = False
         Jan.cExposiçãoIH.Option3.Checked = True
