@@ -105,13 +105,14 @@ Public Class Curvas
     End Sub
 
     ''' <summary>
-    ''' Back to the protection form (enabled for a protected member only).
+    ''' Back to the protection form that went on to this one (enabled for a protected member only):
+    ''' dlgEspessura after the property table, else Revestimento.
     ''' </summary>
     Private Sub Command6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command6.Click
         Me.Hide()
         If revInterpol Then
-            revTemperatura.Show()
-            revTemperatura.BringToFront()
+            dlgEspessura.Show()
+            dlgEspessura.BringToFront()
         Else
             Revestimento.Show()
             Revestimento.BringToFront()

@@ -7,8 +7,8 @@ Imports Elefir_EN.My
 ''' </summary>
 Public Class ProtectionTests
     ''' <summary>
-    ''' The tension check in a thermal mode, then what the exposure form's Next does for a
-    ''' protected section (cExposiçãoC.Command3), and the choice in dlgRevestimento.
+    ''' The tension check in a thermal mode, then the exposure form's Next for a protected section
+    ''' and the choice in dlgRevestimento.
     ''' </summary>
     Private Shared Sub Proteger(ByVal modo As Action(Of calc_Tracção), ByVal tabela As Boolean)
         Dim f = MemberTests.Abrir(Of calc_Tracção)(Function(m) m.RadioButton1)
@@ -16,21 +16,19 @@ Public Class ProtectionTests
         MemberTests.Calcular(f)
         Dim expo = MyProject.Forms.cExposiçãoIH
         Assert.True(expo.Visible)
-        ' Four sides (Frame1) and contour protection (Frame2), apart even in the form's skeleton.
+        ' Four sides (Frame1) and contour protection (Frame2), each in its own frame.
         expo.Option1.Checked = True
-        expo.Option4.AutoCheck = False
         expo.Option4.Checked = True
-        expo.Option4.AutoCheck = True
         Assert.True(expo.Option1.Checked)
-        _Geral.protecção = True
-        _Geral.cExposição = 2
-        expo.Hide()
         For Each w As Form In New Form() {MyProject.Forms.Curvas, MyProject.Forms.revTemperatura, MyProject.Forms.dlgEspessura}
             w.Hide()
         Next
         Dim d = MyProject.Forms.dlgRevestimento
-        d.Show()
-        If tabela Then d.OK_Button.PerformClick() Else d.Cancel_Button.PerformClick()
+        ThermalTests.AoMostrar(d, Sub() If tabela Then d.OK_Button.PerformClick() Else d.Cancel_Button.PerformClick())
+        expo.Command3.PerformClick()
+        Assert.False(expo.Visible)
+        Assert.True(_Geral.protecção And MyProject.Forms.Curvas.Command6.Enabled)
+        Assert.Equal(2, _Geral.cExposição)
         Assert.Equal(tabela, _Geral.revInterpol)
         _Geral.calcTempoAtraso = False
         MyProject.Forms.Curvas.Option1.Checked = True
@@ -150,7 +148,10 @@ Public Class ProtectionTests
                    Assert.Equal(0.025, _Geral.esp_prot)
                    Assert.False(_Geral.espCalcular)
                    Assert.Equal(271.8, Math.Round(_Curvas.temperaturaprot(_Geral.tempo_critico), 1))
-                   c.Hide()
+                   ' Back to the protection: the thickness, the form that went on to Curvas.
+                   c.Command6.PerformClick()
+                   Assert.True(e.Visible)
+                   e.Hide()
                End Sub)
     End Sub
 

@@ -74,12 +74,10 @@ Public Class ThermalTests
     End Sub
 
     ''' <summary>
-    ''' Next on cExposiçãoIH for four sides, unprotected (ProtectionTests may leave Option4 checked
-    ''' beside Option3, through AutoCheck).
+    ''' Next on cExposiçãoIH for four sides, unprotected.
     ''' </summary>
     Friend Shared Sub ExposiçãoIH()
         Jan.cExposiçãoIH.Option1.Checked = True
-        Jan.cExposiçãoIH.Option4.Checked = False
         Jan.cExposiçãoIH.Option3.Checked = True
         Jan.cExposiçãoIH.Command3.PerformClick()
     End Sub
