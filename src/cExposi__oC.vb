@@ -99,6 +99,13 @@ Public Class cExposiçãoC
         ElseIf y = (opção10b And calc_BIFlexão.RadioButton1.Checked = False) Then
             calc_BIFlexão.Show()
             calc_BIFlexão.BringToFront()
+        ElseIf y = (opção4b_3 Or opção4c_3) Then
+            ' A continuous beam at a given time has no result before the fire.
+            Navigation.MechanicalForm.Show()
+            Navigation.MechanicalForm.BringToFront()
+        ElseIf y = (opção6 And calc_FlexãoComposta.RadioButton8.Checked) Then
+            calc_FlexãoComposta.Show()
+            calc_FlexãoComposta.BringToFront()
         ElseIf opção6 = False Then
 
             ResultadosMec.Show()

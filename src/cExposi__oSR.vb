@@ -69,6 +69,13 @@ Public Class cExposiçãoSR
             Case opção10b And calc_BIFlexão.RadioButton1.Checked = False
                 calc_BIFlexão.Show()
                 calc_BIFlexão.BringToFront()
+            Case opção4b_3 Or opção4c_3
+                ' A continuous beam at a given time has no result before the fire.
+                Navigation.MechanicalForm.Show()
+                Navigation.MechanicalForm.BringToFront()
+            Case opção6 And calc_FlexãoComposta.RadioButton8.Checked
+                calc_FlexãoComposta.Show()
+                calc_FlexãoComposta.BringToFront()
             ' Reached only when none of the cases above matched. ResultadosFlexãoComposta is the
             ' target only when opção6 is True.
             Case opção6 = False

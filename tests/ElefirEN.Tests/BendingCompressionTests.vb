@@ -139,6 +139,8 @@ Public Class BendingCompressionTests
     <Fact>
     Public Sub ResistanceAtTimeBothAxesGoesToExposure()
         Ui.Run(Sub()
+                   ' No flag of an earlier check may take the exposure form's Back elsewhere.
+                   _Geral.reiniciarTUDO()
                    Dim f = Abrir(3, "4000", "0.7", "0.7", "200")
                    Diagrama(f.butMajorAxis, 2, False, "5")
                    Diagrama(f.butMinorAxis, 3, True, "2", "0", "4")
@@ -148,7 +150,9 @@ Public Class BendingCompressionTests
                    Assert.Equal("Critical time: 30.0 min", MyProject.Forms.resFlexãoComposta.Label4.Text)
                    Assert.True(MyProject.Forms.cExposiçãoIH.Visible)
                    Assert.Equal(1800, _Geral.tempo_critico)
-                   MyProject.Forms.cExposiçãoIH.Hide()
+                   ' Back: nothing was calculated before the fire.
+                   MyProject.Forms.cExposiçãoIH.Command2.PerformClick()
+                   Assert.True(f.Visible)
                End Sub)
     End Sub
 

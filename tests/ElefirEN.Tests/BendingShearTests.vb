@@ -155,6 +155,14 @@ Public Class BendingShearTests
                    Assert.True(expo.Visible)
                    Assert.True(_Geral.calctemp And _Geral.opção9_3)
                    Assert.Equal(1800, _Geral.tempo_critico)
+
+                   ' Back from the exposure form goes to the beam at a given time.
+                   Dim viga2 = Viga(False, "6000", "")
+                   viga2.RadioButton3.Checked = True
+                   viga2.Text3.Text = "30"
+                   viga2.Command3.PerformClick()
+                   expo.Command2.PerformClick()
+                   Assert.True(viga2.Visible)
                End Sub)
     End Sub
 
