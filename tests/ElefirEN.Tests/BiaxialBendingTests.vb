@@ -117,6 +117,17 @@ Public Class BiaxialBendingTests
                    Assert.True(_Geral.calctemp)
                    Assert.Equal(1800, _Geral.tempo_critico)
                    Assert.Equal("Critical time: 30.0 min", MyProject.Forms.resFlexãoTracção.Label4.Text)
+
+                   ' Unprotected under ISO 834: 789.6 ºC after 30 minutes, where the section is
+                   ' checked (Curvas.CalcMechanicResponse).
+                   MyProject.Forms.cExposiçãoIH.Option3.Checked = True
+                   MyProject.Forms.cExposiçãoIH.Command3.PerformClick()
+                   MyProject.Forms.Curvas.Option1.Checked = True
+                   MyProject.Forms.Curvas.Command1.PerformClick()
+                   Ui.Pump()
+                   Assert.True(MyProject.Forms.resNormal.Visible And MyProject.Forms.resFlexãoTracção.Visible)
+                   Assert.Equal("Cross-sectional resistance is not verified!", MyProject.Forms.resFlexãoTracção.Label1.Text)
+                   MyProject.Forms.resNormal.Hide()
                End Sub)
     End Sub
 
