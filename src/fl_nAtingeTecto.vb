@@ -60,25 +60,8 @@ Public Class fl_nAtingeTecto
         SaveAs()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        Me.Hide()
-        About.ShowDialog()
-        Me.Show()
-        Me.Focus()
-    End Sub
-
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
-        sair()
-    End Sub
-
-    ''' <summary>
-    ''' Closing is cancelled so the instance is kept; a close by the user goes through sair().
-    ''' </summary>
-    Private Sub fl_nAtingeTecto_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        Me.Show()
-        Me.Focus()
-        If e.CloseReason = CloseReason.UserClosing Then sair()
+    Private Sub Menus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click, ExitToolStripMenuItem.Click, AboutToolStripMenuItem.Click, Me.FormClosing
+        menuJanela(Me, sender, e)
     End Sub
 
 End Class
