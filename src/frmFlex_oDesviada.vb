@@ -199,32 +199,8 @@ Public MustInherit Class frmFlexãoDesviada
         exposição.BringToFront()
     End Sub
 
-    ''' <summary>
-    ''' After Dialog4 says anything but No: everything is reset and the main menu comes back in
-    ''' place of form f.
-    ''' </summary>
-    Friend Shared Sub Reiniciar(ByVal f As Form)
-        Dialog4.Label1.Text = T("Some data will be lost. Are you sure you want to restart calculation?")
-        Dialog4.Text = T("Warning")
-        If Dialog4.ShowDialog() = DialogResult.No Then Exit Sub
-        reiniciarTUDO()
-        MenuInicial.Show()
-        MenuInicial.BringToFront()
-        f.Hide()
-    End Sub
-
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        Reiniciar(Me)
-    End Sub
-
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
-        sair()
-    End Sub
-
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        Me.Hide()
-        About.ShowDialog()
-        Me.Show()
+    Private Sub Menus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click, ExitToolStripMenuItem.Click, AboutToolStripMenuItem.Click, Me.FormClosing
+        menuJanela(Me, sender, e)
     End Sub
 
     Private Sub ComoCalcularATemperaturaCríticaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComoCalcularATemperaturaCríticaToolStripMenuItem.Click
@@ -237,11 +213,4 @@ Public MustInherit Class frmFlexãoDesviada
         frmSteel.ShowDialog()
     End Sub
 
-    ''' <summary>
-    ''' Closing is always cancelled; a user close asks to exit the program.
-    ''' </summary>
-    Private Sub frmFlexãoDesviada_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        If e.CloseReason = CloseReason.UserClosing Then sair()
-    End Sub
 End Class

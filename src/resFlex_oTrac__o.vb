@@ -21,7 +21,7 @@ Public Class resFlexãoTracção
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        frmFlexãoDesviada.Reiniciar(Me)
+        novoCálculo(Me)
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
