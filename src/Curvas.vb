@@ -21,17 +21,16 @@ Public Class Curvas
             Case enumMechanicResponseType.Localized : resultados = resFogoLocalizado
         End Select
         Me.Hide()
-        resultados.Show()
-        resultados.BringToFront()
         ' The bi-axial checks at a given time (RadioButton4): the check of the cross-section at the
-        ' temperature reached, under the time resFlexãoTracção.Label4 holds (the reports read it).
+        ' temperature reached, on resFlexãoTracção under the time its Label4 holds (the reports
+        ' read it), behind the results form, which must be the one activated.
         If opção10 And calctemp Then
             If Val(classe) > 2 Then verifFT3(temperatura_critica, NfiEd, MyfiEd, MzfiEd) Else verifFT12(temperatura_critica, NfiEd, MyfiEd, MzfiEd)
             ' A load above the resistance there has been told by the check itself.
-            If mensagem <> "" Then Exit Sub
-            resFlexãoTracção.Show()
-            resFlexãoTracção.BringToFront()
+            If mensagem = "" Then resFlexãoTracção.Show()
         End If
+        resultados.Show()
+        resultados.BringToFront()
     End Sub
 
     ''' <summary>
