@@ -151,6 +151,12 @@ Public Class LocalisedFireTests
                    Dim r = MyProject.Forms.resFogoLocalizado
                    r.Actualizar(True)
                    Assert.Equal("The flame doesn't impact the ceiling of the compartment.", r.Label39.Text)
+                   ' For the compartment only, the flame temperature at the time is shown on the form.
+                   _Geral.opção7_1 = True
+                   r.Actualizar(True)
+                   _Geral.opção7_1 = False
+                   Assert.True(r.Visible And r.Label30.Visible)
+                   Assert.StartsWith("After 30.0 minutes, the flame has a temperature of", r.Label30.Text)
                End Sub)
     End Sub
 
