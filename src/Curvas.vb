@@ -29,6 +29,13 @@ Public Class Curvas
             ' A load above the resistance there has been told by the check itself.
             If mensagem = "" Then resFlexãoTracção.Show()
         End If
+        ' Bending with compression at a given time (RadioButton8): the member checked at the
+        ' temperature reached, on resFlexãoComposta under the time its Label4 holds.
+        If opção6 And calctemp Then
+            Dim tempo As String = resFlexãoComposta.Label4.Text
+            calc_FlexãoComposta.VerificarTemperatura()
+            resFlexãoComposta.Label4.Text = tempo
+        End If
         resultados.Show()
         resultados.BringToFront()
     End Sub

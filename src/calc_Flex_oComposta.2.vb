@@ -568,221 +568,7 @@ Partial Public Class calc_FlexãoComposta
                 End If
 
                 temperatura_critica = Val(Text2.Text)
-
-                ' Class 3 uses the class 3 section check; classes 1 and 2 use the class 1–2 check.
-                ' The member check that follows uses the same split.
-                If Val(classe) > 2 Then
-                    verifFT3(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
-                Else
-                    verifFT12(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
-                End If
-
-                If mensagem <> "" Then
-                    Exit Sub
-                End If
-
-                If Val(classe) <= 2 Then
-
-                    verifNMclasse12(NfiEd, MyfiEd, MzfiEd, betaMy, betaMz, betaMLT, lfiy, lfiz, lficontr)
-
-                Else
-
-                    verifNMclasse3(NfiEd, MyfiEd, MzfiEd, betaMy, betaMz, betaMLT, lfiy, lfiz, lficontr)
-
-                End If
-
-                If mensagem <> "" Then
-                    Exit Sub
-                End If
-
-                ' This stays True unless both moments exist with Ly ≠ Lz. False hides Label6–8 and
-                ' shows the redirection text.
-                indicadorded = True
-
-                If Val(classe) > 2 Then
-
-                    If momdef_y = True And momdef_z = True Then
-                        If ly = lz Then
-                            Muy = 0
-                            maior_Class3 = 0
-                            ' Muc1y is used here as the position along the member. The scan
-                            ' matches the critical-temperature one but keeps the largest uClass3.
-                            ' Because of >=, the last of equal maxima wins, unlike the
-                            ' first-minimum rule above.
-                            For Muc1y = 0 To ly / 100 Step 0.01 * (ly / 100)
-                                verifFT3(temperatura_critica, NfiEd, CalcularMomento(Muc1y, True), CalcularMomento(Muc1y, False))
-                                ' uClass3 is read before mensagem is checked, so a failing sample
-                                ' still updates maior_Class3.
-                                maior_Class3 = uClass3
-                                If mensagem <> "" Then
-                                    _desc_My = CalcularMomento(Muc1y, True)
-                                    _desc_Mz = CalcularMomento(Muc1y, False)
-                                    _desc_x = Muc1y
-                                    Exit Sub
-                                End If
-
-                                If maior_Class3 >= Muy Then
-                                    _desc_My = CalcularMomento(Muc1y, True)
-                                    _desc_Mz = CalcularMomento(Muc1y, False)
-                                    _desc_x = Muc1y
-                                    Muy = maior_Class3
-                                End If
-                            Next
-
-                            verifFT3(temperatura_critica, NfiEd, CalcularMomento(ly / 100, True), CalcularMomento(ly / 100, False))
-                            maior_Class3 = uClass3
-                            If mensagem <> "" Then
-
-                                _desc_My = CalcularMomento(ly / 100, True)
-                                _desc_Mz = CalcularMomento(ly / 100, False)
-                                _desc_x = ly / 100
-                                Exit Sub
-                            End If
-
-                            If maior_Class3 >= Muy Then
-                                _desc_My = CalcularMomento(ly / 100, True)
-                                _desc_Mz = CalcularMomento(ly / 100, False)
-                                _desc_x = ly / 100
-                                Muy = maior_Class3
-                            End If
-
-                            ' Evaluated again at the governing position, so uClass3 reflects that
-                            ' point.
-                            verifFT3(temperatura_critica, NfiEd, _desc_My, _desc_Mz)
-                            Muc2y = uClass3
-                        Else
-                            indicadorded = False
-                        End If
-                    Else
-
-                        verifFT3(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
-                        If mensagem <> "" Then
-                            Exit Sub
-                        End If
-
-
-                    End If
-
-                Else
-
-                    If momdef_y = True And momdef_z = True Then
-                        If ly = lz Then
-                            Muz = 0
-                            maior_Class12 = 0
-                            ' The same scan as for class 3, using u0 from the class 1–2 check.
-                            For Muc1z = 0 To ly / 100 Step 0.01 * (ly / 100)
-                                verifFT12(temperatura_critica, NfiEd, CalcularMomento(Muc1z, True), CalcularMomento(Muc1z, False))
-                                maior_Class12 = u0
-                                If mensagem <> "" Then
-
-                                    _desc_My = CalcularMomento(Muc1z, True)
-                                    _desc_Mz = CalcularMomento(Muc1z, False)
-                                    _desc_x = Muc1z
-                                    Exit Sub
-                                End If
-
-                                If maior_Class12 >= Muz Then
-                                    _desc_My = CalcularMomento(Muc1z, True)
-                                    _desc_Mz = CalcularMomento(Muc1z, False)
-                                    _desc_x = Muc1z
-                                    Muz = maior_Class12
-                                End If
-                            Next
-
-                            verifFT12(temperatura_critica, NfiEd, CalcularMomento(ly / 100, True), CalcularMomento(ly / 100, False))
-                            maior_Class12 = u0
-                            If mensagem <> "" Then
-                                _desc_My = CalcularMomento(ly / 100, True)
-                                _desc_Mz = CalcularMomento(ly / 100, False)
-                                _desc_x = ly / 100
-                                Exit Sub
-                            End If
-                            If maior_Class12 >= Muz Then
-                                _desc_My = CalcularMomento(ly / 100, True)
-                                _desc_Mz = CalcularMomento(ly / 100, False)
-                                _desc_x = ly / 100
-                                Muz = maior_Class12
-                            End If
-
-                            verifFT12(temperatura_critica, NfiEd, _desc_My, _desc_Mz)
-                            Muc2z = u0
-                        Else
-                            indicadorded = False
-                        End If
-                    Else
-
-                        verifFT12(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
-                        If mensagem <> "" Then
-                            Exit Sub
-                        End If
-
-
-                    End If
-
-                End If
-
-                resFC = resFlexãoComposta
-
-                resFC.Label5.Visible = False
-                resFC.Label10.Visible = True
-                resFC.Label11.Visible = True
-
-                If My.Settings.UserLanguagePreference = "pt" Then
-                    resFC.Label3.Text = secção & " (Classe " & classe
-                    If perfil = "CHS" Then
-                        resFC.Label3.Text &= " / considerando compressão"
-                    End If
-                    resFC.Label3.Text &= ")"
-                    resFC.Label4.Text = "Temperatura crítica: " & FormatarNum(temperatura_critica, 1) & " ºC"
-                    ' The blank spaces after "k" leave room for Label11 ("y,θ"). Its position
-                    ' differs per language because the preceding text has a different width.
-                    resFC.Label10.Text = "(Factor de redução, k     : " & FormatarNum(kfy(temperatura_critica), 3) & ")"
-                    resFC.Label11.Location = New Point(325, 33)
-
-                    If indicadorded = False Then
-                        resFC.Label6.Visible = False
-                        resFC.Label7.Visible = False
-                        resFC.Label8.Visible = False
-                        resFC.Label9.Text = "A resistência da secção transversal deve ser verificada usando a opção ""Elemento sujeito a flexão e esforço axial (verificação da secção transversal)"" do menu inicial."
-                        resFC.Label9.Visible = True
-                    Else
-                        resFC.Label6.Visible = True
-                        resFC.Label7.Visible = True
-                        resFC.Label8.Visible = True
-                        resFC.Label9.Visible = False
-                    End If
-
-                End If
-
-                If My.Settings.UserLanguagePreference = "en" Then
-                    resFC.Label3.Text = secção & " (Class " & classe
-                    If perfil = "CHS" Then
-                        resFC.Label3.Text &= " / considering compression"
-                    End If
-                    resFC.Label3.Text &= ")"
-                    resFC.Label4.Text = "Critical temperature: " & FormatarNum(temperatura_critica, 1) & " ºC"
-                    resFC.Label10.Text = "(Reduction factor, k     : " & FormatarNum(kfy(temperatura_critica), 3) & ")"
-                    resFC.Label11.Location = New Point(314, 33)
-
-                    If indicadorded = False Then
-                        resFC.Label6.Visible = False
-                        resFC.Label7.Visible = False
-                        resFC.Label8.Visible = False
-                        resFC.Label9.Text = "The resistance of the cross-section should be checked using the option ""Element submitted to bending and axial force (cross-sectional verification)"" in the main menu."
-                        resFC.Label9.Visible = True
-                    Else
-                        resFC.Label6.Visible = True
-                        resFC.Label7.Visible = True
-                        resFC.Label8.Visible = True
-                        resFC.Label9.Visible = False
-                    End If
-                End If
-
-                resFC.Show()
-                resFC.BringToFront()
-
-                resFC = Nothing
-
+                If Not VerificarTemperatura() Then Exit Sub
 
             Case RadioButton8.Checked
 
@@ -854,5 +640,233 @@ Partial Public Class calc_FlexãoComposta
         Me.Hide()
 
     End Sub
+
+    ''' <summary>
+    ''' The check at temperatura_critica: at the temperature given (RadioButton7), or at the one
+    ''' reached after the time given (RadioButton8, from Curvas.CalcMechanicResponse). False when a
+    ''' check stopped with its message.
+    ''' </summary>
+    Friend Function VerificarTemperatura() As Boolean
+        Dim Muc1y, Muc2y, Muy As Double
+        Dim Muc1z, Muc2z, Muz As Double
+        Dim indicadorded As Boolean
+        Dim maior_Class3, maior_Class12 As Double
+        Dim resFC As resFlexãoComposta
+
+        ' Class 3 uses the class 3 section check; classes 1 and 2 use the class 1–2 check.
+        ' The member check that follows uses the same split.
+        If Val(classe) > 2 Then
+            verifFT3(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
+        Else
+            verifFT12(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
+        End If
+
+        If mensagem <> "" Then
+            Return False
+        End If
+
+        If Val(classe) <= 2 Then
+
+            verifNMclasse12(NfiEd, MyfiEd, MzfiEd, betaMy, betaMz, betaMLT, lfiy, lfiz, lficontr)
+
+        Else
+
+            verifNMclasse3(NfiEd, MyfiEd, MzfiEd, betaMy, betaMz, betaMLT, lfiy, lfiz, lficontr)
+
+        End If
+
+        If mensagem <> "" Then
+            Return False
+        End If
+
+        ' This stays True unless both moments exist with Ly ≠ Lz. False hides Label6–8 and
+        ' shows the redirection text.
+        indicadorded = True
+
+        If Val(classe) > 2 Then
+
+            If momdef_y = True And momdef_z = True Then
+                If ly = lz Then
+                    Muy = 0
+                    maior_Class3 = 0
+                    ' Muc1y is used here as the position along the member. The scan
+                    ' matches the critical-temperature one but keeps the largest uClass3.
+                    ' Because of >=, the last of equal maxima wins, unlike the
+                    ' first-minimum rule above.
+                    For Muc1y = 0 To ly / 100 Step 0.01 * (ly / 100)
+                        verifFT3(temperatura_critica, NfiEd, CalcularMomento(Muc1y, True), CalcularMomento(Muc1y, False))
+                        ' uClass3 is read before mensagem is checked, so a failing sample
+                        ' still updates maior_Class3.
+                        maior_Class3 = uClass3
+                        If mensagem <> "" Then
+                            _desc_My = CalcularMomento(Muc1y, True)
+                            _desc_Mz = CalcularMomento(Muc1y, False)
+                            _desc_x = Muc1y
+                            Return False
+                        End If
+
+                        If maior_Class3 >= Muy Then
+                            _desc_My = CalcularMomento(Muc1y, True)
+                            _desc_Mz = CalcularMomento(Muc1y, False)
+                            _desc_x = Muc1y
+                            Muy = maior_Class3
+                        End If
+                    Next
+
+                    verifFT3(temperatura_critica, NfiEd, CalcularMomento(ly / 100, True), CalcularMomento(ly / 100, False))
+                    maior_Class3 = uClass3
+                    If mensagem <> "" Then
+
+                        _desc_My = CalcularMomento(ly / 100, True)
+                        _desc_Mz = CalcularMomento(ly / 100, False)
+                        _desc_x = ly / 100
+                        Return False
+                    End If
+
+                    If maior_Class3 >= Muy Then
+                        _desc_My = CalcularMomento(ly / 100, True)
+                        _desc_Mz = CalcularMomento(ly / 100, False)
+                        _desc_x = ly / 100
+                        Muy = maior_Class3
+                    End If
+
+                    ' Evaluated again at the governing position, so uClass3 reflects that
+                    ' point.
+                    verifFT3(temperatura_critica, NfiEd, _desc_My, _desc_Mz)
+                    Muc2y = uClass3
+                Else
+                    indicadorded = False
+                End If
+            Else
+
+                verifFT3(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
+                If mensagem <> "" Then
+                    Return False
+                End If
+
+
+            End If
+
+        Else
+
+            If momdef_y = True And momdef_z = True Then
+                If ly = lz Then
+                    Muz = 0
+                    maior_Class12 = 0
+                    ' The same scan as for class 3, using u0 from the class 1–2 check.
+                    For Muc1z = 0 To ly / 100 Step 0.01 * (ly / 100)
+                        verifFT12(temperatura_critica, NfiEd, CalcularMomento(Muc1z, True), CalcularMomento(Muc1z, False))
+                        maior_Class12 = u0
+                        If mensagem <> "" Then
+
+                            _desc_My = CalcularMomento(Muc1z, True)
+                            _desc_Mz = CalcularMomento(Muc1z, False)
+                            _desc_x = Muc1z
+                            Return False
+                        End If
+
+                        If maior_Class12 >= Muz Then
+                            _desc_My = CalcularMomento(Muc1z, True)
+                            _desc_Mz = CalcularMomento(Muc1z, False)
+                            _desc_x = Muc1z
+                            Muz = maior_Class12
+                        End If
+                    Next
+
+                    verifFT12(temperatura_critica, NfiEd, CalcularMomento(ly / 100, True), CalcularMomento(ly / 100, False))
+                    maior_Class12 = u0
+                    If mensagem <> "" Then
+                        _desc_My = CalcularMomento(ly / 100, True)
+                        _desc_Mz = CalcularMomento(ly / 100, False)
+                        _desc_x = ly / 100
+                        Return False
+                    End If
+                    If maior_Class12 >= Muz Then
+                        _desc_My = CalcularMomento(ly / 100, True)
+                        _desc_Mz = CalcularMomento(ly / 100, False)
+                        _desc_x = ly / 100
+                        Muz = maior_Class12
+                    End If
+
+                    verifFT12(temperatura_critica, NfiEd, _desc_My, _desc_Mz)
+                    Muc2z = u0
+                Else
+                    indicadorded = False
+                End If
+            Else
+
+                verifFT12(temperatura_critica, NfiEd, If(momdef_y, MyfiEd, 0), If(momdef_z, MzfiEd, 0))
+                If mensagem <> "" Then
+                    Return False
+                End If
+
+
+            End If
+
+        End If
+
+        resFC = resFlexãoComposta
+
+        resFC.Label5.Visible = False
+        resFC.Label10.Visible = True
+        resFC.Label11.Visible = True
+
+        If My.Settings.UserLanguagePreference = "pt" Then
+            resFC.Label3.Text = secção & " (Classe " & classe
+            If perfil = "CHS" Then
+                resFC.Label3.Text &= " / considerando compressão"
+            End If
+            resFC.Label3.Text &= ")"
+            resFC.Label4.Text = "Temperatura crítica: " & FormatarNum(temperatura_critica, 1) & " ºC"
+            ' The blank spaces after "k" leave room for Label11 ("y,θ"). Its position
+            ' differs per language because the preceding text has a different width.
+            resFC.Label10.Text = "(Factor de redução, k     : " & FormatarNum(kfy(temperatura_critica), 3) & ")"
+            resFC.Label11.Location = New Point(325, 33)
+
+            If indicadorded = False Then
+                resFC.Label6.Visible = False
+                resFC.Label7.Visible = False
+                resFC.Label8.Visible = False
+                resFC.Label9.Text = "A resistência da secção transversal deve ser verificada usando a opção ""Elemento sujeito a flexão e esforço axial (verificação da secção transversal)"" do menu inicial."
+                resFC.Label9.Visible = True
+            Else
+                resFC.Label6.Visible = True
+                resFC.Label7.Visible = True
+                resFC.Label8.Visible = True
+                resFC.Label9.Visible = False
+            End If
+
+        End If
+
+        If My.Settings.UserLanguagePreference = "en" Then
+            resFC.Label3.Text = secção & " (Class " & classe
+            If perfil = "CHS" Then
+                resFC.Label3.Text &= " / considering compression"
+            End If
+            resFC.Label3.Text &= ")"
+            resFC.Label4.Text = "Critical temperature: " & FormatarNum(temperatura_critica, 1) & " ºC"
+            resFC.Label10.Text = "(Reduction factor, k     : " & FormatarNum(kfy(temperatura_critica), 3) & ")"
+            resFC.Label11.Location = New Point(314, 33)
+
+            If indicadorded = False Then
+                resFC.Label6.Visible = False
+                resFC.Label7.Visible = False
+                resFC.Label8.Visible = False
+                resFC.Label9.Text = "The resistance of the cross-section should be checked using the option ""Element submitted to bending and axial force (cross-sectional verification)"" in the main menu."
+                resFC.Label9.Visible = True
+            Else
+                resFC.Label6.Visible = True
+                resFC.Label7.Visible = True
+                resFC.Label8.Visible = True
+                resFC.Label9.Visible = False
+            End If
+        End If
+
+        resFC.Show()
+        resFC.BringToFront()
+
+        resFC = Nothing
+        Return True
+    End Function
 
 End Class

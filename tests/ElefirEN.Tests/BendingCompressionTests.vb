@@ -153,6 +153,19 @@ Public Class BendingCompressionTests
                    ' Back: nothing was calculated before the fire.
                    MyProject.Forms.cExposiçãoIH.Command2.PerformClick()
                    Assert.True(f.Visible)
+                   ' After 10 min of ISO 834 (431.4 ºC) the member is checked at that temperature.
+                   f.Text3.Text = "10"
+                   f.Command3.PerformClick()
+                   MyProject.Forms.cExposiçãoIH.Option3.Checked = True
+                   MyProject.Forms.cExposiçãoIH.Command3.PerformClick()
+                   MyProject.Forms.Curvas.Option1.Checked = True
+                   MyProject.Forms.Curvas.Command1.PerformClick()
+                   Dim r = MyProject.Forms.resFlexãoComposta
+                   Assert.True(MyProject.Forms.resNormal.Visible And r.Visible)
+                   Assert.Equal("Critical time: 10.0 min", r.Label4.Text)
+                   Assert.Equal("The interaction formula is verified! (Eq. 4.21 a), EN 1993-1-2) 0.909 < 1.0", r.Label1.Text & " " & r.Label2.Text)
+                   MyProject.Forms.resNormal.Hide()
+                   r.Hide()
                End Sub)
     End Sub
 
