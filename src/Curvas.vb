@@ -26,14 +26,16 @@ Public Class Curvas
         ' read it), behind the results form, which must be the one activated.
         If opção10 And calctemp Then
             If Val(classe) > 2 Then verifFT3(temperatura_critica, NfiEd, MyfiEd, MzfiEd) Else verifFT12(temperatura_critica, NfiEd, MyfiEd, MzfiEd)
-            ' A load above the resistance there has been told by the check itself.
-            If mensagem = "" Then resFlexãoTracção.Show()
+            ' A load above the resistance there has been told by the check itself; the form of an
+            ' earlier run is not left up.
+            resFlexãoTracção.Visible = (mensagem = "")
         End If
         ' Bending with compression at a given time (RadioButton8): the member checked at the
-        ' temperature reached, on resFlexãoComposta under the time its Label4 holds.
+        ' temperature reached, on resFlexãoComposta under the time its Label4 holds; as above, no
+        ' result of an earlier run is left up when the check stops.
         If opção6 And calctemp Then
             Dim tempo As String = resFlexãoComposta.Label4.Text
-            calc_FlexãoComposta.VerificarTemperatura()
+            If Not calc_FlexãoComposta.VerificarTemperatura() Then resFlexãoComposta.Hide()
             resFlexãoComposta.Label4.Text = tempo
         End If
         resultados.Show()

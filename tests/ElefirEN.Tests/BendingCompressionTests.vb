@@ -164,8 +164,16 @@ Public Class BendingCompressionTests
                    Assert.True(MyProject.Forms.resNormal.Visible And r.Visible)
                    Assert.Equal("Critical time: 10.0 min", r.Label4.Text)
                    Assert.Equal("The interaction formula is verified! (Eq. 4.21 a), EN 1993-1-2) 0.909 < 1.0", r.Label1.Text & " " & r.Label2.Text)
-                   MyProject.Forms.resNormal.Hide()
-                   r.Hide()
+                   ' Hydrocarbon: 200 kN is above the resistance reached; no earlier result is left up.
+                   MyProject.Forms.resNormal.Button2.PerformClick()
+                   MyProject.Forms.Curvas.Option3.Checked = True
+                   Dim seen = Ui.AnswerModals(DialogResult.OK)
+                   MyProject.Forms.Curvas.Command1.PerformClick()
+                   Ui.Pump()
+                   Assert.Single(seen)
+                   Assert.True(MyProject.Forms.resOutras.Visible)
+                   Assert.False(r.Visible)
+                   MyProject.Forms.resOutras.Hide()
                End Sub)
     End Sub
 
