@@ -73,6 +73,9 @@ Module _Verificação
         MenuInicial.Show()
         MenuInicial.BringToFront()
         form.Hide()
+        ' The check at the temperature reached that Curvas shows beside the results form.
+        resFlexãoComposta.Hide()
+        resFlexãoTracção.Hide()
     End Sub
 
     ''' <summary>

@@ -173,7 +173,12 @@ Public Class BendingCompressionTests
                    Assert.Single(seen)
                    Assert.True(MyProject.Forms.resOutras.Visible)
                    Assert.False(r.Visible)
-                   MyProject.Forms.resOutras.Hide()
+                   ' File > New on the results form takes the check beside it away too.
+                   r.Show()
+                   Ui.AnswerModals(DialogResult.Yes)
+                   MyProject.Forms.resOutras.ToolStripMenuItem1.PerformClick()
+                   Ui.Pump()
+                   Assert.False(r.Visible Or MyProject.Forms.resOutras.Visible)
                End Sub)
     End Sub
 
