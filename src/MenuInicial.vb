@@ -334,6 +334,14 @@ Friend Class MenuInicial
         _Geral.sair()
     End Sub
     ''' <summary>
+    ''' Restart as on the other forms; novoCálculo hides the form it is given, so the menu is shown
+    ''' again.
+    ''' </summary>
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+        novoCálculo(Me)
+        Me.Show()
+    End Sub
+    ''' <summary>
     ''' The menu is hidden while About is open and shown again after it closes.
     ''' </summary>
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click

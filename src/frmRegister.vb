@@ -199,6 +199,7 @@ Public Class frmRegister
                     Me.Button1.Enabled = True
                     Me.Button2.Enabled = True
                     Me.Button4.Enabled = True
+                    Me.Button5.Visible = True
                     Me.Cursor = Cursors.Default
                 Else
                     Me.GroupBox2.Visible = True

@@ -76,7 +76,7 @@ Public Class ShellTests
                                              Ui.AnswerModals(DialogResult.Yes, 2)
                                              f.Button1.PerformClick()
                                              licence = _Geral.mensagem
-                                             backOnEmail = f.GroupBox2.Visible
+                                             backOnEmail = f.GroupBox2.Visible And f.Button5.Visible
                                              f.Button4.PerformClick()
                                          End Sub)
                    Drive(Of frmRegister)(Sub() splash.Button4.PerformClick(),
@@ -167,6 +167,11 @@ Public Class ShellTests
                        Assert.Contains(seen, Function(t) t.Contains("Are you sure you want to restart calculation?"))
                        Assert.Equal(If(answer = DialogResult.No, 500.0, 0.0), _Geral.temperatura_critica)
                    Next
+                   ' The menu's own Tools > Restart.
+                   _Geral.temperatura_critica = 500
+                   Ui.AnswerModals(DialogResult.Yes)
+                   menu.ToolStripMenuItem1.PerformClick()
+                   Assert.Equal(0.0, _Geral.temperatura_critica)
                    Assert.Equal(_Geral.enumTiposAco.Carbono, _Geral.ActualTipoAco)
                    Assert.True(menu.Visible)
                End Sub)
