@@ -108,6 +108,8 @@ Public Class frmSecçãoAço
 
     Private Sub SteelMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Combo3.Text = sender.Text
+        ' "Other..." cancelled: the grade before it is back, with its steel type.
+        If Combo3.Text <> sender.Text Then Exit Sub
         ' After the Text assignment, which may have set Carbono through SelectedIndexChanged.
         If sender.OwnerItem Is mnuCold Then ActualTipoAco = enumTiposAco.InoxidavelCold
         If sender.OwnerItem Is mnuHot1 Then ActualTipoAco = enumTiposAco.InoxidavelHot1
@@ -135,11 +137,15 @@ Public Class frmSecçãoAço
         If SilentComboBox Then Exit Sub
         If Combo3.Text = ElefirTranslation.T("Other") & "..." Then
             If frmOtherSteel.ShowDialog <> Windows.Forms.DialogResult.OK Then
+                ' The last grade comes back silently, so a stainless one keeps its steel type.
                 Try
+                    SilentComboBox = True
                     Combo3.SelectedIndex = Combo3SelectedIndex
                 Catch ex As Exception
+                    SilentComboBox = False
                     Combo3.SelectedIndex = 0
                 End Try
+                SilentComboBox = False
                 Exit Sub
             End If
         Else

@@ -186,11 +186,13 @@ Public Class SectionSteelTests
                    Assert.True(_Geral.calcfy(12, True))
                    Assert.Equal(300, _Geral.fy20)
                    Assert.Equal(190, _Geral._E_)
-                   ' Cancel goes back to the last grade.
-                   f.Combo3.SelectedIndex = 1
+                   ' Cancel goes back to the last grade, a stainless one with its steel type.
+                   CType(f.mnuSteel.Items(4), ToolStripMenuItem).DropDownItems(0).PerformClick()
                    OnModal(Of frmOtherSteel)(Sub(w) w.Button1.PerformClick())
-                   f.Combo3.SelectedIndex = f.Combo3.Items.IndexOf("Other...")
-                   Assert.Equal("S275", f.Combo3.Text)
+                   Dim carbono = CType(f.mnuSteel.Items(0), ToolStripMenuItem)
+                   carbono.DropDownItems(carbono.DropDownItems.Count - 1).PerformClick()
+                   Assert.Equal("Grade 1.4301", f.Combo3.Text)
+                   Assert.Equal(_Geral.enumTiposAco.BarsRodsSections, _Geral.ActualTipoAco)
                End Sub)
     End Sub
 
