@@ -193,33 +193,8 @@ Module _FogoLocalizado
     ''' SaveAs, the flame form's own dialog. False when the user asked to save and did not.
     ''' </summary>
     Function fl_OferecerGravar(ByVal SaveAs As Func(Of Boolean)) As Boolean
-        Dim SaveChanges As Boolean
-        Dim A As DialogResult
-        If QfuncT Then
-            SaveChanges = fl_SaveAsQfunct_Changes
-        Else : SaveChanges = fl_SaveAsUser_Changes
-        End If
-        If SaveChanges Then
-            If My.Settings.UserLanguagePreference = "pt" Then mensagem = "Deseja gravar os dados térmicos?"
-            If My.Settings.UserLanguagePreference = "en" Then mensagem = "Do you wish to save thermal data?"
-            Dialog4.Label1.Text = mensagem
-            Dialog4.Text = titulo
-            A = Dialog4.ShowDialog
-            If A = Windows.Forms.DialogResult.Yes Then
-                ' SaveAs returns False when the dialog is cancelled, so the calculation does
-                ' not go ahead without the save the user asked for.
-                If Not SaveAs() Then
-                    Return False
-                End If
-            Else
-                ' Declining clears the change flag, so the question is not asked again until r
-                ' is edited.
-                If QfuncT Then fl_SaveAsQfunct_Changes = False
-                If QfuncT = False Then fl_SaveAsUser_Changes = False
-            End If
-        End If
-        mensagem = ""
-        Return True
+        If QfuncT Then Return p_PerguntaGravar(fl_SaveAsQfunct_Changes, SaveAs)
+        Return p_PerguntaGravar(fl_SaveAsUser_Changes, SaveAs)
     End Function
 
     ''' <summary>

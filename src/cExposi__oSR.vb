@@ -41,50 +41,7 @@ Public Class cExposiçãoSR
         Option1.Checked = True
         Option3.Checked = True
 
-        ' Select Case True takes the first true case only, so the order of these cases is the
-        ' routing priority. Items whose sub-options are not checked fall through to the later
-        ' cases.
-        Select Case True
-            Case opção1 And (calc_Tracção.Option3.Checked Or calc_Tracção.Option4.Checked)
-                calc_Tracção.Show()
-                calc_Tracção.BringToFront()
-            Case opção2 And (calc_Compressão.Option3.Checked Or calc_Compressão.RadioButton2.Checked)
-                calc_Compressão.Show()
-                calc_Compressão.BringToFront()
-            Case opção3 And (calc_EsforçoTransverso.Option3.Checked Or calc_EsforçoTransverso.RadioButton3.Checked)
-                calc_EsforçoTransverso.Show()
-                calc_EsforçoTransverso.BringToFront()
-            Case opção7 Or opção8
-                Form10.Show()
-                Form10.BringToFront()
-            Case (opção4 Or opção5) And (calc_Flexão.optLoadFunctionTime.Checked Or calc_Flexão.optFireResistanceFunctionLoads.Checked)
-                calc_Flexão.Show()
-                calc_Flexão.BringToFront()
-            Case opção9_3
-                calc_FlexãoEsfTransverso.Show()
-                calc_FlexãoEsfTransverso.BringToFront()
-            Case opção10 And calc_FlexãoTracção.RadioButton1.Checked = False
-                calc_FlexãoTracção.Show()
-                calc_FlexãoTracção.BringToFront()
-            Case opção10b And calc_BIFlexão.RadioButton1.Checked = False
-                calc_BIFlexão.Show()
-                calc_BIFlexão.BringToFront()
-            Case opção4b_3 Or opção4c_3
-                ' A continuous beam at a given time has no result before the fire.
-                Navigation.MechanicalForm.Show()
-                Navigation.MechanicalForm.BringToFront()
-            Case opção6 And calc_FlexãoComposta.RadioButton8.Checked
-                calc_FlexãoComposta.Show()
-                calc_FlexãoComposta.BringToFront()
-            ' Reached only when none of the cases above matched. ResultadosFlexãoComposta is the
-            ' target only when opção6 is True.
-            Case opção6 = False
-                ResultadosMec.Show()
-                ResultadosMec.BringToFront()
-            Case Else
-                ResultadosFlexãoComposta.Show()
-                ResultadosFlexãoComposta.BringToFront()
-        End Select
+        cExposiçãoC.Voltar()
     End Sub
 
     Private Sub RefreshOptions()

@@ -111,14 +111,8 @@ Public Class fl_Multiplos
         Curvas.BringToFront()
     End Sub
 
-    ''' <summary>
-    ''' Closing is cancelled so the instance is kept; a close by the user goes through sair().
-    ''' </summary>
     Private Sub fl_Multiplos_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        Me.Show()
-        Me.Focus()
-        If e.CloseReason = CloseReason.UserClosing Then sair()
+        fecharJanela(Me, e)
     End Sub
 
 End Class
