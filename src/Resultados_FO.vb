@@ -106,14 +106,11 @@ Public Class Resultados_FO
                         End If
 
                         ms = New MemoryStream
-                        ' The image is written to a file, and loaded as a Metafile from its bytes
-                        ' (Mono can't open a path written with "\") to be placed on the clipboard
-                        ' owned by MenuInicial.
+                        ' The image is loaded as a Metafile from its bytes (Mono can't open a path
+                        ' written with "\") to be placed on the clipboard owned by MenuInicial.
                         Gráfico.AxMSChart1.SaveImage(ms, System.Drawing.Imaging.ImageFormat.Emf)
                         data = ms.ToArray()
 
-                        ' False overwrites any earlier file rather than appending to it.
-                        My.Computer.FileSystem.WriteAllBytes(dir_Renamed & "\graficoLf.wmf", data, False)
                         ms.Dispose()
 
                         emf = New System.Drawing.Imaging.Metafile(New MemoryStream(data))
@@ -202,7 +199,6 @@ Public Class Resultados_FO
                         Gráfico.AxMSChart1.SaveImage(ms, System.Drawing.Imaging.ImageFormat.Emf)
                         data = ms.ToArray()
 
-                        My.Computer.FileSystem.WriteAllBytes(dir_Renamed & "\graficoArea.wmf", data, False)
                         ms.Dispose()
 
                         emf = New System.Drawing.Imaging.Metafile(New MemoryStream(data))
@@ -276,7 +272,6 @@ Public Class Resultados_FO
                         Gráfico.AxMSChart1.SaveImage(ms, System.Drawing.Imaging.ImageFormat.Emf)
                         data = ms.ToArray()
 
-                        My.Computer.FileSystem.WriteAllBytes(dir_Renamed & "\graficoDiam.wmf", data, False)
                         ms.Dispose()
 
                         emf = New System.Drawing.Imaging.Metafile(New MemoryStream(data))
@@ -427,7 +422,6 @@ Public Class Resultados_FO
                         Gráfico.AxMSChart1.SaveImage(ms, System.Drawing.Imaging.ImageFormat.Emf)
                         data = ms.ToArray()
 
-                        My.Computer.FileSystem.WriteAllBytes(dir_Renamed & "\graficoQ.wmf", data, False)
                         ms.Dispose()
 
                         emf = New System.Drawing.Imaging.Metafile(New MemoryStream(data))
@@ -549,7 +543,6 @@ Public Class Resultados_FO
                 Gráfico.AxMSChart1.SaveImage(ms, System.Drawing.Imaging.ImageFormat.Emf)
                 data = ms.ToArray()
 
-                My.Computer.FileSystem.WriteAllBytes(dir_Renamed & "\graficoTT.wmf", data, False)
                 ms.Dispose()
 
                 h = New ClipboardMetafileHelper

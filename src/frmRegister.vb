@@ -159,6 +159,7 @@ Public Class frmRegister
                         If My.Settings.UserLanguagePreference = "en" Then mensagem = "There was a problem contacting the website! Please check your internet connection!" & vbCrLf & vbCrLf & "Machine Code: " & SL.Reference
                         If My.Settings.UserLanguagePreference = "pt" Then mensagem = "Ocorreu um erro ao estabelecer a ligação ao website! Verifique a sua ligação à internet!" & vbCrLf & vbCrLf & "Machine Code: " & SL.Reference
                         MsgBox(mensagem, MsgBoxStyle.Exclamation)
+                        Me.Button5.Visible = True
                         Exit Sub
                     End Try
                     Me.Button1.Enabled = True
@@ -206,6 +207,7 @@ Public Class frmRegister
                     Me.Button1.Enabled = True
                     Me.Button2.Enabled = True
                     Me.Button4.Enabled = True
+                    Me.Button5.Visible = True
                     Me.Cursor = Cursors.Default
                 End If
             End If

@@ -62,11 +62,11 @@ Module Site
     End Function
 
     ''' <summary>
-    ''' The version in text such as "1.0.0.0" or "1.0.0.0+build"; 0.0 when there is none.
+    ''' The version in text such as "1.0.0.0"; 0.0 when there is none.
     ''' </summary>
     Private Function ToVersion(ByVal text As String) As Version
         Dim v As Version = Nothing
-        Version.TryParse(If(text, "").Split("+"c)(0), v)
+        Version.TryParse(text, v)
         Return If(v, New Version(0, 0))
     End Function
 End Module
