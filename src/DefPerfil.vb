@@ -106,6 +106,9 @@ Public Class DefPerfil
         Wply = wpy / 1000 : Wplz = wpz / 1000
         iy = Sqrt(Iny / A) : iz = Sqrt(Inz / A)
         Navigation.ExposicaoOutroSolido = RadioButton4.Checked Or RadioButton5.Checked
+        ' The section's name is the family's, "Other", as the checks name it, so that the demo
+        ' version's check (HE 140 B only) sees no catalogue section chosen before.
+        secção = ptEn("Outro", "Other")
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()

@@ -25,14 +25,7 @@ Public Class Form10
     Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
         If Not CheckValues() Then Exit Sub
         mensagem = ""
-        If opção7 Then
-            tempo_critico = Val(Text1.Text) * 60
-            If tempo_critico <= 0 Or tempo_critico / 60 > 240 Then mensagem = ptEn("Introduza o tempo crítico, máximo 240 minutos!", "Please enter a critical time, maximum 240 minutes!")
-        Else
-            temperatura_critica = Val(Text1.Text)
-            If temperatura_critica < 20 Then mensagem = ptEn("O valor da temperatura tem que ser igual ou superior a 20ºC!", "Temperature must be equal or greater than 20ºC!")
-            If temperatura_critica >= 1200 Then mensagem = ptEn("O valor da temperatura tem que ser inferior a 1200ºC!", "Temperature must be lower than 1200ºC!")
-        End If
+        If opção7 Then LerTempo(Text1) Else LerTemperatura(Text1)
         calctemp = opção7
         calctempo = opção8
 

@@ -24,14 +24,9 @@ Public Class ResultadosFlexãoComposta
                 janela.Show()
                 janela.BringToFront()
             Case "butRestart"
-                calc_FlexãoComposta.ToolStripMenuItem1_Click(sender, e)
-                If MenuInicial.Visible Then janela.Hide()
+                novoCálculo(janela)
             Case Else
-                If TypeOf e Is FormClosingEventArgs Then
-                    If CType(e, FormClosingEventArgs).CloseReason <> CloseReason.UserClosing Then Exit Sub
-                    CType(e, FormClosingEventArgs).Cancel = True
-                End If
-                sair()
+                If TypeOf e Is FormClosingEventArgs Then fecharJanela(janela, e) Else sair()
         End Select
     End Sub
 

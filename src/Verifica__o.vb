@@ -25,8 +25,28 @@ Module _Verificação
             .Label14.Visible = False
             .Label1.Visible = False
             .Label2.Visible = False
+            .gggg.Visible = False
             .Label14.Text = "y,θ"
         End With
+    End Sub
+
+    ''' <summary>
+    ''' temperatura_critica from the box; mensagem says what is wrong with it.
+    ''' </summary>
+    Public Sub LerTemperatura(ByVal caixa As TextBox)
+        If Val(caixa.Text) = 0 Then caixa.Text = ""
+        temperatura_critica = Val(caixa.Text)
+        If temperatura_critica < 20 Then mensagem = ptEn("O valor da temperatura tem que ser igual ou superior a 20ºC!", "Temperature must be equal or greater than 20ºC!")
+        If temperatura_critica >= 1200 Then mensagem = ptEn("O valor da temperatura tem que ser inferior a 1200ºC!", "Temperature must be lower than 1200ºC!")
+        If caixa.Text = "" Then mensagem = ptEn("Introduza a temperatura!", "Please enter a temperature!")
+    End Sub
+
+    ''' <summary>
+    ''' tempo_critico in seconds from the box in minutes (up to 240).
+    ''' </summary>
+    Public Sub LerTempo(ByVal caixa As TextBox)
+        tempo_critico = Val(caixa.Text) * 60
+        If tempo_critico <= 0 Or tempo_critico / 60 > 240 Then mensagem = ptEn("Introduza o tempo crítico, máximo 240 minutos!", "Please enter a critical time, maximum 240 minutes!")
     End Sub
 
     ''' <summary>

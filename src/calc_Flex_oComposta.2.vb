@@ -156,16 +156,11 @@ Partial Public Class calc_FlexãoComposta
         Dim F As Double
         Dim perfil6 As String
         Dim perfil8 As String
-        Dim Muc1y, Muc2y, Muy As Double
-        Dim Muc1z, Muc2z, Muz As Double
         Dim i, d, temp_critica As Double
         Dim M As Double
-        Dim indicadorded As Boolean
-        Dim maior_Class3, maior_Class12 As Double
         Dim result As ResultadosFlexãoComposta
         Dim textCrit_y_T As String()
         Dim ccLabel As ccLabelUserControl.ccLabel
-        Dim resFC As resFlexãoComposta
 
         ' Lengths are divided by 10 here, the same scaling used for lfiy, lfiz and lficontr below.
         ly = Val(TextBox4.Text) / 10

@@ -491,7 +491,7 @@ Partial Public Class calc_FlexãoComposta
     End Sub
 
 
-    Friend Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
         If My.Settings.UserLanguagePreference = "pt" Then
             mensagem = "Alguns dados serão perdidos. Tem a certeza que pretende reiniciar o cálculo?"
             titulo = "Aviso"

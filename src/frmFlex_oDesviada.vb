@@ -28,6 +28,7 @@ Public MustInherit Class frmFlexãoDesviada
     End Sub
 
     Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
+        Navigation.MechanicalForm = Me
         If CheckValues() = False Then Exit Sub
 
         mensagem = ""

@@ -69,25 +69,6 @@ Public MustInherit Class frmFlexãoK1K2
     End Sub
 
     ''' <summary>
-    ''' temperatura_critica from the box; mensagem says what is wrong with it.
-    ''' </summary>
-    Protected Sub LerTemperatura(ByVal caixa As TextBox)
-        If Val(caixa.Text) = 0 Then caixa.Text = ""
-        temperatura_critica = Val(caixa.Text)
-        If temperatura_critica < 20 Then mensagem = ptEn("O valor da temperatura tem que ser igual ou superior a 20ºC!", "Temperature must be equal or greater than 20ºC!")
-        If temperatura_critica >= 1200 Then mensagem = ptEn("O valor da temperatura tem que ser inferior a 1200ºC!", "Temperature must be lower than 1200ºC!")
-        If caixa.Text = "" Then mensagem = ptEn("Introduza a temperatura!", "Please enter a temperature!")
-    End Sub
-
-    ''' <summary>
-    ''' tempo_critico in seconds from the box in minutes (up to 240).
-    ''' </summary>
-    Protected Sub LerTempo(ByVal caixa As TextBox)
-        tempo_critico = Val(caixa.Text) * 60
-        If tempo_critico <= 0 Or tempo_critico / 60 > 240 Then mensagem = ptEn("Introduza o tempo crítico, máximo 240 minutos!", "Please enter a critical time, maximum 240 minutes!")
-    End Sub
-
-    ''' <summary>
     ''' After the form's own checks (mensagem holds the last that failed): the factors and the demo
     ''' section are checked, then the section, the steel and k1, k2 are read and fy is set (Dialog2
     ''' warns). Returns the section index for the class functions (for "Other" the shape chosen
@@ -143,7 +124,6 @@ Public MustInherit Class frmFlexãoK1K2
         Dim cabeçalho As String = secção & ptEn(" (Classe", " (Class") & classe & ")"
         If temperaturaDada Then resultadoTemperatura(cabeçalho, linha9) Else resultadoCarga(cabeçalho, linha9, False)
         With ResultadosMec
-            .gggg.Visible = False
             .hahaha.Visible = .hahaha.Text <> ""
             For Each l As Label In New Label() {.lblMom1, .lblMomfiEd, .lblMomSignal, .lblMomfiRd}
                 l.Visible = opção9_2
@@ -195,16 +175,8 @@ Public MustInherit Class frmFlexãoK1K2
         três.Enabled = Not k1k2.ValorK1_1.Checked
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        novoCálculo(Me)
-    End Sub
-
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
-        sair()
-    End Sub
-
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        mostrarAcerca(Me)
+    Private Sub Menus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click, ExitToolStripMenuItem.Click, AboutToolStripMenuItem.Click, Me.FormClosing
+        menuJanela(Me, sender, e)
     End Sub
 
     Private Sub ComoCalcularATemperaturaCríticaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComoCalcularATemperaturaCríticaToolStripMenuItem.Click
@@ -215,12 +187,5 @@ Public MustInherit Class frmFlexãoK1K2
     Private Sub ReductionFactorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReductionFactorsToolStripMenuItem.Click
         Dim frmSteel As New frmSteelProperties
         frmSteel.ShowDialog()
-    End Sub
-
-    ''' <summary>
-    ''' Closing is always cancelled; a user close asks to exit the program.
-    ''' </summary>
-    Private Sub frmFlexãoK1K2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        fecharJanela(Me, e)
     End Sub
 End Class

@@ -60,13 +60,9 @@ Public Class frmVerificaçãoSimples
         If Not CheckValues() Then Return False
         mensagem = ""
         If Option2.Checked Then
-            temperatura_critica = Val(Text2.Text)
-            If temperatura_critica < 20 Then mensagem = ptEn("O valor da temperatura tem que ser igual ou superior a 20ºC!", "Temperature must be equal or greater than 20ºC!")
-            If temperatura_critica >= 1200 Then mensagem = ptEn("O valor da temperatura tem que ser inferior a 1200ºC!", "Temperature must be lower than 1200ºC!")
-            If temperatura_critica = 0 Then mensagem = ptEn("Introduza a temperatura!", "Please enter a temperature!")
+            LerTemperatura(Text2)
         ElseIf Option3.Checked Then
-            tempo_critico = Val(Text3.Text) * 60 '(em segundos)
-            If tempo_critico <= 0 Or tempo_critico / 60 > 240 Then mensagem = ptEn("Introduza o tempo crítico, máximo 240 minutos!", "Please enter a critical time, maximum 240 minutes!")
+            LerTempo(Text3)
         ElseIf Val(caixaCarga.Text) <= 0 Then
             mensagem = ptEn(pt, en)
         End If

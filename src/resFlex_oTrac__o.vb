@@ -29,7 +29,6 @@ Public Class resFlexãoTracção
     End Sub
 
     Private Sub resFlexãoTracção_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        If e.CloseReason = CloseReason.UserClosing Then sair()
+        fecharJanela(Me, e)
     End Sub
 End Class

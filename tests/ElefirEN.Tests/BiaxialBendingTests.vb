@@ -91,6 +91,9 @@ Public Class BiaxialBendingTests
                    Assert.Equal("Critical temperature: 595.2 ºC", res.lblCriticalTemperatureResult1.Text)
                    Assert.Equal("It is due to the bending moment, taking into account the effect of the axial force.", res.Label9.Text)
                    Assert.False(_Geral.calctemp)
+                   ' Back returns to this check.
+                   res.Button2.PerformClick()
+                   Assert.True(calc.Visible)
                End Sub)
     End Sub
 
@@ -150,6 +153,17 @@ Public Class BiaxialBendingTests
                                 End Sub
                    Perfil(calc, "HE 160 B")
                    tentar("Only HEB 140")
+                   Perfil(calc, "HE 140 B")
+                   ' A section the user defines is refused too, even typed as HE 140 B.
+                   Dim dp = MyProject.Forms.DefPerfil
+                   ThermalTests.AoMostrar(dp, Sub()
+                                                  dp.RadioButton1.Checked = True
+                                                  dp.txtH.Text = "140" : dp.txtB.Text = "140" : dp.txtTw.Text = "7" : dp.txtTf.Text = "12" : dp.txtR.Text = "12"
+                                                  dp.OK_Button.PerformClick()
+                                              End Sub)
+                   calc.Combo1.SelectedIndex = 12
+                   tentar("Only HEB 140")
+                   calc.Combo1.SelectedIndex = 1
                    Perfil(calc, "HE 140 B")
                    calc.RadioButton3.Checked = True
                    tentar("Please enter a temperature!")
