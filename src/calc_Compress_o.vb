@@ -31,13 +31,7 @@ Public Class calc_Compressão
         lfiyc = Val(txtBuckY.Text) * Val(TextBox2.Text) / 10
         lfizc = Val(txtBuckZ.Text) * Val(TextBox2.Text) / 10
         ' The class of a section of one's own goes by its shape: I/H, rectangular or circular.
-        If Combo1.SelectedIndex = 12 Then
-            If DefPerfil.RadioButton1.Checked Then classe = Str(ClasseCompr(1))
-            If DefPerfil.RadioButton2.Checked Then classe = Str(ClasseCompr(10))
-            If DefPerfil.RadioButton3.Checked Then classe = Str(ClasseCompr(9))
-        Else
-            classe = Str(ClasseCompr(Combo1.SelectedIndex))
-        End If
+        classe = Str(ClasseCompr(ÍndicePerfil()))
         Dim cabeçalho As String = secção & ptEn(" (Classe", " (Class") & classe & ")"
 
         If opção2_1 Then

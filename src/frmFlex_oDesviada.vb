@@ -60,34 +60,9 @@ Public MustInherit Class frmFlexãoDesviada
             Exit Sub
         End If
 
-        Dim tipoPerfil As Short
-        Dim respon As Boolean
+        If Not LerAço() Then Exit Sub
 
-        perfil = Combo1.Text
-        tipo_aço = Combo3.SelectedIndex
-
-        ' The yield strength goes by the thicker of flange and web.
-        If tf > tw Then
-            respon = calcfy(tf, False)
-        Else
-            respon = calcfy(tw, False)
-        End If
-        If respon = False Then Exit Sub
-
-        ' Any text here came from calcfy; only OK on Dialog2 carries on.
-        If mensagem <> "" Then
-            If Dialog2.ShowDialog() <> DialogResult.OK Then Exit Sub
-            mensagem = ""
-        End If
-
-        If Combo1.SelectedIndex = 12 Then
-            secção = Combo1.Text
-            If DefPerfil.RadioButton1.Checked Then tipoPerfil = 1
-            If DefPerfil.RadioButton2.Checked Then tipoPerfil = 10
-            If DefPerfil.RadioButton3.Checked Then tipoPerfil = 9
-        Else
-            tipoPerfil = Combo1.SelectedIndex
-        End If
+        Dim tipoPerfil As Short = ÍndicePerfil()
         secção = Strings.Left(secção, 21).Trim
         Navigation.isProfileI = tipoPerfil <= 8
 

@@ -76,8 +76,6 @@ Public MustInherit Class frmFlexãoK1K2
     ''' </summary>
     Protected Function Preparar(ByVal Silent As Boolean) As Short
         If Label30.Text = "?" Then mensagem = ptEn("Defina os factores de adaptação!", "Please define the adaptation factors!")
-        ' A section of one's own takes the name in Combo1, so the demo version refuses it too.
-        If Combo1.SelectedIndex = 12 Then secção = Combo1.Text
         If demo And secção <> "HE 140 B" Then mensagem = ptEn("Versão de demonstração. Admite somente HEB 140!", "Demo version. Only HEB 140 allowed!")
         If mensagem <> "" Then
             MsgBox(mensagem, MsgBoxStyle.Exclamation, titulo)
@@ -91,21 +89,9 @@ Public MustInherit Class frmFlexãoK1K2
         ' the support one.
         k2 = Val(Mid(Label31.Text, InStr(Label31.Text, "/") + 1))
 
-        If Not Silent Then
-            ' The yield strength goes by the thicker of flange and web.
-            If Not calcfy(Max(tf, tw), False) Then Return -1
-            If mensagem <> "" Then
-                If Dialog2.ShowDialog() <> DialogResult.OK Then Return -1
-                mensagem = ""
-            End If
-        End If
+        If Not Silent AndAlso Not LerAço() Then Return -1
 
-        Dim índice As Short = Combo1.SelectedIndex
-        If índice = 12 Then
-            If DefPerfil.RadioButton1.Checked Then índice = 1
-            If DefPerfil.RadioButton2.Checked Then índice = 10
-            If DefPerfil.RadioButton3.Checked Then índice = 9
-        End If
+        Dim índice As Short = ÍndicePerfil()
         secção = Strings.Left(secção, 21).Trim
         Navigation.isProfileI = índice <= 8
         calctempo = True

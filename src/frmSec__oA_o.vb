@@ -101,6 +101,35 @@ Public Class frmSecçãoAço
     End Sub
 
     ''' <summary>
+    ''' The family and grade chosen, and fy20 with the partial factors for the thicker of flange and
+    ''' web; a message of calcfy is confirmed in Dialog2. False when the calculation stops.
+    ''' </summary>
+    Protected Function LerAço() As Boolean
+        perfil = Combo1.Text
+        tipo_aço = Combo3.SelectedIndex
+        If Not calcfy(Math.Max(tf, tw), False) Then Return False
+        If mensagem <> "" Then
+            If Dialog2.ShowDialog() <> DialogResult.OK Then Return False
+            mensagem = ""
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The section index for the class functions: the family's or, for "Other", that of the shape
+    ''' chosen in DefPerfil (I/H 1, rectangular hollow 10, circular hollow 9).
+    ''' </summary>
+    Protected Function ÍndicePerfil() As Short
+        Dim índice As Short = Combo1.SelectedIndex
+        If índice = 12 Then
+            If DefPerfil.RadioButton1.Checked Then índice = 1
+            If DefPerfil.RadioButton2.Checked Then índice = 10
+            If DefPerfil.RadioButton3.Checked Then índice = 9
+        End If
+        Return índice
+    End Function
+
+    ''' <summary>
     ''' Runs after the steel grade or type changes.
     ''' </summary>
     Protected Overridable Sub AçoAlterado()

@@ -68,23 +68,13 @@ Public Class frmVerificaçãoSimples
         End If
         If falta <> "" Then mensagem = falta
 
-        ' A section of one's own takes the name in Combo1, so the demo version refuses it too.
-        If Combo1.SelectedIndex = 12 Then secção = Combo1.Text
         If demo And secção <> "HE 140 B" Then mensagem = ptEn("Versão de demonstração. Admite somente HEB 140!", "Demo version. Only HEB 140 allowed!")
         If mensagem <> "" Then
             MsgBox(mensagem, MsgBoxStyle.Exclamation, titulo)
             Return False
         End If
 
-        perfil = Combo1.Text
-        tipo_aço = Combo3.SelectedIndex
-        ' fy20 and the partial factors for the thicker of flange and web; a message of calcfy is
-        ' confirmed in Dialog2.
-        If Not calcfy(Math.Max(tf, tw), False) Then Return False
-        If mensagem <> "" Then
-            If Dialog2.ShowDialog() <> DialogResult.OK Then Return False
-            mensagem = ""
-        End If
+        If Not LerAço() Then Return False
         calctempo = True : calctemp = False
         limparResultados()
         Return True
