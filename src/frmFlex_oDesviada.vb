@@ -159,18 +159,7 @@ Public MustInherit Class frmFlexãoDesviada
     ''' The exposure form of the section's shape: circular, square or rectangular hollow, or I/H.
     ''' </summary>
     Private Sub MostrarExposição()
-        Dim outro As String = "Outro"
-        If My.Settings.UserLanguagePreference = "en" Then outro = "Other"
-        Dim exposição As Form
-        If perfil = "CHS" Or (perfil = outro And DefPerfil.RadioButton3.Checked = True) Then
-            exposição = cExposiçãoC
-        ElseIf perfil = "SHS" Or perfil = "RHS" Or (perfil = outro And DefPerfil.RadioButton2.Checked = True) Then
-            cExposiçãoSR.Picture1.Image = My.Resources._4s_SR
-            exposição = cExposiçãoSR
-        Else
-            cExposiçãoIH.Picture1.Image = My.Resources._4s
-            exposição = cExposiçãoIH
-        End If
+        Dim exposição As Form = ExposiçãoDoPerfil(False)
         exposição.Show()
         exposição.BringToFront()
     End Sub

@@ -136,19 +136,9 @@ Public MustInherit Class frmFlexãoK1K2
     ''' three sides. Minor-axis bending (opção5) shows the minor-axis picture.
     ''' </summary>
     Private Sub MostrarExposição()
-        Dim outro As String = ptEn("Outro", "Other")
-        Dim exposição As Form
-        If perfil = "CHS" Or (perfil = outro And DefPerfil.RadioButton3.Checked = True) Then
-            exposição = cExposiçãoC
-        ElseIf perfil = "SHS" Or perfil = "RHS" Or (perfil = outro And DefPerfil.RadioButton2.Checked = True) Then
-            cExposiçãoSR.Picture1.Image = If(opção5, My.Resources._4s_SR_fraco, My.Resources._4s_SR)
-            Lados(cExposiçãoSR.Option1, cExposiçãoSR.Option2, cExposiçãoSR.Option3)
-            exposição = cExposiçãoSR
-        Else
-            cExposiçãoIH.Picture1.Image = If(opção5, My.Resources._4s_fraco, My.Resources._4s)
-            Lados(cExposiçãoIH.Option1, cExposiçãoIH.Option2, cExposiçãoIH.Option3)
-            exposição = cExposiçãoIH
-        End If
+        Dim exposição As Form = ExposiçãoDoPerfil(opção5)
+        If exposição Is cExposiçãoSR Then Lados(cExposiçãoSR.Option1, cExposiçãoSR.Option2, cExposiçãoSR.Option3)
+        If exposição Is cExposiçãoIH Then Lados(cExposiçãoIH.Option1, cExposiçãoIH.Option2, cExposiçãoIH.Option3)
         exposição.Show()
         exposição.BringToFront()
     End Sub

@@ -130,6 +130,20 @@ Public Class frmSecçãoAço
     End Function
 
     ''' <summary>
+    ''' The exposure form of the section's shape, as calc_Flexão's: circular hollow, square or
+    ''' rectangular hollow, else I/H, with the picture of four sides (of the minor axis when fraco).
+    ''' </summary>
+    Protected Function ExposiçãoDoPerfil(ByVal fraco As Boolean) As Form
+        If perfil = "CHS" Or (perfil = Outro And DefPerfil.RadioButton3.Checked) Then Return cExposiçãoC
+        If perfil = "SHS" Or perfil = "RHS" Or (perfil = Outro And DefPerfil.RadioButton2.Checked) Then
+            cExposiçãoSR.Picture1.Image = If(fraco, My.Resources._4s_SR_fraco, My.Resources._4s_SR)
+            Return cExposiçãoSR
+        End If
+        cExposiçãoIH.Picture1.Image = If(fraco, My.Resources._4s_fraco, My.Resources._4s)
+        Return cExposiçãoIH
+    End Function
+
+    ''' <summary>
     ''' Runs after the steel grade or type changes.
     ''' </summary>
     Protected Overridable Sub AçoAlterado()

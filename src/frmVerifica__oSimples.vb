@@ -86,23 +86,11 @@ Public Class frmVerificaçãoSimples
     ''' rectangular, else I/H), with the picture for the minor axis when fraco.
     ''' </summary>
     Protected Sub Concluir(ByVal fraco As Boolean)
-        Dim outro As String = ptEn("Outro", "Other")
+        Dim seguinte As Form = ResultadosMec
         If Option3.Checked Then calctemp = True : calctempo = False
-        If Option1.Checked Or Option2.Checked Then
-            ResultadosMec.Show()
-            ResultadosMec.BringToFront()
-        ElseIf perfil = "CHS" Or (perfil = outro And DefPerfil.RadioButton3.Checked) Then
-            cExposiçãoC.Show()
-            cExposiçãoC.BringToFront()
-        ElseIf perfil = "SHS" Or perfil = "RHS" Or (perfil = outro And DefPerfil.RadioButton2.Checked) Then
-            cExposiçãoSR.Picture1.Image = If(fraco, My.Resources._4s_SR_fraco, My.Resources._4s_SR)
-            cExposiçãoSR.Show()
-            cExposiçãoSR.BringToFront()
-        Else
-            cExposiçãoIH.Picture1.Image = If(fraco, My.Resources._4s_fraco, My.Resources._4s)
-            cExposiçãoIH.Show()
-            cExposiçãoIH.BringToFront()
-        End If
+        If Not (Option1.Checked Or Option2.Checked) Then seguinte = ExposiçãoDoPerfil(fraco)
+        seguinte.Show()
+        seguinte.BringToFront()
         Me.Hide()
     End Sub
 
