@@ -40,6 +40,12 @@ Public Class Curvas
         End If
         resultados.Show()
         resultados.BringToFront()
+        ' The check at the temperature reached stands below the results, so both can be read.
+        Dim verificação As Form = If(opção10, CType(resFlexãoTracção, Form), resFlexãoComposta)
+        If (opção10 Or opção6) And calctemp And verificação.Visible Then
+            resultados.Top = Math.Max(0, (Screen.FromControl(resultados).WorkingArea.Height - resultados.Height - verificação.Height) \ 2)
+            verificação.Location = New Point(resultados.Left, resultados.Bottom)
+        End If
     End Sub
 
     ''' <summary>

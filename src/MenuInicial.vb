@@ -434,6 +434,12 @@ Friend Class MenuInicial
         _Geral.gamaMfi = 1
         _Geral.gamaM0 = 1
 
+        ' The automatic update check of frmOptions: the File menu's check, once the interval has
+        ' passed since the last check.
+        If My.Settings.AutomaticUpdateCheck And DateDiff(DateInterval.Day, My.Settings.UpdateCheck, Now.Date) >= My.Settings.AutomaticUpdateInterval Then
+            VerificarActualizaçõesToolStripMenuItem_Click(sender, e)
+        End If
+
     End Sub
 
     Private Sub VerificarActualizaçõesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerificarActualizaçõesToolStripMenuItem.Click

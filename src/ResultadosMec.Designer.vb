@@ -188,7 +188,7 @@ Partial Class ResultadosMec
         Me.Label9.Font = New System.Drawing.Font("Arial", 8.25!)
         Me.Label9.Location = New System.Drawing.Point(5, 65)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(465, 18)
+        Me.Label9.Size = New System.Drawing.Size(465, 26)
         '
         'Label5
         '

@@ -636,8 +636,8 @@ Public Class Resultados_FO
             .DereferenceLinks = True
             ' Set initial directory as My Documents.
             .InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
-            ' Display the dialog box in window.
-            .ShowDialog(Me)
+            ' Display the dialog box in window; Cancel writes nothing.
+            If .ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
             Try
                 ' If the user provided a file, try to save it.
                 If .FileName <> "" Then

@@ -544,7 +544,7 @@ Module _FogoLocalizado
         Dim blnMax As Boolean = False
         Dim t(tfinal), Diam_t(tfinal), Area_t(tfinal) As Double
 
-        fl_MaxArea(fl_CurSeparated) = 0
+        fl_MaxDiam(fl_CurSeparated) = 0
 
         ' cálculo da tabela Lf...Q
         Dim CNT As Long

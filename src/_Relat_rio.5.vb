@@ -310,7 +310,11 @@ Partial Module _Relatório
                     value &= "\par " & .Label11.Text & " k\dn3\fs15 sh\up0\fs18  [A\dn3\fs15 m\up0\fs18 /V] = " & .Label10.Text & " m\up5\fs10 -1\dn0\fs18 "
                 End If
 
-                If calcTempoAtraso = True Then
+                If espCalcular_allFire Then
+
+                    ' Label3 is hidden for the search over the whole fire; Label17 below holds the thickness.
+
+                ElseIf calcTempoAtraso = True Then
 
                     ' Label3 must contain "(", or LastIndexOf gives -1 and Remove gets -2 and
                     ' throws. The -1 also drops the character before the bracket, so "abc (x)"

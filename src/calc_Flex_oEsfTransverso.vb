@@ -44,11 +44,14 @@ Public Class calc_FlexãoEsfTransverso
         Select Case True
             Case opção9_1
                 ' The critical temperature, in steps of 0.05 ºC: the first at which the moment
-                ' resistance, reduced for the shear, or the shear resistance is exceeded.
+                ' resistance, reduced for the shear, or the shear resistance is exceeded; the text
+                ' names the one that ran out.
                 Do While temperatura_critica < 1200 And calcMrd_EsfTrans(VfiEd) >= MfiEd And calcV(temperatura_critica) >= VfiEd
                     temperatura_critica += 0.05
                 Loop
-                If ShearAffect Then
+                If calcV(temperatura_critica) < VfiEd Then
+                    textoRes = ptEn("esforço transverso.", "shear force.")
+                ElseIf ShearAffect Then
                     textoRes = ptEn("momento flector tendo em conta o efeito do esforço transverso.", "bending moment, taking into account the effect of shear.")
                 Else
                     textoRes = ptEn("momento flector não sendo necessário ter em conta o efeito do esforço transverso.", "bending moment. It was not necessary to take into account the effect of shear.")

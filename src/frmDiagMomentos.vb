@@ -48,7 +48,9 @@ Public Class frmDiagMomentos
     ''' Stores the diagram of the axis in Label1 and returns to calc_FlexãoComposta. M1 and M2 are the
     ''' end moments (kNm); tipo 1 adds a point load carga (kN) at mid-span, tipo 2 a distributed load
     ''' carga (kN/m), over the length L (m), as CalcularMomento reads them. betaM is the equivalent
-    ''' uniform moment factor of EN 1993-1-2 Table 4.2, by the rule encLateral uses for betaMLT.
+    ''' uniform moment factor of EN 1993-1-2 Table 4.2, by the rule encLateral uses for betaMLT. The
+    ''' axis stays defined when calc_FlexãoComposta's Activated puts back the flags a stopped
+    ''' Calculate saved.
     ''' </summary>
     Friend Sub Definir(ByVal M1 As Double, ByVal M2 As Double, ByVal tipo As Byte, ByVal carga As Double, ByVal L As Double, ByVal diagrama As DiagramaMomentosY_tipo)
         Dim MQ, x, Mx, Mmax, Mmin, psi, betaM As Double
@@ -92,6 +94,7 @@ Public Class frmDiagMomentos
             DiagramaMomentosFi = FormatarNum(psi, 3)
             DiagramaMomentosValor = FormatarNum(If(Math.Abs(M1) >= Math.Abs(M2), M1, M2), 3)
             momdef_y = True
+            backup_momdef_y = True
         Else
             momZ_M1 = M1
             momZ_M2 = M2
@@ -102,6 +105,7 @@ Public Class frmDiagMomentos
             momZ_Mmax = MzfiEd
             betaMz = betaM
             momdef_z = True
+            backup_momdef_z = True
         End If
         Voltar()
     End Sub

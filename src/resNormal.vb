@@ -17,5 +17,7 @@ Public Class resNormal
         End If
         Label17.Text = Replace(resParametrica.Label36.Text, "/ ", "")
         Label17.Visible = espCalcular_allFire
+        ' The search for the whole fire writes no result line: Label17 holds its thickness.
+        Label3.Visible = Not espCalcular_allFire
     End Sub
 End Class

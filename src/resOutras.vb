@@ -22,9 +22,10 @@ Public Class resOutras
         Else
             Label9.Text = resParametrica.Label9.Text
         End If
-        ' The thickness search: θmax < θcr, with the resistance time and thickness of Label9.
+        ' The thickness search: θmax < θcr, with the resistance time and thickness of Label9, or
+        ' for the whole fire the thickness resParametrica.Label36 holds.
         Label31.Text = Graus(temperatura_critica)
-        Label36.Text = Label9.Text
+        Label36.Text = If(espCalcular_allFire, resParametrica.Label36.Text, Label9.Text)
         Label31.Visible = espCalcular
         Label36.Visible = espCalcular
         Label9.Visible = Not espCalcular

@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Elefir_EN.My
 
 ''' <summary>
@@ -196,6 +197,12 @@ Public Class BendingCompressionTests
                    Assert.Single(seen)
                    Assert.True(f.Visible)
                    Assert.False(MyProject.Forms.ResultadosFlexãoComposta.Visible)
+                   ' A diagram defined after the message stands when the form is activated again.
+                   Diagrama(f.butMajorAxis, 1, False, "20", "-10")
+                   GetType(Form).GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {EventArgs.Empty})
+                   Assert.True(_Geral.momdef_y)
+                   f.Command3.PerformClick()
+                   Assert.StartsWith("Critical temperature: 629.0 ºC", MyProject.Forms.ResultadosFlexãoComposta.cclblCriticalTemperatureResult1.Text)
                End Sub)
     End Sub
 

@@ -107,8 +107,15 @@ Public Class BendingShearTests
                    Assert.True(res.Visible)
                    Assert.False(res.lblMomSignal.Visible)
                    Assert.Equal("Critical temperature: 678.4 ºC", res.lblCriticalTemperatureResult1.Text)
+                   Assert.Equal("It is due to the shear force.", res.Label9.Text)
+                   res.Button2.PerformClick()
+                   ' With more moment, the moment resistance reduced for the shear runs out first.
+                   calc.TextBox3.Text = "35"
+                   calc.Command3.PerformClick()
+                   Assert.Equal("Critical temperature: 617.1 ºC", res.lblCriticalTemperatureResult1.Text)
                    Assert.Equal("It is due to the bending moment, taking into account the effect of shear.", res.Label9.Text)
                    res.Button2.PerformClick()
+                   calc.TextBox3.Text = "20"
                    calc.RadioButton6.Checked = True
                    calc.Text1.Text = "600"
                    calc.Command3.PerformClick()

@@ -131,6 +131,10 @@ Public Class LocalisedFireTests
                    Assert.Equal("Maximum horizontal length, Lh: 2.78 m at 5.60 min", r.Label44.Text)
                    Assert.Equal("Fuel controlled fire.", r.Label3.Text)
                    Assert.Equal("After 30.0 minutes, the profile has a temperature of 646.3 ºC.", r.Label9.Text)
+                   ' The graph's maximum diameter is this fire's, not an earlier, larger one's.
+                   _FogoLocalizado.fl_MaxDiam(1) = 9
+                   _FogoLocalizado.graph_Diam()
+                   Assert.Equal(3.57, Math.Round(_FogoLocalizado.fl_MaxDiam(1), 2))
                End Sub)
     End Sub
 

@@ -138,7 +138,7 @@ Public Class ParametricTests
     ''' a second after it opens: Mono's dialog lists its folder on a thread that fails once the
     ''' dialog is gone.
     ''' </summary>
-    Private Shared Sub Clicar(ByVal texto As String)
+    Friend Shared Sub Clicar(ByVal texto As String)
         Dim timer As New Timer With {.Interval = 100}
         Dim vezes As Integer = 0
         Dim todos As Func(Of Control, IEnumerable(Of Control)) = Function(c) c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(todos(x)))

@@ -97,6 +97,21 @@ Public Class ProtectionTests
                    r.Option3.Checked = True
                    r.Command3.PerformClick()
                    Assert.True(_Geral.espCalcular And _Geral.espCalcular_allFire)
+                   ' The results show the thickness of the whole fire: hydrocarbon, then ISO 834
+                   ' with no result line of an earlier search.
+                   c.Option3.Checked = True
+                   c.Command1.PerformClick()
+                   Dim espessura = Function() "Minimum required thickness: " & _Geral.FormatarNum(_Geral.esp_prot * 1000, 0) & " mm"
+                   Assert.True(MyProject.Forms.resOutras.Visible And MyProject.Forms.resOutras.Label36.Visible)
+                   Assert.Equal("/  " & espessura(), MyProject.Forms.resOutras.Label36.Text)
+                   MyProject.Forms.resOutras.Button2.PerformClick()
+                   c.Option1.Checked = True
+                   c.Command1.PerformClick()
+                   Dim n = MyProject.Forms.resNormal
+                   Assert.True(n.Visible And n.Label17.Visible)
+                   Assert.False(n.Label3.Visible)
+                   Assert.Equal(" " & espessura(), n.Label17.Text)
+                   n.Hide()
                    c.Hide()
                End Sub)
     End Sub

@@ -63,7 +63,8 @@ Public Class ResultsTests
                    HeatingRun()
                    MyProject.Forms.Gráfico.Show()
 
-                   Dim saved As String = IO.Path.GetTempFileName() & ".rtf"
+                   Dim saved As String = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "ElefirEN.Tests.report")).FullName, "report.rtf")
+                   IO.File.Delete(saved)
                    Dim pdfs As IO.DirectoryInfo = IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/PDF")
                    Dim started As Date = Now
                    ShellTests.Drive(Of Resultados_FO)(AddressOf MyProject.Forms.Gráfico.Button1.PerformClick,
@@ -75,7 +76,11 @@ Public Class ResultsTests
                                                           Assert.True(f.RichTextBox1.Visible)
                                                           f.RichTextBox1.AppendText(vbLf & "Checked: área OK")
                                                           f.SaveFileDialog1.FileName = saved
-                                                          Ui.AnswerModals(DialogResult.OK)
+                                                          ParametricTests.Clicar("Save")
+                                                          f.butSave.PerformClick()
+                                                          ' Save, then Cancel: the file stays as saved.
+                                                          f.RichTextBox1.AppendText(vbLf & "Not saved")
+                                                          Ui.AnswerModals(DialogResult.Cancel)
                                                           f.butSave.PerformClick()
                                                           f.Button3.PerformClick()
                                                           Ui.AnswerModals(DialogResult.OK)
@@ -88,6 +93,7 @@ Public Class ResultsTests
                    Dim rtf As String = IO.File.ReadAllText(saved)
                    Assert.Contains("Project name: Beam B1", rtf)
                    Assert.Contains("checked: \'e1rea ok", rtf.ToLower())
+                   Assert.DoesNotContain("Not saved", rtf)
                    ' The PDF printer writes ~/PDF/<title>.pdf a little after the job is sent.
                    Dim text As String = ""
                    For i As Integer = 1 To 150

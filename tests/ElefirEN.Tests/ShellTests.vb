@@ -191,6 +191,19 @@ Public Class ShellTests
                        Ui.AnswerModals(DialogResult.No)
                        menu.VerificarActualizaçõesToolStripMenuItem.PerformClick()
                        Assert.Equal("There is a new version available. Do you wish to obtain the last update (program will close in this case)?", _Geral.mensagem)
+                       ' The automatic check: at the main menu's first opening, once the interval
+                       ' has passed since the last check, and not again within it.
+                       Settings.UpdateCheck = #1/1/2010#
+                       _Geral.mensagem = ""
+                       Ui.AnswerModals(DialogResult.No)
+                       MyProject.Forms.MenuInicial = Nothing
+                       StartedMenu()
+                       Assert.StartsWith("There is a new version available.", _Geral.mensagem)
+                       Assert.Equal(Today, Settings.UpdateCheck)
+                       _Geral.mensagem = ""
+                       MyProject.Forms.MenuInicial = Nothing
+                       StartedMenu()
+                       Assert.Equal("", _Geral.mensagem)
                    Finally
                        SiteNewest("1.0.0.0")
                    End Try

@@ -10,6 +10,8 @@ Public Module Ui
     Private ReadOnly UiThread As Thread = StartThread()
 
     Private Function StartThread() As Thread
+        ' The main menu's automatic update check, at its first opening, is left to the test of it.
+        Elefir_EN.My.MySettings.Default.UpdateCheck = Today
         Dim t As New Thread(Sub()
                                 For Each job As Action In Work.GetConsumingEnumerable()
                                     job()
