@@ -93,9 +93,11 @@ Module _Verificação
         MenuInicial.Show()
         MenuInicial.BringToFront()
         form.Hide()
-        ' The check at the temperature reached that Curvas shows beside the results form.
-        resFlexãoComposta.Hide()
-        resFlexãoTracção.Hide()
+        ' The check at the temperature reached that Curvas shows beside the results form, and the
+        ' results form itself when Restart is the check's.
+        For Each janela As Form In New Form() {resFlexãoComposta, resFlexãoTracção, resNormal, resOutras, resUtilizador, resParametrica, resFogoLocalizado}
+            janela.Hide()
+        Next
     End Sub
 
     ''' <summary>

@@ -180,14 +180,14 @@ Partial Class calc_Flexão
         Me.Combo1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo1.Location = New System.Drawing.Point(74, 20)
         Me.Combo1.Name = "Combo1"
-        Me.Combo1.Size = New System.Drawing.Size(80, 21)
+        Me.Combo1.Size = New System.Drawing.Size(64, 21)
         '
         'Combo2
         '
         Me.Combo2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.Combo2.Location = New System.Drawing.Point(160, 20)
+        Me.Combo2.Location = New System.Drawing.Point(142, 20)
         Me.Combo2.Name = "Combo2"
-        Me.Combo2.Size = New System.Drawing.Size(130, 21)
+        Me.Combo2.Size = New System.Drawing.Size(151, 21)
         '
         'Label3
         '

@@ -65,6 +65,7 @@ Partial Public Class calc_FlexãoComposta
                 Combo2.Items.Add(secção)
             End While
             FileClose(1)
+            frmSecçãoAço.LarguraDosNomes(Combo2)
             ' Setting index 0 raises Combo2_SelectedIndexChanged, which loads the first section's
             ' properties. The file therefore needs at least one section record after the three
             ' skipped ones, or this assignment throws.

@@ -42,6 +42,18 @@ Public Class frmSecçãoAço
     End Sub
 
     ''' <summary>
+    ''' Sizes a section list to the longest name of its family (a record's first 33 characters,
+    ''' which calcperf skips), so the catalogue numbers after the names stay out of sight.
+    ''' </summary>
+    Friend Shared Sub LarguraDosNomes(ByVal lista As ComboBox)
+        Dim largura As Integer = 0
+        For Each registo As String In lista.Items
+            largura = Math.Max(largura, TextRenderer.MeasureText(RTrim(Strings.Left(registo, 33)), lista.Font).Width)
+        Next
+        lista.Width = largura + SystemInformation.VerticalScrollBarWidth + 2
+    End Sub
+
+    ''' <summary>
     ''' The grades of open sections (I and H) or of hollow sections, "Other..." last.
     ''' </summary>
     Private Sub ListaClasses(ByVal seccaoAberta As Boolean)
@@ -72,6 +84,7 @@ Public Class frmSecçãoAço
                 Combo2.Items.Add(secção)
             End While
             FileClose(1)
+            LarguraDosNomes(Combo2)
             Combo2.Visible = True
             Combo2.SelectedIndex = 0
             ListaClasses(Combo1.SelectedIndex <= 8)

@@ -180,6 +180,13 @@ Public Class BendingCompressionTests
                    MyProject.Forms.resOutras.ToolStripMenuItem1.PerformClick()
                    Ui.Pump()
                    Assert.False(r.Visible Or MyProject.Forms.resOutras.Visible)
+                   ' Restart on the check takes the results form away too.
+                   r.Show()
+                   MyProject.Forms.resOutras.Show()
+                   Ui.AnswerModals(DialogResult.Yes)
+                   r.butRestart.PerformClick()
+                   Ui.Pump()
+                   Assert.False(r.Visible Or MyProject.Forms.resOutras.Visible)
                End Sub)
     End Sub
 
