@@ -1561,7 +1561,7 @@ Public Module _FlexãoTracção
 
                 ' bc is the compressed width of the outstand, and a value beyond d is reset to b /
                 ' 2.
-                bc = b / 2 - (N * 1000 + (2 * b * tf - A * 100 * fy20)) / (4 * tf * fy20)
+                bc = b / 2 - (N * 1000 + (2 * b * tf - A * 100) * fy20) / (4 * tf * fy20)
                 If bc > d Then bc = b / 2
 
                 ' psi = bc / d, capped at 1, divides the class 1 and 2 outstand limits. A smaller
@@ -1705,7 +1705,7 @@ Public Module _FlexãoTracção
 
                 demb = h - tf * 2 - r * 2
 
-                bc = b / 2 - (N * 1000 + (2 * b * tf - A * 100 * fy20)) / (4 * tf * fy20)
+                bc = b / 2 - (N * 1000 + (2 * b * tf - A * 100) * fy20) / (4 * tf * fy20)
                 If bc > d Then bc = b / 2
 
                 psi = bc / d

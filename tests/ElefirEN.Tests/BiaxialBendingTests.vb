@@ -183,7 +183,9 @@ Public Class BiaxialBendingTests
 
     ''' <summary>
     ''' HE 140 B under 100 kN tension is class 1; wider flanges (outstand over 10 ε, then over 14 ε
-    ''' with ε = 0.85 at S235) make it class 3, then 4; class 3 is checked elastically (Eq. 6.42).
+    ''' with ε = 0.85 at S235) make it class 3 about y, then 4; class 3 is checked elastically (Eq. 6.42).
+    ''' About z the tension leaves (A − N / fy) / (4 tf) = 81 mm of each outstand compressed, so
+    ''' the wide flange stays class 1.
     ''' </summary>
     <Fact>
     Public Sub ClassesFollowTheOutstandLimitsAndClass3IsCheckedElastically()
@@ -196,7 +198,7 @@ Public Class BiaxialBendingTests
                    Assert.Equal(1S, classeFTz(100, 1))
                    _Geral.b = 300
                    Assert.Equal(3S, classeFTy(100, 1))
-                   Assert.Equal(3S, classeFTz(100, 1))
+                   Assert.Equal(1S, classeFTz(100, 1))
                    _Geral.b = 400
                    Assert.Equal(4S, classeFTy(100, 1))
 
