@@ -194,9 +194,9 @@ Public Class Gráfico
     End Sub
 
     ''' <summary>
-    ''' Closing is always cancelled here, so a close never disposes this form. For a user close the
-    ''' form is shown and brought to the front before sair runs. For any reason other than
-    ''' Application.Exit it is only brought back.
+    ''' Closing is cancelled here except for Application.Exit and a system shutdown, so any other
+    ''' close never disposes this form. For a user close the form is shown and brought to the front
+    ''' before sair runs. For any other reason it is only brought back.
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         e.Cancel = True
@@ -206,7 +206,8 @@ Public Class Gráfico
             Me.BringToFront()
             Me.Focus()
             sair()
-        ElseIf e.CloseReason = CloseReason.ApplicationExitCall Then
+        ElseIf e.CloseReason = CloseReason.ApplicationExitCall Or e.CloseReason = CloseReason.WindowsShutDown Then
+            e.Cancel = False
             Exit Sub
         Else
             Me.Show()
@@ -1042,7 +1043,7 @@ Public Class Gráfico
     End Sub
 
     Private Sub AxMSChart1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AxMSChart1.MouseDown
-        If e.Button = 2 Then
+        If e.Button = MouseButtons.Right Then
             ContextMenuStrip1.Show(Me, New Point(e.X, e.Y))
         End If
     End Sub

@@ -41,6 +41,10 @@ Public Class ResultsTests
                    g.EditToolStripMenuItem.DropDownItems(0).PerformClick()
                    Assert.Equal({"Compartment"}, names())
 
+                   ' A right click on the chart opens the copy menu.
+                   GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.AxMSChart1, {New MouseEventArgs(MouseButtons.Right, 1, 10, 10, 0)})
+                   Assert.True(g.ContextMenuStrip1.Visible)
+                   g.ContextMenuStrip1.Close()
                    g.CopiarToolStripMenuItem.PerformClick()
                    Dim rows = Clipboard.GetText().Split({vbCrLf}, StringSplitOptions.None)
                    Assert.Equal(vbTab & "Compartment" & vbTab & "Compartment", rows(0))
