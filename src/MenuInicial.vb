@@ -24,11 +24,11 @@ Friend Class MenuInicial
         ' Only "en" and "pt" are handled. Any other setting leaves the label text from the
         ' designer resources.
         If My.Settings.UserLanguagePreference = "en" Then
-            lblVersion.Text = "Version: " & Application.ProductVersion.Remove(Application.ProductVersion.Length - 2) + sSub
+            lblVersion.Text = "Version: " & Application.ProductVersion.Remove(Application.ProductVersion.LastIndexOf(".")) + sSub
         End If
 
         If My.Settings.UserLanguagePreference = "pt" Then
-            lblVersion.Text = "Versão: " & Application.ProductVersion.Remove(Application.ProductVersion.Length - 2) + sSub
+            lblVersion.Text = "Versão: " & Application.ProductVersion.Remove(Application.ProductVersion.LastIndexOf(".")) + sSub
         End If
         '-----------------------------------
 
@@ -54,17 +54,18 @@ Friend Class MenuInicial
     End Sub
 
     ''' <summary>
-    ''' Every close is cancelled, so this form is never closed from here. A user close hands off to
-    ''' _Geral.sair, and if that returns, the menu is shown again.
+    ''' A user close is cancelled and hands off to _Geral.sair, and if that returns, the menu is
+    ''' shown again. Closes for any other reason, such as shutdown or logoff, are allowed.
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
         If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
             _Geral.sair()
             Me.Show()
             Me.BringToFront()
             Me.Focus()
         Else
+            e.Cancel = False
             Me.Show()
             Me.BringToFront()
             Me.Focus()
@@ -73,7 +74,7 @@ Friend Class MenuInicial
 
 
     ''' <summary>
-    ''' The older Closing event is cancelled as well, so neither close event lets the form go.
+    ''' The older Closing event is cancelled as well; FormClosing then decides by close reason.
     ''' </summary>
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
