@@ -143,7 +143,8 @@ Module _Compressão
                 ' Carbon steel scans whole degrees from 20 to 400. At the first degree where the
                 ' load exceeds the resistance it steps back one degree, so tcr is the last degree
                 ' that still carries the load. modYoung set to True then skips the secant search.
-                ' If no degree up to 400 fails, modYoung keeps the value it held before.
+                ' If no degree up to 400 fails, modYoung stays False and the secant search runs.
+                modYoung = False
                 For j = 20 To 400   'Limitou-se temperaturas acima de 400ºC 
                     miu0 = carga / NmaxCompTemp(j)
                     If miu0 > 1 Then

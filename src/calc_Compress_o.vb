@@ -40,8 +40,6 @@ Public Class calc_Compressão
                 If dlgClasse4ok.ShowDialog() <> DialogResult.OK Then Exit Sub
                 temperatura_critica = 350
             Else
-                ' calctempcomp sets modYoung only when the modulus of elasticity governs.
-                modYoung = False
                 temperatura_critica = calctempcomp(NfiEd)
                 If mensagem <> "" Then Exit Sub
             End If

@@ -100,6 +100,11 @@ Public Class MemberTests
                    f.RadioButton1.Checked = True
                    f.txtBuckY.Text = "1"
                    f.txtBuckZ.Text = "1"
+                   f.Text1.Text = "470"
+                   Calcular(f)
+                   Assert.Equal("Critical temperature: 267.0 ºC", r.lblCriticalTemperatureResult1.Text)
+                   ' A load that holds at 400 ºC after one that did not is found by the secant search.
+                   r.Button2.PerformClick()
                    f.Text1.Text = "300"
                    Calcular(f)
                    Assert.True(r.Visible)
