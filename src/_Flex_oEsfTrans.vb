@@ -163,8 +163,8 @@ Module _FlexãoEsfTrans
         Dim VplTempCritica As Double = Av * fy20 * kfy(temperatura_critica) * 0.001 / (Sqrt(3) * gamaMfi)
 
         ShearAffect = False
-        ' The 50 % test uses the critical-temperature shear resistance for both results, even
-        ' though MRdFi2 is then reduced with Vpl20temp.
+        ' The 50 % test on the critical-temperature shear resistance decides the fire result. The
+        ' 20 °C result MRdFi2 is reduced only when VfiEd also exceeds half of Vpl20temp.
         If VfiEd <= 0.5 * VplTempCritica Then
             If Val(classe) = 3 Then
                 MRdFi1 = MrdClasse3(k1, k2, temperatura_critica, False, False)
@@ -180,9 +180,9 @@ Module _FlexãoEsfTrans
 
             If Val(classe) = 3 Then
                 MRdFi1 = Mrd_V_3(k1, k2, temperatura_critica, VfiEd, VplTempCritica, False, False)
-                MRdFi2 = Mrd_V_3(1, 1, 20, VfiEd, Vpl20temp, False, True)
+                If VfiEd > 0.5 * Vpl20temp Then MRdFi2 = Mrd_V_3(1, 1, 20, VfiEd, Vpl20temp, False, True) Else MRdFi2 = MrdClasse3(1, 1, 20, True, False)
             Else
-                rho = (2 * VfiEd / Vpl20temp - 1) ^ 2
+                If VfiEd > 0.5 * Vpl20temp Then rho = (2 * VfiEd / Vpl20temp - 1) ^ 2
                 MRdFi2 = (Ws * 1000 - rho * MSd_SemEsfTrans) * fy20 * 0.000001 / gamaM0
                 ' For example, VfiEd = 60 kN and VplTempCritica = 80 kN give rho = (1.5 − 1)² =
                 ' 0.25.

@@ -128,6 +128,13 @@ Public Class BendingShearTests
                    Assert.Contains("M\dn3\fs15 y,fi,Ed\up0\fs18=20.000 kNm < M\dn3\fs15 y,V,fi,Rd\up0\fs18=38.574 kNm", _Geral.value)
                    Assert.Contains("Resistance at a given temperature: \f1 q\dn3\f0\fs15 cr\up0\fs18  = 600 ºC", _Geral.value)
                    Assert.Contains("Bending moment: M\dn3\fs15 fi,Ed\up0\fs18  = 20 kNm", _Geral.value)
+                   ' At 500 ºC the resistance at 20 ºC governs; 70 kN is under half of its shear
+                   ' resistance, so that moment resistance is not reduced.
+                   res.Button2.PerformClick()
+                   calc.TextBox2.Text = "70"
+                   calc.Text1.Text = "500"
+                   calc.Command3.PerformClick()
+                   Assert.Equal("20.000 kNm < 57.669 kNm", res.lblMomfiEd.Text & " " & res.lblMomSignal.Text & " " & res.lblMomfiRd.Text)
                End Sub)
     End Sub
     ''' <summary>
