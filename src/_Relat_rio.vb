@@ -161,6 +161,7 @@ Partial Module _Relatório
         ' A new window instance per call. The other variants show the default Resultados_FO
         ' instance. Code after ShowDialog waits until the window closes.
         abrir.ShowDialog()
+        abrir.Dispose()
 
     End Sub
 
