@@ -130,7 +130,7 @@ Public Class cExposiçãoC
                 mensagem = "The adaption factor currently defined is for a profile without protection (k1=0.7). If the profile is protected this value must be k1=0.85!" + vbNewLine + vbNewLine + "Do you wish to consider k1=0.85 and proceed?"
 
                 ' Declining leaves k1 unchanged and keeps this screen open without moving on.
-                If MsgBox(mensagem, vbYesNo + vbCritical + vbQuestion, titulo) = vbNo Then
+                If MsgBox(mensagem, vbYesNo + vbCritical, titulo) = vbNo Then
                     mensagem = ""
                     Return False
                 Else
@@ -145,7 +145,7 @@ Public Class cExposiçãoC
                 If My.Settings.UserLanguagePreference = "en" Then _
                 mensagem = "The adaption factor currently defined is for a profile with protection (k1=0.85). If the profile is not protected this value must be k1=0.7!" + vbNewLine + vbNewLine + "Do you wish to consider k1=0.7 and proceed?"
 
-                If MsgBox(mensagem, vbYesNo + vbCritical + vbQuestion, titulo) = vbNo Then
+                If MsgBox(mensagem, vbYesNo + vbCritical, titulo) = vbNo Then
                     mensagem = ""
                     Return False
                 Else
