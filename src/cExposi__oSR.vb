@@ -311,6 +311,7 @@ Public Class cExposiçãoSR
             Dim oGD As Graphics = Picture1.CreateGraphics()
             Dim oRect As RectangleF = New RectangleF(43, 50, 48, 68)
             oGD.FillRectangle(Brushes.Black, oRect)
+            oGD.Dispose()
         End If
     End Sub
 End Class
