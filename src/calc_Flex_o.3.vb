@@ -227,6 +227,7 @@ Partial Public Class calc_Flexão
     Private Sub ComoCalcularATemperaturaCríticaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComoCalcularATemperaturaCríticaToolStripMenuItem.Click
         Dim dlgTemperatura1 As New dlgTemperatura
         dlgTemperatura1.ShowDialog()
+        dlgTemperatura1.Dispose()
     End Sub
 
     ''' <summary>
@@ -382,6 +383,7 @@ Partial Public Class calc_Flexão
     Private Sub ReductionFactorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReductionFactorsToolStripMenuItem.Click
         Dim f As New frmSteelProperties
         f.ShowDialog()
+        f.Dispose()
 
     End Sub
 
