@@ -385,8 +385,8 @@ Partial Public Class calc_FlexãoComposta
             Exit Sub
         End If
 
-        ' The 0.5 lower bound on lz,fi/L is enforced only when txtBuckY has text.
-        If Val(txtBuckZ.Text) < 0.5 And txtBuckY.Text <> "" Then
+        ' The 0.5 lower bound on lz,fi/L is enforced only when txtBuckZ has text.
+        If Val(txtBuckZ.Text) < 0.5 And txtBuckZ.Text <> "" Then
             mensagem = ElefirTranslation.T("The effective length factor lz,fi/L cannot be less than 0.5.")
             MsgBox(mensagem, MsgBoxStyle.Exclamation)
             txtBuckZ.Focus()
