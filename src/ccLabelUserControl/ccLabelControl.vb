@@ -54,9 +54,11 @@ Public Class ccLabel
             Me.m_Text = Value
 
             ' Refresh repaints through Paint, which already calls RedrawContents. The direct call
-            ' then draws once more on a new Graphics.
+            ' also sizes the control while its form is hidden, where no Paint runs.
             Me.Refresh()
-            RedrawContents(Me.CreateGraphics())
+            Using grafico As Graphics = Me.CreateGraphics()
+                RedrawContents(grafico)
+            End Using
 
 
         End Set
@@ -134,6 +136,7 @@ Public Class ccLabel
         Dim t As String
         Dim subscript As Boolean
         Dim pos_x, pos_y_max As Integer
+        Dim pos_x_max As Integer
 
         Dim strFormat As StringFormat = StringFormat.GenericTypographic()
         strFormat.FormatFlags = StringFormatFlags.NoWrap
@@ -185,31 +188,31 @@ Public Class ccLabel
                     Case "s", "sym"
                         ' Tags do not nest. A closing tag rebuilds the font in regular style, so
                         ' "/s" inside bold text drops the bold.
-                        fonte = New Font("symbol", fonte.Size)
+                        fonte = TrocarFonte(fonte, New Font("symbol", fonte.Size))
                     Case "/s", "/sym"
-                        fonte = New Font(Me.Font.Name, fonte.Size)
+                        fonte = TrocarFonte(fonte, New Font(Me.Font.Name, fonte.Size))
                     Case "b"
-                        fonte = New Font(fonte.Name, fonte.Size, FontStyle.Bold)
+                        fonte = TrocarFonte(fonte, New Font(fonte.Name, fonte.Size, FontStyle.Bold))
                     Case "/b"
-                        fonte = New Font(fonte.Name, fonte.Size, FontStyle.Regular)
+                        fonte = TrocarFonte(fonte, New Font(fonte.Name, fonte.Size, FontStyle.Regular))
                     Case "sub"
                         subscript = True
                         ' Each "sub" shrinks the font to 80% and moves the text down by half the
                         ' control's font size, in points added to a pixel y. With a 10 pt font,
                         ' that is 8 pt text drawn 5 px lower.
-                        fonte = New Font(fonte.Name, CSng(fonte.Size * 0.8))
+                        fonte = TrocarFonte(fonte, New Font(fonte.Name, CSng(fonte.Size * 0.8)))
                         CharSpace = TextRenderer.MeasureText(e, "O", fonte)
                         offsetSubscript += Me.Font.Size / 2
                     Case "/sub"
                         If subscript = True Then offsetSubscript -= Me.Font.Size / 2
-                        fonte = New Font(fonte.Name, Me.Font.Size)
+                        fonte = TrocarFonte(fonte, New Font(fonte.Name, Me.Font.Size))
                         subscript = False
                     Case "sup"
                         subscript = False
                         ' Superscript only shrinks the font, to 70%. It does not move the text up.
-                        fonte = New Font(fonte.Name, CSng(fonte.Size * 0.7))
+                        fonte = TrocarFonte(fonte, New Font(fonte.Name, CSng(fonte.Size * 0.7)))
                     Case "/sup"
-                        fonte = New Font(fonte.Name, Me.Font.Size)
+                        fonte = TrocarFonte(fonte, New Font(fonte.Name, Me.Font.Size))
                     Case "br"
                         ' offsetSubscript also serves as the current line's y, so a line break
                         ' adds the height of "O" to it.
@@ -269,6 +272,7 @@ Public Class ccLabel
 
                     ' increment space
                     pos_x += CharSpace.Width
+                    pos_x_max = Math.Max(pos_x, pos_x_max)
                     ' CharSpace.Height is reused as this word's bottom edge, y + height + 2.
                     ' pos_y_max keeps the lowest one and becomes the control height.
                     CharSpace.Height = CInt(CharSpace.Height + (offsetSubscript + 2))
@@ -277,12 +281,13 @@ Public Class ccLabel
             Next
         Next
 
+        fonte.Dispose()
+
         ' reajusta altura
         If m_AutoSize Then
-            ' pos_x is the x where drawing ended, so after a "br" the width follows the last line
-            ' only.
-            Me.Width = pos_x + 3
-            Me.MinimumSize = New Size(pos_x, pos_y_max)
+            ' pos_x_max is the right edge of the widest line drawn.
+            Me.Width = pos_x_max + 3
+            Me.MinimumSize = New Size(pos_x_max, pos_y_max)
 
             ' acerta altura do label...
             Me.Height = pos_y_max
@@ -290,6 +295,11 @@ Public Class ccLabel
             Me.Height = pos_y_max
         End If
     End Sub
+
+    Private Shared Function TrocarFonte(ByVal antiga As Font, ByVal nova As Font) As Font
+        antiga.Dispose()
+        Return nova
+    End Function
 
     Private Sub ccLabel_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
 
