@@ -3,7 +3,7 @@
 ''' screens.
 ''' </summary>
 Public Class clsNavigation
-    Private m_isProfileI As String
+    Private m_isProfileI As Boolean
     Private m_mechanical As String
     Private m_onlywebText As String
     Private m_onlyweb As Boolean
