@@ -1,6 +1,7 @@
 Public Class fl_AtingeTecto
     Public Gravou_User As Boolean
     Public Gravou_RHR As Boolean
+    Private ShownSeparated As Integer = 0
 
     Private Function CheckValues() As Boolean
         mensagem = ""
@@ -91,7 +92,8 @@ Public Class fl_AtingeTecto
             If My.Settings.UserLanguagePreference = "pt" Then mensagem = mensagem & " - Incêndio separado " & fl_CurSeparated
             If My.Settings.UserLanguagePreference = "en" Then mensagem = mensagem & " - Separated fire " & fl_CurSeparated
             Me.Text = mensagem
-            Me.TextBox1.Text = ""
+            If fl_CurSeparated <> ShownSeparated Then Me.TextBox1.Text = ""
+            ShownSeparated = fl_CurSeparated
         End If
 
         If 1 = fl_NumSeparated Then
@@ -137,6 +139,9 @@ Public Class fl_AtingeTecto
             ' default.
             If My.Settings.UserLanguagePreference = "pt" Then Me.PictureBox1.Image = My.Resources.fl3
             If My.Settings.UserLanguagePreference = "en" Then Me.PictureBox1.Image = My.Resources.fl4
+        ElseIf Not vaiSair Then
+            ' Hidden for anything but About (which sets vaiSair), so the next showing starts clean.
+            ShownSeparated = 0
         End If
     End Sub
 
