@@ -102,7 +102,8 @@ Public Class fl_Utilizador2
     End Sub
     'NEXT
     Private Sub Command4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butNext.Click
-        If Not CheckValues() Then : Exit Sub : End If
+        Blocked = True
+        If Not CheckValues() Then : Blocked = False : Exit Sub : End If
         ' While Blocked is True, Activated does not clear the inputs, so the dialogs and message
         ' boxes below don't wipe what the user typed. Every exit from here resets it to False.
         Blocked = True : mensagem = "" 'Blocked-> Nova solução para permitir que o utilizador corrija o erro e depois clique Continuar
@@ -222,10 +223,12 @@ Public Class fl_Utilizador2
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         ' The form is hidden while About is shown modally, then shown again.
+        Blocked = True
         Me.Hide()
         About.ShowDialog()
         Me.Show()
         Me.Focus()
+        Blocked = False
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
@@ -255,7 +258,7 @@ Public Class fl_Utilizador2
             If Not Blocked Then TextBox7.Text = "" : TextBox1.Text = "" 'Só limpa se for uma nova introdução de dados
             ' Setting Checked when it is already True raises no CheckedChanged, so the other box
             ' is not cleared again in that case.
-            RadioButton1.Checked = True 'por defeito começa a rádio-box da área
+            If Not Blocked Then RadioButton1.Checked = True 'por defeito começa a rádio-box da área
         End If
 
         If fl_Definido(fl_CurSeparated) And fl_NumSeparated > 1 Then 'Problema na recuperação
