@@ -256,9 +256,14 @@ Public Class fl_xlQ
         End If
 
 
-        ' On every activation the button reads Continue, whatever fire is current.
-        If My.Settings.UserLanguagePreference = "pt" Then mensagem = "Continuar"
-        If My.Settings.UserLanguagePreference = "en" Then mensagem = "Continue"
+        ' On every activation the button reads Continue for the last fire and Next otherwise.
+        If fl_CurSeparated = fl_NumSeparated Then
+            If My.Settings.UserLanguagePreference = "pt" Then mensagem = "Continuar"
+            If My.Settings.UserLanguagePreference = "en" Then mensagem = "Continue"
+        Else
+            If My.Settings.UserLanguagePreference = "pt" Then mensagem = "Seguinte"
+            If My.Settings.UserLanguagePreference = "en" Then mensagem = "Next"
+        End If
         butNext.Text = mensagem
         mensagem = ""
     End Sub
