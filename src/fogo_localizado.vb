@@ -104,9 +104,9 @@ Partial Public Class fl_Incêndio
         Label54.Text = FormatarNum(Val(TextBox1.Text) * Val(TextBox2.Text) * Val(TextBox3.Text) * Val(TextBox4.Text) * Val(TextBox5.Text) * Val(TextBox6.Text) * Val(TextBox7.Text) * Val(TextBox8.Text) * Val(TextBox9.Text) * Val(TextBox10.Text), 3)
         ' Design fire load is the product of the load density, combustion factor, delta q1, delta
         ' q2 and the factor product in Label54.
-        TextBox13.Text = FormatarNum(Val(TextBox11.Text) * Val(TextBox12.Text) * Val(TextBox14.Text) * Val(TextBox15.Text) * Val(Label54.Text), 1)
-        ' The suffix length is relied on at 378.
-        Label77.Text = TextBox13.Text & " MJ/m²"
+        ' A given q_f,d (RadioButton3) stays in TextBox13. The suffix length is relied on at 378.
+        Label77.Text = FormatarNum(Val(TextBox11.Text) * Val(TextBox12.Text) * Val(TextBox14.Text) * Val(TextBox15.Text) * Val(Label54.Text), 1) & " MJ/m²"
+        If RadioButton4.Checked Then TextBox13.Text = Label77.Text.Remove(Label77.Text.Length - 6)
     End Sub
     Private Sub flIncêndio_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Me.Visible Then
@@ -118,11 +118,9 @@ Partial Public Class fl_Incêndio
                 Ai = (Math.PI * Math.Pow(Val(TextBox21.Text), 2)) / 4
             End If
             ' When RadioButton3 is checked, TextBox13 keeps its value on show instead of being
-            ' recomputed.
-            If RadioButton3.Checked = False Then
-                TextBox13.Text = FormatarNum(Val(TextBox11.Text) * Val(TextBox12.Text) * Val(TextBox14.Text) * Val(TextBox15.Text) * Val(Label54.Text), 1)
-            End If
-            Label77.Text = TextBox13.Text & " MJ/m²"
+            ' recomputed. Label77 shows the computed value.
+            Label77.Text = FormatarNum(Val(TextBox11.Text) * Val(TextBox12.Text) * Val(TextBox14.Text) * Val(TextBox15.Text) * Val(Label54.Text), 1) & " MJ/m²"
+            If RadioButton4.Checked Then TextBox13.Text = Label77.Text.Remove(Label77.Text.Length - 6)
             ' When QfuncT is set, the heat release, growth-rate and opening inputs are hidden.
             If QfuncT Then
                 TextBox16.Visible = False
@@ -460,14 +458,14 @@ Partial Public Class fl_Incêndio
     End Sub
     Private Sub TextBox1415_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox15.TextChanged, TextBox14.TextChanged
 
-        TextBox13.Text = FormatarNum(Val(TextBox11.Text) * Val(TextBox12.Text) * Val(TextBox14.Text) * Val(TextBox15.Text) * Val(Label54.Text), 1)
-        Label77.Text = TextBox13.Text & " MJ/m²"
+        Label77.Text = FormatarNum(Val(TextBox11.Text) * Val(TextBox12.Text) * Val(TextBox14.Text) * Val(TextBox15.Text) * Val(Label54.Text), 1) & " MJ/m²"
+        If RadioButton4.Checked Then TextBox13.Text = Label77.Text.Remove(Label77.Text.Length - 6)
     End Sub
     Private Sub TextBox19_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox19.TextChanged
         ' fl_H follows every edit, before any validation by Command3.
         fl_H = Val(TextBox19.Text)
-        TextBox13.Text = FormatarNum(Val(TextBox11.Text) * Val(TextBox12.Text) * Val(TextBox14.Text) * Val(TextBox15.Text) * Val(Label54.Text), 1)
-        Label77.Text = TextBox13.Text & " MJ/m²"
+        Label77.Text = FormatarNum(Val(TextBox11.Text) * Val(TextBox12.Text) * Val(TextBox14.Text) * Val(TextBox15.Text) * Val(Label54.Text), 1) & " MJ/m²"
+        If RadioButton4.Checked Then TextBox13.Text = Label77.Text.Remove(Label77.Text.Length - 6)
     End Sub
     ''' <summary>
     ''' Switching between area and diameter clears the other box and recomputes delta q1 from the

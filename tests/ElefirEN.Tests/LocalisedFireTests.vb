@@ -107,6 +107,14 @@ Public Class LocalisedFireTests
                    ' m 0.8, δq1 1.04 (10 m²), δq2 1.0, δni 1: qf,d = 1824 · 0.8 · 1.04.
                    Assert.Equal("1.04", f.TextBox14.Text)
                    Assert.Equal("1517.6 MJ/m²", f.Label77.Text)
+                   ' A given qf,d is typed in and stays when the height is edited.
+                   f.RadioButton3.Checked = True
+                   f.TextBox13.Text = "1200"
+                   f.TextBox19.Text = "3.0"
+                   Assert.Equal("1200", f.TextBox13.Text)
+                   Assert.Equal("1517.6 MJ/m²", f.Label77.Text)
+                   f.RadioButton4.Checked = True
+                   Assert.Equal("1517.6", f.TextBox13.Text)
                    ' The report (Tools > Report) reads the captions and values of the form.
                    _Geral.value = ""
                    _Relatório.r_flIncêndio()
