@@ -483,9 +483,11 @@ Public Class pAberturas
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         ' ShowDialog blocks until About closes, and only then is this form shown again.
+        vaiSair = True
         Me.Hide()
         About.ShowDialog()
         Me.Show()
+        vaiSair = False
         Me.Focus()
     End Sub
 
