@@ -24,10 +24,9 @@ Partial Public Class pCompartimento
 
     Private Sub Form1_FormClosing(ByVal sender As Object, _
     ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled, so this form is only ever hidden or shown and never
-        ' disposed. A user close is routed to sair(), and any other close reason just brings the
-        ' form back to the front.
-        e.Cancel = True
+        ' A user close is cancelled, so this form is only hidden or shown, and is routed to
+        ' sair(). Any other close reason is not cancelled and the close goes ahead.
+        e.Cancel = (e.CloseReason = CloseReason.UserClosing)
         If (e.CloseReason = CloseReason.UserClosing) Then
             Me.Show()
             Me.Focus()
