@@ -1042,18 +1042,19 @@ Public Class resParametrica
     End Sub
 
     ''' <summary>
-    ''' Every close is cancelled, so the form is never disposed this way. A user close goes to
-    ''' sair(), and any other close reason just shows the form again.
+    ''' Closes are cancelled, so the form is not disposed this way, except on system shutdown,
+    ''' task end or application exit. A user close goes to sair(), and any other cancelled close
+    ''' just shows the form again.
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
+        e.Cancel = e.CloseReason <> CloseReason.WindowsShutDown AndAlso e.CloseReason <> CloseReason.TaskManagerClosing AndAlso e.CloseReason <> CloseReason.ApplicationExitCall
 
         If e.CloseReason = CloseReason.UserClosing Then
 
             Me.Show()
             Me.Focus()
             sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.Focus()
         End If
@@ -1085,10 +1086,10 @@ Public Class resParametrica
         Dialog4.Label1.Text = mensagem
         Dialog4.Text = titulo
 
-        ' Only No aborts. Any other result of Dialog4, including closing it, goes on to restart.
+        ' No or closing the dialog (Cancel) aborts. Any other result of Dialog4 goes on to restart.
         Dim resp As Windows.Forms.DialogResult = Dialog4.ShowDialog
 
-        If resp = Windows.Forms.DialogResult.No Then
+        If resp = Windows.Forms.DialogResult.No OrElse resp = Windows.Forms.DialogResult.Cancel Then
             Exit Sub
         End If
         'p/ ficar mais limpo vou reiniciar tudo qd o utilzador decide criar um novo cálculo
