@@ -71,9 +71,8 @@ Public Class revTemperatura
 
     Private Function isNumericPositive(ByVal v As String, Optional ByVal Comparer As Single = 0.0) As Boolean
         If Not IsNumeric(v) Then Return False
-        ' CLng rounds to a whole number before the comparison. So "2.6" is tested as 3, and zero
-        ' passes with the default Comparer.
-        If CLng(v) < Comparer Then Return False
+        ' CDbl keeps the fraction for the comparison, and zero passes with the default Comparer.
+        If CDbl(v) < Comparer Then Return False
         Return True
     End Function
 
@@ -93,7 +92,7 @@ Public Class revTemperatura
                 If My.Settings.UserLanguagePreference = "pt" Then _Geral.mensagem = "Introduza um valor numérico positivo para o teor de água!"
                 If My.Settings.UserLanguagePreference = "en" Then _Geral.mensagem = "Please enter a positive number for humidity content!"
                 MsgBox(_Geral.mensagem, vbInformation)
-                TextBox1.Focus()
+                TextBox2.Focus()
 
             Else
                 Dim i, j As Integer
@@ -416,6 +415,7 @@ Public Class revTemperatura
             line = Clipboard.GetText()
             RowInClipboard = line.Split(New String() {Environment.NewLine}, StringSplitOptions.None)
             For iRowInClipboard = 0 To RowInClipboard.Length - 1
+                If iRowInClipboard = RowInClipboard.Length - 1 AndAlso RowInClipboard(iRowInClipboard) = "" Then Exit For
                 InRowColumnsValues = RowInClipboard(iRowInClipboard).Split(vbTab)
                 ' With one selected cell, pasting spills down and right to the grid edge. With
                 ' several cells, it is clipped to the selection rectangle. The new-row placeholder
