@@ -7,10 +7,8 @@ Public Class xlCamadas
         If Not IsNumeric(v) Then
             Return False
         Else
-            ' CLng rounds to a whole number before comparing, so 0.4 becomes 0 and passes; only
-            ' values below Comparer are rejected. Values too large for a Long throw, which
-            ' Command3_Click reports as invalid.
-            If CLng(v) < Comparer Then Return False
+            ' Only values below Comparer are rejected.
+            If CDbl(v) < Comparer Then Return False
         End If
         Return True
     End Function
@@ -110,15 +108,16 @@ Public Class xlCamadas
         Dim numRows As Integer = DataGridView1.SelectedRows.Count
 
         For k = 0 To (numRows - 1)
-            DataGridView1.Rows.RemoveAt(DataGridView1.Rows.GetFirstRow(DataGridViewElementStates.Selected))
+            Dim idx As Integer = DataGridView1.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            If Not DataGridView1.Rows(idx).IsNewRow Then DataGridView1.Rows.RemoveAt(idx)
         Next
     End Sub
 
     Private Sub DataGridView1_RowHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.RowHeaderMouseClick
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            ' Show takes coordinates relative to Me, so the form's screen position is subtracted
-            ' from the cursor's.
-            ContextMenuStrip1.Show(Me, Cursor.Position.X - Me.Location.X, Cursor.Position.Y - Me.Location.Y)
+            ' Show takes coordinates relative to Me, so the cursor's screen position is converted
+            ' to the form's client coordinates.
+            ContextMenuStrip1.Show(Me, Me.PointToClient(Cursor.Position))
         End If
     End Sub
 

@@ -393,11 +393,17 @@ Public Class ShellTests
                                                Ui.AnswerModals(DialogResult.OK)
                                                f.Command3.PerformClick()
                                                refused = _Geral.mensagem
+                                               ' A small negative fraction is refused as well.
+                                               _Geral.mensagem = ""
+                                               f.DataGridView1.Item(2, 0).Value = "-0.4"
+                                               Ui.AnswerModals(DialogResult.OK)
+                                               f.Command3.PerformClick()
+                                               refused &= " " & _Geral.mensagem
                                                f.DataGridView1.Item(2, 0).Value = "1,7"
                                                f.Command3.PerformClick()
                                            End Sub)
                        Assert.Equal(11, rows)
-                       Assert.Equal("Invalid values! All values must be positive numbers!", refused)
+                       Assert.Equal("Invalid values! All values must be positive numbers! Invalid values! All values must be positive numbers!", refused)
                        Assert.Equal("Normal weight concrete;2300;1.7;1000;", File.ReadAllLines(layers)(0))
                        Drive(Of xlRevestimento)(Sub() menu.AdicionarMaterialDeRevestimentoToolStripMenuItem.PerformClick(),
                                                 Sub(f)
