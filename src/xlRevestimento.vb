@@ -39,7 +39,7 @@ Public Class xlRevestimento
     Private Function isNumericPositive(ByVal v As String, Optional Comparer As Single = Nothing) As Boolean
         If Not IsNumeric(v) Then Return False
 
-        If CLng(v) < Comparer Then Return False
+        If CDbl(v) < Comparer Then Return False
 
         Return True
 
@@ -155,9 +155,9 @@ Public Class xlRevestimento
 
     Private Sub DataGridView1_RowHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.RowHeaderMouseClick
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
-            ' Show expects coordinates relative to the form, so the form's location is subtracted
-            ' from the screen cursor position.
-            ContextMenuStrip1.Show(Me, System.Windows.Forms.Cursor.Position.X - Me.Location.X, System.Windows.Forms.Cursor.Position.Y - Me.Location.Y)
+            ' Show expects coordinates relative to the form's client area, so the screen cursor
+            ' position is converted to client coordinates.
+            ContextMenuStrip1.Show(Me, Me.PointToClient(System.Windows.Forms.Cursor.Position))
         End If
     End Sub
 
