@@ -194,20 +194,19 @@ Public Class Gráfico
     End Sub
 
     ''' <summary>
-    ''' Closing is cancelled here except for Application.Exit and a system shutdown, so any other
-    ''' close never disposes this form. For a user close the form is shown and brought to the front
-    ''' before sair runs. For any other reason it is only brought back.
+    ''' Closing is cancelled as cancelarFecho says, so any other close never disposes this form.
+    ''' For a user close the form is shown and brought to the front before sair runs. For any other
+    ''' cancelled close it is only brought back.
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
+        e.Cancel = cancelarFecho(e)
 
         If e.CloseReason = CloseReason.UserClosing Then
             Me.Show()
             Me.BringToFront()
             Me.Focus()
             sair()
-        ElseIf e.CloseReason = CloseReason.ApplicationExitCall Or e.CloseReason = CloseReason.WindowsShutDown Then
-            e.Cancel = False
+        ElseIf Not e.Cancel Then
             Exit Sub
         Else
             Me.Show()

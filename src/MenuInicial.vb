@@ -54,18 +54,17 @@ Friend Class MenuInicial
     End Sub
 
     ''' <summary>
-    ''' A user close is cancelled and hands off to _Geral.sair, and if that returns, the menu is
-    ''' shown again. Closes for any other reason, such as shutdown or logoff, are allowed.
+    ''' Closing is cancelled as cancelarFecho says. A user close hands off to _Geral.sair, and if
+    ''' that returns, the menu is shown again.
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = cancelarFecho(e)
         If e.CloseReason = CloseReason.UserClosing Then
-            e.Cancel = True
             _Geral.sair()
             Me.Show()
             Me.BringToFront()
             Me.Focus()
-        Else
-            e.Cancel = False
+        ElseIf e.Cancel Then
             Me.Show()
             Me.BringToFront()
             Me.Focus()

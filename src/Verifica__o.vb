@@ -101,10 +101,19 @@ Module _Verificação
     End Sub
 
     ''' <summary>
-    ''' Closing is always cancelled; a close by the user asks to exit through sair.
+    ''' A close asked for by Windows, the task manager or Application.Exit goes ahead. Any other is
+    ''' cancelled, so the form is kept.
+    ''' </summary>
+    Public Function cancelarFecho(ByVal e As FormClosingEventArgs) As Boolean
+        Return e.CloseReason <> CloseReason.WindowsShutDown AndAlso e.CloseReason <> CloseReason.TaskManagerClosing AndAlso e.CloseReason <> CloseReason.ApplicationExitCall
+    End Function
+
+    ''' <summary>
+    ''' Closing is cancelled as cancelarFecho says; a close by the user asks to exit through sair.
     ''' </summary>
     Public Sub fecharJanela(ByVal form As Form, ByVal e As FormClosingEventArgs)
-        e.Cancel = True
+        e.Cancel = cancelarFecho(e)
+        If Not e.Cancel Then Exit Sub
         form.Show()
         form.Focus()
         If e.CloseReason = CloseReason.UserClosing Then sair()

@@ -233,14 +233,14 @@ Public Class cExposiçãoC
     End Sub
 
     Private Sub cExposiçãoC_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled, so the instance is never disposed through this path. A
-        ' close by the user is routed to _Geral.sair.
-        e.Cancel = True
+        ' Closing is cancelled as cancelarFecho says, so the instance is kept. A close by the user
+        ' is routed to _Geral.sair.
+        e.Cancel = cancelarFecho(e)
         If e.CloseReason = CloseReason.UserClosing Then
             Me.Show()
             Me.Focus()
             _Geral.sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.Focus()
         End If

@@ -259,16 +259,16 @@ Public Class cExposiçãoSR
     End Sub
 
     ''' <summary>
-    ''' Closing is always cancelled, so the form is never destroyed here. A user close is passed to
-    ''' sair, and other close reasons just keep the form shown.
+    ''' Closing is cancelled as cancelarFecho says, so the form is kept. A user close is passed to
+    ''' sair, and other cancelled closes just keep the form shown.
     ''' </summary>
     Private Sub cExposiçãoSR_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
+        e.Cancel = cancelarFecho(e)
         If e.CloseReason = CloseReason.UserClosing Then
             Me.Show()
             Me.Focus()
             sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.Focus()
         End If

@@ -211,14 +211,14 @@ Partial Public Class calc_Flexão
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled, so this form is never closed here. Only a user close goes
-        ' on to sair(); any other close reason just leaves the form shown.
-        e.Cancel = True
+        ' Closing is cancelled as cancelarFecho says. Only a user close goes on to sair(); any
+        ' other cancelled close just leaves the form shown.
+        e.Cancel = cancelarFecho(e)
         If e.CloseReason = CloseReason.UserClosing Then
             Me.Show()
             Me.Focus()
             sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.Focus()
         End If

@@ -374,14 +374,14 @@ Partial Public Class calc_FlexãoComposta
     End Sub
 
     Private Sub FlexãoComposta_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Always cancelled, so the form is never closed here. A user close goes through sair, and
-        ' every other close reason only re-shows the form.
-        e.Cancel = True
+        ' Cancelled as cancelarFecho says. A user close goes through sair, and every other
+        ' cancelled close only re-shows the form.
+        e.Cancel = cancelarFecho(e)
         If e.CloseReason = CloseReason.UserClosing Then
             Me.Show()
             Me.Focus()
             sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.Focus()
         End If

@@ -767,11 +767,11 @@ Public Class encLateral
     End Sub
 
     ''' <summary>
-    ''' Closing is always cancelled, so this instance is never disposed by a close. A user close
-    ''' goes through sair(), and any other reason just reshows the form.
+    ''' Closing is cancelled as cancelarFecho says, so this instance is kept. A user close goes
+    ''' through sair(), and any other cancelled close just reshows the form.
     ''' </summary>
     Private Sub encLateral_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
+        e.Cancel = cancelarFecho(e)
 
         ' e.CloseReason
         ' Font: http://msdn.microsoft.com/en-us/library/system.windows.forms.formclosingeventargs.closereason.aspx
@@ -781,6 +781,7 @@ Public Class encLateral
                 Me.Focus()
                 sair()
             Case Else
+                If Not e.Cancel Then Exit Sub
                 Me.Show()
                 Me.Focus()
         End Select

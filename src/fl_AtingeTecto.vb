@@ -189,14 +189,14 @@ Public Class fl_AtingeTecto
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled so this form instance stays alive for reuse; a close by the
-        ' user goes through sair() instead.
-        e.Cancel = True
+        ' Closing is cancelled as cancelarFecho says, so this form instance stays alive for reuse;
+        ' a close by the user goes through sair() instead.
+        e.Cancel = cancelarFecho(e)
         If e.CloseReason = CloseReason.UserClosing Then
             Me.Show()
             Me.Focus()
             sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.Focus()
         End If

@@ -286,14 +286,14 @@ Public Class fl_Utilizador2
 #End Region
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' The close is always cancelled, so this form instance is only ever hidden and then
+        ' The close is cancelled as cancelarFecho says, so this form instance is hidden and then
         ' reused. A user close goes through sair instead.
-        e.Cancel = True
+        e.Cancel = cancelarFecho(e)
         If e.CloseReason = CloseReason.UserClosing Then
             Me.Show()
             Me.Focus()
             _Geral.sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.Focus()
         End If

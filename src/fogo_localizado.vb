@@ -425,14 +425,14 @@ Partial Public Class fl_Incêndio
         sair()
     End Sub
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled. The form is only shown again, and a user close is routed to
-        ' sair().
-        e.Cancel = True
+        ' Closing is cancelled as cancelarFecho says. The form is only shown again, and a user
+        ' close is routed to sair().
+        e.Cancel = cancelarFecho(e)
         If e.CloseReason = CloseReason.UserClosing Then
             Me.Show()
             Me.Focus()
             sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.Focus()
         End If

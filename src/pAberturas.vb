@@ -496,16 +496,16 @@ Public Class pAberturas
     End Sub
 
     ''' <summary>
-    ''' The close is always cancelled, so the form is only hidden or kept. A close started by the
-    ''' user goes through sair(), and any other close reason leaves the form shown.
+    ''' The close is cancelled as cancelarFecho says, so the form is only hidden or kept. A close
+    ''' started by the user goes through sair(), and any other cancelled close leaves it shown.
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
+        e.Cancel = cancelarFecho(e)
         If e.CloseReason = Windows.Forms.CloseReason.UserClosing Then
             Me.Show()
             Me.Focus()
             sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.Focus()
         End If

@@ -24,14 +24,14 @@ Partial Public Class pCompartimento
 
     Private Sub Form1_FormClosing(ByVal sender As Object, _
     ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' A user close is cancelled, so this form is only hidden or shown, and is routed to
-        ' sair(). Any other close reason is not cancelled and the close goes ahead.
-        e.Cancel = (e.CloseReason = CloseReason.UserClosing)
+        ' Closing is cancelled as cancelarFecho says, so this form is only hidden or shown. A user
+        ' close is routed to sair(), and any other cancelled close brings the form back.
+        e.Cancel = cancelarFecho(e)
         If (e.CloseReason = CloseReason.UserClosing) Then
             Me.Show()
             Me.Focus()
             sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.Focus()
         End If

@@ -1042,16 +1042,16 @@ Public Sub Actualizar(Optional ByVal Relatorio As Boolean = False)
     End Sub
 
     ''' <summary>
-    ''' Closing is always cancelled, so this form is never disposed this way and DefInstance keeps
-    ''' the same object. Only a user close triggers _Geral.sair.
+    ''' Closing is cancelled as cancelarFecho says, so DefInstance keeps the same object. Only a
+    ''' user close triggers _Geral.sair.
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        e.Cancel = True
+        e.Cancel = cancelarFecho(e)
         If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
             Me.Show()
             Me.Focus()
             _Geral.sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.Focus()
         End If

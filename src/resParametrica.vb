@@ -1042,12 +1042,11 @@ Public Class resParametrica
     End Sub
 
     ''' <summary>
-    ''' Closes are cancelled, so the form is not disposed this way, except on system shutdown,
-    ''' task end or application exit. A user close goes to sair(), and any other cancelled close
-    ''' just shows the form again.
+    ''' Closing is cancelled as cancelarFecho says, so the form is not disposed this way. A user
+    ''' close goes to sair(), and any other cancelled close just shows the form again.
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = e.CloseReason <> CloseReason.WindowsShutDown AndAlso e.CloseReason <> CloseReason.TaskManagerClosing AndAlso e.CloseReason <> CloseReason.ApplicationExitCall
+        e.Cancel = cancelarFecho(e)
 
         If e.CloseReason = CloseReason.UserClosing Then
 

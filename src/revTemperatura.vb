@@ -226,15 +226,15 @@ Public Class revTemperatura
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Closing is always cancelled, so this form is never closed here. A user close is handed
-        ' to _Geral.sair, and other reasons just bring the form back.
-        e.Cancel = True
+        ' Closing is cancelled as cancelarFecho says. A user close is handed to _Geral.sair, and
+        ' other cancelled closes just bring the form back.
+        e.Cancel = cancelarFecho(e)
         If e.CloseReason = CloseReason.UserClosing Then
             Me.Show()
             Me.BringToFront()
             Me.Focus()
             _Geral.sair()
-        Else
+        ElseIf e.Cancel Then
             Me.Show()
             Me.BringToFront()
             Me.Focus()
