@@ -4,4 +4,11 @@
 ''' </summary>
 Public Class Dialog4
 
+    ''' <summary>
+    ''' Closing the window answers No, as Esc does, so no caller takes it for Yes. Mono raises
+    ''' this before it sets Cancel, .NET after.
+    ''' </summary>
+    Private Sub Dialog4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Me.DialogResult = DialogResult.Cancel Or Me.DialogResult = DialogResult.None Then Me.DialogResult = DialogResult.No
+    End Sub
 End Class

@@ -367,7 +367,7 @@ Partial Public Class calc_Flexão
         Dialog4.Text = titulo
 
         Dim resposta As DialogResult = Dialog4.ShowDialog()
-        ' Only No cancels. Any other result, including closing Dialog4, goes on to the full reset.
+        ' Only No (also closing Dialog4) cancels. Yes goes on to the full reset.
         If resposta = DialogResult.No Then
             Exit Sub
         Else

@@ -503,8 +503,8 @@ Partial Public Class calc_FlexãoComposta
         Dialog4.Label1.Text = mensagem
         Dialog4.Text = titulo
         Dim Msg As DialogResult = Dialog4.ShowDialog()
-        ' Any result other than No, including closing the dialog, resets all data and goes back to
-        ' the start menu.
+        ' Yes resets all data and goes back to the start menu; No, or closing the dialog, keeps
+        ' them.
         If Msg = DialogResult.No Then
             Exit Sub
         Else

@@ -793,8 +793,7 @@ Public Class encLateral
         Dialog4.Label1.Text = mensagem
         Dialog4.Text = titulo
         Dim resultado = Dialog4.ShowDialog
-        ' Only No cancels. Any other dialog result, Cancel included, restarts the whole
-        ' calculation.
+        ' Only No (also closing the dialog) cancels. Yes restarts the whole calculation.
         If resultado = Windows.Forms.DialogResult.No Then
             Exit Sub
         Else

@@ -493,8 +493,7 @@ Public Class revTemperatura
         Dialog4.Label1.Text = _Geral.mensagem
         Dialog4.Text = _Geral.titulo
         Dim result As DialogResult = Dialog4.ShowDialog()
-        ' Only an explicit No keeps the calculation. Any other result, including closing the
-        ' dialog, restarts everything.
+        ' No, or closing the dialog, keeps the calculation. Yes restarts everything.
         If result = DialogResult.No Then
             ' sair
         Else

@@ -159,13 +159,14 @@ Public Class ShellTests
                    Assert.True(menu.Visible)
 
                    Dim calc = MyProject.Forms.calc_Flexão
-                   For Each answer In {DialogResult.No, DialogResult.Yes}
+                   ' Closing the question (Cancel) keeps the data, as No does.
+                   For Each answer In {DialogResult.No, DialogResult.Cancel, DialogResult.Yes}
                        _Geral.ActualTipoAco = _Geral.enumTiposAco.InoxidavelCold
                        _Geral.temperatura_critica = 500
                        seen = Ui.AnswerModals(answer)
                        calc.ToolStripMenuItem1.PerformClick()
                        Assert.Contains(seen, Function(t) t.Contains("Are you sure you want to restart calculation?"))
-                       Assert.Equal(If(answer = DialogResult.No, 500.0, 0.0), _Geral.temperatura_critica)
+                       Assert.Equal(If(answer = DialogResult.Yes, 0.0, 500.0), _Geral.temperatura_critica)
                    Next
                    ' The menu's own Tools > Restart.
                    _Geral.temperatura_critica = 500
