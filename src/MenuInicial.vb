@@ -424,6 +424,7 @@ Friend Class MenuInicial
 
         Dim form As New dlgTemperatura
         form.ShowDialog()
+        form.Dispose()
 
     End Sub
 
@@ -486,6 +487,7 @@ Friend Class MenuInicial
 
         Dim frm As New frmSteelProperties
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 

@@ -389,6 +389,7 @@ Partial Public Class calc_FlexãoComposta
     Private Sub ComoCalcularATemperaturaCríticaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComoCalcularATemperaturaCríticaToolStripMenuItem.Click
         Dim tcr As New dlgTemperatura
         tcr.ShowDialog()
+        tcr.Dispose()
     End Sub
 
     ''' <summary>
@@ -522,6 +523,7 @@ Partial Public Class calc_FlexãoComposta
     Private Sub ReductionFactorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReductionFactorsToolStripMenuItem.Click
         Dim frmSteel = New frmSteelProperties
         frmSteel.ShowDialog()
+        frmSteel.Dispose()
     End Sub
 
     ''' <summary>

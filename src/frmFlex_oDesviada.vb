@@ -171,11 +171,13 @@ Public MustInherit Class frmFlexãoDesviada
     Private Sub ComoCalcularATemperaturaCríticaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComoCalcularATemperaturaCríticaToolStripMenuItem.Click
         Dim tcr As New dlgTemperatura
         tcr.ShowDialog()
+        tcr.Dispose()
     End Sub
 
     Private Sub ReductionFactorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReductionFactorsToolStripMenuItem.Click
         Dim frmSteel As New frmSteelProperties
         frmSteel.ShowDialog()
+        frmSteel.Dispose()
     End Sub
 
 End Class

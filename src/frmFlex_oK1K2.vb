@@ -158,10 +158,12 @@ Public MustInherit Class frmFlexãoK1K2
     Private Sub ComoCalcularATemperaturaCríticaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComoCalcularATemperaturaCríticaToolStripMenuItem.Click
         Dim tcr As New dlgTemperatura
         tcr.ShowDialog()
+        tcr.Dispose()
     End Sub
 
     Private Sub ReductionFactorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReductionFactorsToolStripMenuItem.Click
         Dim frmSteel As New frmSteelProperties
         frmSteel.ShowDialog()
+        frmSteel.Dispose()
     End Sub
 End Class

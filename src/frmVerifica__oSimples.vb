@@ -113,10 +113,12 @@ Public Class frmVerificaçãoSimples
     Private Sub ComoCalcularATemperaturaCríticaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComoCalcularATemperaturaCríticaToolStripMenuItem.Click
         Dim dlgTemperatura1 As New dlgTemperatura
         dlgTemperatura1.ShowDialog()
+        dlgTemperatura1.Dispose()
     End Sub
 
     Private Sub ReductionFactorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReductionFactorsToolStripMenuItem.Click
         Dim f As New frmSteelProperties
         f.ShowDialog()
+        f.Dispose()
     End Sub
 End Class
