@@ -30,13 +30,13 @@ Public Class xlTT
 #End Region
 
     ''' <summary>
-    ''' Zero passes, because only values below Comparer are rejected. CLng rounds to a whole number
-    ''' before the comparison, so 19.6 becomes 20 and passes a Comparer of 20. IsNumeric runs first,
-    ''' so CLng never sees plain text, but a number too large for a Long overflows and throws.
+    ''' Zero passes, because only values below Comparer are rejected. The value is compared with
+    ''' its fraction, so 19.6 fails a Comparer of 20. IsNumeric runs first, so CDbl never sees
+    ''' plain text.
     ''' </summary>
     Private Function isNumericPositive(ByVal v As String, Optional ByVal Comparer As Single = 0) As Boolean
         If Not IsNumeric(v) Then Return False
-        If CLng(v) < Comparer Then Return False
+        If CDbl(v) < Comparer Then Return False
         Return True
     End Function
 
