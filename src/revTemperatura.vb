@@ -467,7 +467,8 @@ Public Class revTemperatura
         ' selected row count times deletes the whole selection.
         For i = 0 To count - 1
             ' remove the first selected row
-            DataGridView1.Rows.RemoveAt(DataGridView1.Rows.GetFirstRow(DataGridViewElementStates.Selected))
+            Dim idx As Integer = DataGridView1.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            If Not DataGridView1.Rows(idx).IsNewRow Then DataGridView1.Rows.RemoveAt(idx)
         Next
     End Sub
 

@@ -149,7 +149,8 @@ Public Class xlRevestimento
         For I As Integer = 0 To Cont_Rows - 1
             ' Each removal shifts the selection, so taking the first selected row every time
             ' removes all N.
-            Me.DataGridView1.Rows.RemoveAt(Me.DataGridView1.Rows.GetFirstRow(DataGridViewElementStates.Selected))
+            Dim idx As Integer = Me.DataGridView1.Rows.GetFirstRow(DataGridViewElementStates.Selected)
+            If Not Me.DataGridView1.Rows(idx).IsNewRow Then Me.DataGridView1.Rows.RemoveAt(idx)
         Next
     End Sub
 
