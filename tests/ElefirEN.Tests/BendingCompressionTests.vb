@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports Elefir_EN.My
 
 ''' <summary>
-''' Job 17: bending with compression (calc_FlexãoComposta) with its moment diagrams, in demo mode
+''' Bending with compression (calc_FlexãoComposta) with its moment diagrams, in demo mode
 ''' (HE 140 B, S235), and the interaction rules it rests on (_FlexãoC).
 ''' </summary>
 Public Class BendingCompressionTests

@@ -1,7 +1,7 @@
 Imports Elefir_EN.My
 
 ''' <summary>
-''' Jobs 14, 18 and 19: continuous beams without and with the shear interaction
+''' Continuous beams without and with the shear interaction
 ''' (calc_FlexãoVC_semtransverso, calc_FlexãoVC) and bending with shear
 ''' (calc_FlexãoEsfTransverso), from the main menu in demo mode. The adaptation factors are put in
 ''' Label30/31 as k1k2 writes them.

@@ -1,7 +1,7 @@
 Imports Elefir_EN.My
 
 ''' <summary>
-''' Job 13: bending (calc_Flexão) from the main menu, with or without lateral torsional buckling
+''' Bending (calc_Flexão) from the main menu, with or without lateral torsional buckling
 ''' (encLateral) and the adaptation factors (k1k2), in its four modes; the LTB coefficient tables
 ''' and the class rules it rests on.
 ''' </summary>

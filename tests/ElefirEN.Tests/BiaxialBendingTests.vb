@@ -1,7 +1,7 @@
 Imports Elefir_EN.My
 
 ''' <summary>
-''' Jobs 15 and 16: bi-axial bending (calc_BIFlexão) and bi-axial bending with axial force
+''' Bi-axial bending (calc_BIFlexão) and bi-axial bending with axial force
 ''' (calc_FlexãoTracção), from the main menu in demo mode.
 ''' </summary>
 Public Class BiaxialBendingTests

@@ -1,7 +1,7 @@
 Imports Elefir_EN.My
 
 ''' <summary>
-''' Jobs 29 and 30: localised fires, for HE 140 B in tension after 30 minutes (mode (c)), exposed
+''' Localised fires, for HE 140 B in tension after 30 minutes (mode (c)), exposed
 ''' on four sides and unprotected. Curvas (Option6) is set as it leaves the globals before it opens
 ''' fl_Incêndio, fl_xlQ or fl_Multiplos.
 ''' </summary>

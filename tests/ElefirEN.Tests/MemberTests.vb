@@ -1,7 +1,7 @@
 Imports Elefir_EN.My
 
 ''' <summary>
-''' Jobs 10-12: tension, compression and shear from MenuInicial, in demo mode (HE 140 B, S235:
+''' Tension, compression and shear from MenuInicial, in demo mode (HE 140 B, S235:
 ''' A = 42.96 cm², A·fy = 1009.56 kN), to ResultadosMec or the exposure form.
 ''' </summary>
 Public Class MemberTests

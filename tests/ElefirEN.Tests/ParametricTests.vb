@@ -2,7 +2,7 @@ Imports System.IO
 Imports Elefir_EN.My
 
 ''' <summary>
-''' Job 28: the parametric fire on an unprotected HE 140 B in tension (mode d, 500 kN: critical
+''' The parametric fire on an unprotected HE 140 B in tension (mode d, 500 kN: critical
 ''' temperature 591.8 ºC), exposed on four sides, from the compartment (pCompartimento, pCamadas,
 ''' pAberturas, pIncêndio) or from user parameters (pUtilizador), from Curvas (Option4) and Dialog5
 ''' to resParametrica.

@@ -1,7 +1,7 @@
 Imports Elefir_EN.My
 
 ''' <summary>
-''' Jobs 24 and 25: a protected HE 140 B in tension (four sides, contour protection) under
+''' A protected HE 140 B in tension (four sides, contour protection) under
 ''' ISO 834, from the protection forms on to Curvas; then the heating routine that Curvas runs
 ''' for the mode reads what the forms set.
 ''' </summary>

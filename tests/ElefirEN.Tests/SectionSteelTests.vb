@@ -1,7 +1,7 @@
 Imports Elefir_EN.My
 
 ''' <summary>
-''' Job 20: the section from the catalogue or user-defined (DefPerfil), and the steel grade
+''' The section from the catalogue or user-defined (DefPerfil), and the steel grade
 ''' (lists, stainless menu, "Other..." through frmOtherSteel), on calc_Flexão.
 ''' </summary>
 Public Class SectionSteelTests
