@@ -96,32 +96,32 @@ Public Class ccLabel
     ' Convert string into one used for display in RichTextBox
     Public ReadOnly Property RTFText() As String
         Get
-            Dim shit As String = Me.m_Text
+            Dim rtf As String = Me.m_Text
 
-            shit = Replace(shit, "<sym>", "\f1")
-            shit = Replace(shit, "</sym>", "\f0")
+            rtf = Replace(rtf, "<sym>", "\f1")
+            rtf = Replace(rtf, "</sym>", "\f0")
 
-            shit = Replace(shit, "<s>", "\f1") ' switch to "symbol" font
-            shit = Replace(shit, "</s>", "\f0") ' switch to regular font
+            rtf = Replace(rtf, "<s>", "\f1") ' switch to "symbol" font
+            rtf = Replace(rtf, "</s>", "\f0") ' switch to regular font
 
-            shit = Replace(shit, "<sub>", "\dn3\fs15") ' subscript
-            shit = Replace(shit, "</sub>", "\up0\fs18") ' switch to regular
+            rtf = Replace(rtf, "<sub>", "\dn3\fs15") ' subscript
+            rtf = Replace(rtf, "</sub>", "\up0\fs18") ' switch to regular
 
-            shit = Replace(shit, "</sub>", "\up0\fs18") ' switch to regular
+            rtf = Replace(rtf, "</sub>", "\up0\fs18") ' switch to regular
 
-            shit = Replace(shit, "<b>", "{\b ")
-            shit = Replace(shit, "</b>", "}")
+            rtf = Replace(rtf, "<b>", "{\b ")
+            rtf = Replace(rtf, "</b>", "}")
 
-            shit = Replace(shit, vbCrLf, "\line ")
+            rtf = Replace(rtf, vbCrLf, "\line ")
 
             ' Special Espaco =<
-            shit = Replace(shit, "&lt", "<")
+            rtf = Replace(rtf, "&lt", "<")
             ' Special Espaco =>
-            shit = Replace(shit, "&gt", ">")
+            rtf = Replace(rtf, "&gt", ">")
             ' Special Espaco =!
-            shit = Replace(shit, "≠", "{\field{\*\fldinst SYMBOL 185 \\f ""Symbol"" \\s 12}}")
+            rtf = Replace(rtf, "≠", "{\field{\*\fldinst SYMBOL 185 \\f ""Symbol"" \\s 12}}")
 
-            Return shit
+            Return rtf
         End Get
     End Property
 
