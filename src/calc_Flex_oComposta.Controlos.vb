@@ -288,7 +288,7 @@ Partial Public Class calc_FlexãoComposta
             If My.Settings.UserLanguagePreference = "en" Then
                 mensagem = "Please enter the system length before defining the bending diagrams."
             End If
-            MsgBox(mensagem, 48, titulo)
+            MsgBox(mensagem, MsgBoxStyle.Exclamation, titulo)
         Else
             ' Marks the minor-axis diagram as undefined until it is entered again.
             momdef_z = 0
@@ -329,7 +329,7 @@ Partial Public Class calc_FlexãoComposta
             If My.Settings.UserLanguagePreference = "en" Then
                 mensagem = "Please enter the system length before defining the bending diagrams."
             End If
-            MsgBox(mensagem, 48, titulo)
+            MsgBox(mensagem, MsgBoxStyle.Exclamation, titulo)
         Else
             momdef_y = 0
             frmDiagMomentos.Label1.Text = "y,fi,Ed"
