@@ -18,9 +18,9 @@ Partial Public Class fl_Incêndio
         End If
         Dialog4.Label1.Text = mensagem
         Dialog4.Text = titulo
-        ' No or Cancel (closing the window) cancels. Any other result from Dialog4 goes on to the reset.
+        ' Only No (also closing the window) cancels. Yes goes on to the reset.
         CaixaDialogo = Dialog4.ShowDialog()
-        If CaixaDialogo = Windows.Forms.DialogResult.No OrElse CaixaDialogo = Windows.Forms.DialogResult.Cancel Then
+        If CaixaDialogo = Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
         ' The reset runs before returning to the menu. Me.Hide keeps this form instance for later

@@ -1085,10 +1085,10 @@ Public Class resParametrica
         Dialog4.Label1.Text = mensagem
         Dialog4.Text = titulo
 
-        ' No or closing the dialog (Cancel) aborts. Any other result of Dialog4 goes on to restart.
+        ' No (also closing the dialog) aborts. Yes goes on to restart.
         Dim resp As Windows.Forms.DialogResult = Dialog4.ShowDialog
 
-        If resp = Windows.Forms.DialogResult.No OrElse resp = Windows.Forms.DialogResult.Cancel Then
+        If resp = Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
         'p/ ficar mais limpo vou reiniciar tudo qd o utilzador decide criar um novo cálculo
