@@ -311,6 +311,7 @@ Module _Curvas
         d = 1
         i = 0
         TmaxAço = 20
+        TmaxComp = 0
 
 
         supexp = calc_supexp()
@@ -527,6 +528,8 @@ Module _Curvas
 
         d = 1
         i = 0
+        TmaxAço = 0
+        TmaxComp = 0
 
         supexp = calc_supexp()
 
@@ -608,14 +611,13 @@ Module _Curvas
         ReDim y_curva(21601)
 
         While t <= timemax
+            aco1 = tetaaco
+            denflx = fl_densfluxo(tetaaco, t)
+            tetaaco = tetaaco + 10000 / (calorespecif(tetaaco) * 7850) * denflx * d
             If tsp >= 100 And tv > 0 And calcTempoAtraso Then
                 carac = 0
                 tv = tv - d
             Else
-                aco1 = tetaaco
-                denflx = fl_densfluxo(tetaaco, t)
-                tetaaco = tetaaco + 10000 / (calorespecif(tetaaco) * 7850) * denflx * d
-
                 carac = (condtprot * massividade / (esp_prot * calorespecif(tsp) * 7850 * (1 + fiprot(densprot, esp_prot, tsp) / 3))) * (tetaaco - tsp) * d - (Math.Exp(fiprot(densprot, esp_prot, tsp) / 10) - 1) * (tetaaco - aco1)
 
                 If carac < 0 And Not calce Then
@@ -703,6 +705,8 @@ Module _Curvas
         tetaaco = 20
         i = 0
         notTmax = False
+        TmaxAço = 0
+        TmaxComp = 0
 
         Dim strOutro As String
 
@@ -885,6 +889,8 @@ Module _Curvas
         Dim t As Double = 0
         i = 0
         notTmax = False
+        TmaxAço = 0
+        TmaxComp = 0
         supexp = calc_supexp()
 
         If (Form10.Combo1.SelectedIndex = 13 And defMassividade) Then
@@ -1042,6 +1048,8 @@ Module _Curvas
         Dim bTestTemp As Boolean
         Dim carac As Double
         Dim ax As Double
+        ' The web or flange factor of a shear check, which the thickness search keeps.
+        Dim massividadeAlma As Double
 
         deltat = 1
         tempo = deltat
@@ -1049,6 +1057,8 @@ Module _Curvas
         tetaaco = 20
         i = 0
         notTmax = False
+        TmaxAço = 0
+        TmaxComp = 0
 
         ' For allFire, the target is the last user-curve time in minutes ×60; otherwise it is
         ' 4*3600 = 14400 s.
@@ -1088,6 +1098,7 @@ Module _Curvas
                         massividade = 2 / (tf / 1000)
                     End If
                     If massividade < 10 Then massividade = 10
+                    massividadeAlma = massividade
                 End If
             End If
         End If
@@ -1140,12 +1151,13 @@ Module _Curvas
                 ' before the first 1 mm step.
                 esp_prot = -1
                 supexp = calc_supexp()
-                If (Form10.Combo1.SelectedIndex = 13) Then
+                If (Form10.Combo1.SelectedIndex = 13 And defMassividade) Then
                     massividade = Val(Form10.Text2.Text)
                 Else
                     massividade = supexp / (A / 10000)
                 End If
                 If massividade < 10 Then massividade = 10
+                If massividadeAlma > 0 Then massividade = massividadeAlma
                 esp_prot = 0.000
 
                 ReDim x_tempo(21601)
@@ -1427,6 +1439,8 @@ Module _Curvas
         Dim bTestTemp As Boolean
         Dim carac As Double
         Dim ax As Double
+        ' The web or flange factor of a shear check, which the thickness search keeps.
+        Dim massividadeAlma As Double
 
         deltat = 1
         tempo = deltat
@@ -1434,6 +1448,8 @@ Module _Curvas
         tetaaco = 20
         i = 0
         notTmax = False
+        TmaxAço = 0
+        TmaxComp = 0
 
         If espCalcular_allFire Then
             If Curvas.Option5.Checked Then
@@ -1471,6 +1487,7 @@ Module _Curvas
                         massividade = 2 / (tf / 1000)
                     End If
                     If massividade < 10 Then massividade = 10
+                    massividadeAlma = massividade
                 End If
             End If
         End If
@@ -1521,12 +1538,13 @@ Module _Curvas
                 If opção8 Or calctempo Then tempo_critico = 0
                 esp_prot = -1
                 supexp = calc_supexp()
-                If (Form10.Combo1.SelectedIndex = 13) Then
+                If (Form10.Combo1.SelectedIndex = 13 And defMassividade) Then
                     massividade = Val(Form10.Text2.Text)
                 Else
                     massividade = supexp / (A / 10000)
                 End If
                 If massividade < 10 Then massividade = 10
+                If massividadeAlma > 0 Then massividade = massividadeAlma
                 esp_prot = 0.000
 
                 ReDim x_tempo(21601)
@@ -1551,6 +1569,8 @@ Module _Curvas
 
                     tetaaco = 20
                     tetaaco_prev = 20
+                    tetanp = 20
+                    tetanp_prev = 20
                     tempo = 1
                     i = 0
                     bTestTemp = False
@@ -1583,14 +1603,13 @@ Module _Curvas
 
                         i = i + 1
 
+                        tetanp_prev = tetanp
+                        denflx = fl_densfluxo(tetanp, tempo)
+                        tetanp = tetanp + 10000 / (calorespecif(tetanp) * 7850) * denflx * deltat
                         If tetaaco_prev >= 100 And tv > 0 And calcTempoAtraso Then
                             tetaaco = tetaaco_prev
                             tv = tv - deltat
                         Else
-                            tetanp_prev = tetanp
-                            denflx = fl_densfluxo(tetanp, tempo)
-                            tetanp = tetanp + 10000 / (calorespecif(tetanp) * 7850) * denflx * deltat
-
                             carac = ((condtprot * massividade) / (esp_prot * calorespecif(tetaaco_prev) * 7850 * (1 + fiprot(densprot, esp_prot, tetaaco_prev) / 3))) * (tetanp - tetaaco_prev) * deltat - (Math.Exp(fiprot(densprot, esp_prot, tetaaco_prev) / 10) - 1) * (tetanp - tetanp_prev)
 
                             If carac < 0 And t Then
@@ -1685,16 +1704,13 @@ Module _Curvas
 
                 i = i + 1
 
+                tetanp_prev = tetanp
+                denflx = fl_densfluxo(tetanp, tempo)
+                tetanp = tetanp + 10000 / (calorespecif(tetanp) * 7850) * denflx * deltat
                 If tetaaco_prev >= 100 And tv > 0 And calcTempoAtraso Then
                     tetaaco = tetaaco_prev
                     tv = tv - deltat
                 Else
-                    tetanp_prev = tetanp
-
-                    denflx = fl_densfluxo(tetanp, tempo)
-
-                    tetanp = tetanp + 10000 / (calorespecif(tetanp) * 7850) * denflx * deltat
-
                     carac = ((condtprot * massividade) / (esp_prot * calorespecif(tetaaco_prev) * 7850 * (1 + fiprot(densprot, esp_prot, tetaaco_prev) / 3))) * (tetanp - tetaaco_prev) * deltat - (Math.Exp(fiprot(densprot, esp_prot, tetaaco_prev) / 10) - 1) * (tetanp - tetanp_prev)
 
                     If carac < 0 And Not calce Then
@@ -1736,7 +1752,7 @@ Module _Curvas
                     Exit While
                 End If
 
-                If revInterpol Then calc_revestimento((tetaaco_prev + y_aço(i - 1)) / 2)
+                If revInterpol Then calc_revestimento((tetaaco_prev + tetanp) / 2)
 
 
             End While
@@ -1767,9 +1783,9 @@ Module _Curvas
 
     ''' <summary>
     ''' Finds the first pair of revTemp columns whose row-0 temperatures bracket temperatura, and
-    ''' interpolates the four property rows between them. If no pair brackets it, the last column is
-    ''' used, both below the first row and above the last. On an exception, the earlier values stay
-    ''' and only mensagem is set.
+    ''' interpolates the four property rows between them. If no pair brackets it, the first column is
+    ''' used below the first row and the last column above the last. On an exception, the earlier
+    ''' values stay and only mensagem is set.
     ''' </summary>
     Sub calc_revestimento(ByVal temperatura As Double)
         Dim x As Long
@@ -1799,6 +1815,7 @@ Module _Curvas
                     Exit Sub
                 End If
             Else
+                If temperatura < revTemp(0, 0) Then x = 0
                 _Geral.densprot = revTemp(1, x)
                 _Geral.condtprot = revTemp(2, x)
                 _Geral.caloreprot = revTemp(3, x)

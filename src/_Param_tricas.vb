@@ -215,7 +215,7 @@ Module _Paramétricas
         If opção8 Or calctempo Then tempo_critico = 0
         iimax = 0
         supexp = calc_supexp()
-        If Form10.Combo1.SelectedIndex = 13 Then
+        If Form10.Combo1.SelectedIndex = 13 And defMassividade Then
             massividade = Val(Form10.Text2.Text)
         Else
             massividade = supexp / (A / 10000)
@@ -499,7 +499,7 @@ Initiation:
         If espCalcular Then esp_prot = 0
 
         supexp = calc_supexp()
-        If Form10.Combo1.SelectedIndex = 13 Then
+        If Form10.Combo1.SelectedIndex = 13 And defMassividade Then
             massividade = Val(Form10.Text2.Text)
         Else
             massividade = supexp / (A / 10000)
@@ -600,7 +600,7 @@ Initiation:
             ' is rebuilt here. The search itself uses massividade_bruta, captured before that
             ' call.
             supexp = calc_supexp()
-            If Form10.Combo1.SelectedIndex = 13 Then
+            If Form10.Combo1.SelectedIndex = 13 And defMassividade Then
                 massividade = Val(Form10.Text2.Text)
             Else
                 massividade = supexp / (A / 10000)

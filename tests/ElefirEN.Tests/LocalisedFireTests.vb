@@ -143,6 +143,28 @@ Public Class LocalisedFireTests
                    _FogoLocalizado.fl_MaxDiam(1) = 9
                    _FogoLocalizado.graph_Diam()
                    Assert.Equal(3.57, Math.Round(_FogoLocalizado.fl_MaxDiam(1), 2))
+
+                   ' The same fire on the member protected by 5 mm of board with 10 % moisture, which
+                   ' holds the steel at 100 ºC for 12 s: the flame's temperature goes on meanwhile.
+                   _Geral.esp_prot = 0.005
+                   _Geral.densprot = 800 : _Geral.condtprot = 0.2 : _Geral.caloreprot = 1700 : _Geral.teorHumidade = 10
+                   _Geral.calcTempoAtraso = True
+                   _Curvas.fl_temperaturaprot(1800)
+                   Dim y = _Curvas.y_aço, c = _Curvas.y_curva
+                   Assert.Equal(0, Enumerable.Range(1, y.Length - 1).Count(Function(i) y(i) >= 100 And y(i) = y(i - 1) And c(i) = c(i - 1)))
+                   ' A shorter run shows its own peaks.
+                   _Curvas.fl_temperaturaprot(600)
+                   Assert.Equal(_Curvas.y_aço.Max(), _Curvas.TmaxAço)
+                   Assert.Equal(_Curvas.y_curva.Max(), _Curvas.TmaxComp)
+                   ' The time to 500 ºC with properties from a table, taken at the mean of the steel
+                   ' and the flame.
+                   _Geral.calcTempoAtraso = False
+                   _Geral.revInterpol = True
+                   _Geral.revTemp = New Double(,) {{20, 400, 800}, {800, 762, 722}, {0.2, 0.25, 0.3}, {1700, 1700, 1700}, {0, 0, 0}}
+                   _Geral.esp_prot = 0.02
+                   Dim t = _Curvas.fl_tempoprot(500)
+                   _Geral.revInterpol = False
+                   Assert.Equal(59.9, Math.Round(t / 60, 1))
                End Sub)
     End Sub
 

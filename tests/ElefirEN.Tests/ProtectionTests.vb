@@ -67,6 +67,13 @@ Public Class ProtectionTests
                    Assert.False(_Geral.espCalcular)
                    Dim t = _Curvas.tempoprot(_Geral.temperatura_critica)
                    Assert.Equal(84.6, Math.Round(t / 60, 1))
+                   ' 100 mm never reach 800 ºC in 360 minutes: the result is the time of the steel's
+                   ' peak in this run, whatever an earlier run reached.
+                   _Geral.esp_prot = 0.1
+                   t = _Curvas.tempoprot(800)
+                   Assert.True(_Curvas.notTmax)
+                   Assert.Equal(360, Math.Round(t / 60, 1))
+                   _Geral.esp_prot = 0.02
 
                    ' The thinnest protection that lasts 90 minutes; a resistance that is no number
                    ' stops on a message.
@@ -82,6 +89,11 @@ Public Class ProtectionTests
                    Assert.True(r.Visible)
                    r.Text2.Text = "90"
                    r.Command3.PerformClick()
+                   ' A section factor typed in an earlier thermal analysis is not this member's.
+                   MyProject.Forms.Form10.Show()
+                   MyProject.Forms.Form10.Hide()
+                   MyProject.Forms.Form10.Combo1.SelectedIndex = 13
+                   MyProject.Forms.Form10.Text2.Text = "40"
                    Assert.True(c.Visible)
                    Assert.Equal("Sprayed mineral fibre - thickness to be calculated", c.Label4.Text)
                    Assert.True(_Geral.espCalcular)
@@ -90,6 +102,15 @@ Public Class ProtectionTests
                    t = _Curvas.tempoprot(_Geral.temperatura_critica)
                    Assert.Equal(22, Math.Round(_Geral.esp_prot * 1000))
                    Assert.Equal(91.9, Math.Round(t / 60, 1))
+                   ' A shear check with the web's factor, 2 / tw = 286 m-1, searches with it too.
+                   _Geral.opção3 = True
+                   MyProject.Forms.cExposiçãoIH.RadioButton1.Checked = True
+                   MyProject.Forms.calc_EsforçoTransverso.RadioButton1.Checked = True
+                   _Curvas.tempoprot(_Geral.temperatura_critica)
+                   _Geral.opção3 = False
+                   MyProject.Forms.cExposiçãoIH.RadioButton1.Checked = False
+                   MyProject.Forms.calc_EsforçoTransverso.RadioButton1.Checked = False
+                   Assert.Equal(29, Math.Round(_Geral.esp_prot * 1000))
 
                    ' For the whole fire the routines take the duration themselves.
                    c.Hide()
@@ -163,6 +184,9 @@ Public Class ProtectionTests
                    Assert.Equal(0.025, _Geral.esp_prot)
                    Assert.False(_Geral.espCalcular)
                    Assert.Equal(271.8, Math.Round(_Curvas.temperaturaprot(_Geral.tempo_critico), 1))
+                   ' A shorter run shows its own gas peak, ISO 834 at 10 minutes.
+                   _Curvas.temperaturaprot(600)
+                   Assert.Equal(678.4, Math.Round(_Curvas.TmaxComp, 1))
                    ' Back to the protection: the thickness, the form that went on to Curvas.
                    c.Command6.PerformClick()
                    Assert.True(e.Visible)
