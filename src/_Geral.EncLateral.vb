@@ -633,9 +633,10 @@ Partial Module _Geral
 
         grid = matriz.GetLength(1) - 1
 
-        ' The gap starts at half the upper bound and halves each round. Assignment to Short rounds
-        ' halves to even, so an upper bound of 9 gives gaps 4, 2, 1, and then 0 ends the loop.
-        i = grid / 2
+        ' The gap starts at half the upper bound, at least 1, and halves each round. Assignment to
+        ' Short rounds halves to even, so an upper bound of 9 gives gaps 4, 2, 1, and then 0 ends the
+        ' loop; an upper bound of 1 (two rows) gives the gap 1.
+        i = Math.Max(grid / 2, 1)
         ReDim vector(grid)
         For lin = 0 To grid
             vector(lin) = matriz(0, lin)
