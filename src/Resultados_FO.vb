@@ -575,15 +575,16 @@ Public Class Resultados_FO
     End Sub
 
     ''' <summary>
-    ''' This deletes any file left at the path, then runs clip.exe with the path and blocks until it
-    ''' exits. graphLf, graphArea, graphDiam and graphQ do the same for their own files.
+    ''' This deletes any file left at the path, then runs clip.exe with the path, both quoted as
+    ''' folders may hold spaces, and blocks until it exits. graphLf, graphArea, graphDiam and graphQ
+    ''' do the same for their own files.
     ''' </summary>
     Private Sub graphTT()
         Dim path As String = dir_Renamed & "\graficoTT.wmf"
         If Dir(path) <> "" Then
             Kill(path)
         End If
-        Shell(ElefirDir & "\clip.exe " & path, AppWinStyle.MinimizedFocus, True)
+        Shell("""" & ElefirDir & "\clip.exe"" """ & path & """", AppWinStyle.MinimizedFocus, True)
     End Sub
 
     Private Sub graphLf()
@@ -591,7 +592,7 @@ Public Class Resultados_FO
         If Dir(path) <> "" Then
             Kill(path)
         End If
-        Shell(ElefirDir & "\clip.exe " & path, AppWinStyle.MinimizedFocus, True)
+        Shell("""" & ElefirDir & "\clip.exe"" """ & path & """", AppWinStyle.MinimizedFocus, True)
     End Sub
 
     Private Sub graphArea()
@@ -599,7 +600,7 @@ Public Class Resultados_FO
         If Dir(path) <> "" Then
             Kill(path)
         End If
-        Shell(ElefirDir & "\clip.exe " & path, AppWinStyle.MinimizedFocus, True)
+        Shell("""" & ElefirDir & "\clip.exe"" """ & path & """", AppWinStyle.MinimizedFocus, True)
     End Sub
 
     Private Sub graphDiam()
@@ -607,7 +608,7 @@ Public Class Resultados_FO
         If Dir(path) <> "" Then
             Kill(path)
         End If
-        Shell(ElefirDir & "\clip.exe " & path, AppWinStyle.MinimizedFocus, True)
+        Shell("""" & ElefirDir & "\clip.exe"" """ & path & """", AppWinStyle.MinimizedFocus, True)
     End Sub
 
     Private Sub graphQ()
@@ -615,7 +616,7 @@ Public Class Resultados_FO
         If Dir(path) <> "" Then
             Kill(path)
         End If
-        Shell(ElefirDir & "\clip.exe " & path, AppWinStyle.MinimizedFocus, True)
+        Shell("""" & ElefirDir & "\clip.exe"" """ & path & """", AppWinStyle.MinimizedFocus, True)
     End Sub
 
     Private Sub exitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
